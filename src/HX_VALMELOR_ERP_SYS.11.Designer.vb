@@ -1,0 +1,56 @@
+Partial Class HX_VALMELOR_ERP_SYS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 倉儲分區控制表_lb As Label
+    Friend WithEvents 倉儲分區控制表_pb As PictureBox
+    Friend WithEvents 物料資料庫_p As Panel
+    Friend WithEvents 物料資料庫_lb As Label
+    Friend WithEvents 物料資料庫_pb As PictureBox
+    Friend WithEvents 盤盈盤損審核_p As Panel
+    Friend WithEvents 盤盈盤損審核_lb As Label
+    Friend WithEvents 盤盈盤損審核_pb As PictureBox
+    Friend WithEvents 盤盈盤損申請_p As Panel
+    Friend WithEvents 盤盈盤損申請_lb As Label
+    Friend WithEvents 盤盈盤損申請_pb As PictureBox
+    Friend WithEvents 倉儲單據狀態看板_p As Panel
+    Friend WithEvents 倉儲單據狀態看板_lb As Label
+    Friend WithEvents 倉儲單據狀態看板_pb As PictureBox
+    Friend WithEvents 物料退庫_p As Panel
+    Friend WithEvents 物料退庫_lb As Label
+    Friend WithEvents 物料退庫_pb As PictureBox
+    Friend WithEvents 倉儲領料出庫_p As Panel
+    Friend WithEvents 倉儲領料出庫_lb As Label
+    Friend WithEvents 倉儲領料出庫_pb As PictureBox
+    Friend WithEvents 倉儲領料審核_p As Panel
+    Friend WithEvents 倉儲領料審核_lb As Label
+    Friend WithEvents 倉儲領料審核_pb As PictureBox
+    Friend WithEvents 倉儲領料申請_p As Panel
+    Friend WithEvents 倉儲領料申請_lb As Label
+    Friend WithEvents 倉儲領料申請_pb As PictureBox
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents 部門聯絡函申請_tsm As ToolStripMenuItem
+    Friend WithEvents 聯絡函部門主管審核_tsm As ToolStripMenuItem
+    Friend WithEvents 聯絡函最高主管核准_tsm As ToolStripMenuItem
+    Friend WithEvents 部門聯絡函一覽表_tsm As ToolStripMenuItem
+    Friend WithEvents 部門聯絡函申請_p As Panel
+    Friend WithEvents 部門聯絡函申請_lb As Label
+    Friend WithEvents 部門聯絡函申請_pb As PictureBox
+    Friend WithEvents 桌面通知_pl As Panel
+    Friend WithEvents 部門聯絡函一覽表_p As Panel
+    Friend WithEvents 部門聯絡函一覽表_lb As Label
+    Friend WithEvents 部門聯絡函一覽表_pb As PictureBox
+    Friend WithEvents 聯絡函部門主管審核_p As Panel
+    Friend WithEvents 聯絡函部門主管審核_lb As Label
+    Friend WithEvents 聯絡函部門主管審核_pb As PictureBox
+    Friend WithEvents 聯絡函最高主管核准_p As Panel
+    Friend WithEvents 聯絡函最高主管核准_lb As Label
+    Friend WithEvents 聯絡函最高主管核准_pb As PictureBox
+    Friend WithEvents 更新_bt As Button
+    Friend WithEvents 聯絡函_未審_dgv As DataGridView
+    Friend WithEvents 聯絡函_未收_dgv As DataGridView
+    Friend WithEvents 聯絡函_未驗收_dgv As DataGridView
+    Friend WithEvents 聯絡函_未執行_dgv As DataGridView
+    Friend WithEvents 合約請款5_dgv As DataGridView
+    Friend WithEvents 合約請款4_dgv As DataGridView
+    Friend WithEvents 合約請款3_dgv As DataGridView
+End Class

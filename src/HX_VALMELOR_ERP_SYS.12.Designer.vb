@@ -1,0 +1,55 @@
+Partial Class HX_VALMELOR_ERP_SYS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 合約請款2_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 合約請款1_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 合約未驗收_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 物料採購統計表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 物料採購統計表_p As System.Windows.Forms.Panel
+    Friend WithEvents 物料採購統計表_lb As System.Windows.Forms.Label
+    Friend WithEvents 物料採購統計表_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 派工人數紀錄表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 派工人數紀錄表_p As System.Windows.Forms.Panel
+    Friend WithEvents 派工人數紀錄表_lb As System.Windows.Forms.Label
+    Friend WithEvents 派工人數紀錄表_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 合約未指定主管_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 未開工程進度表_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 代辦事項_tv As System.Windows.Forms.TreeView
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents 視窗1_pl As System.Windows.Forms.Panel
+    Friend WithEvents 標題_lb As System.Windows.Forms.Label
+    Friend WithEvents Cancel_bt As System.Windows.Forms.Button
+    Friend WithEvents 會議記錄_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 會議記錄_p As System.Windows.Forms.Panel
+    Friend WithEvents 會議記錄_lb As System.Windows.Forms.Label
+    Friend WithEvents 會議記錄_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 工程日報表編輯_p As System.Windows.Forms.Panel
+    Friend WithEvents 工程日報表編輯_lb As System.Windows.Forms.Label
+    Friend WithEvents 工程日報表編輯_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 工程項目BOM表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 工程項目BOM表_p As System.Windows.Forms.Panel
+    Friend WithEvents 工程項目BOM表_lb As System.Windows.Forms.Label
+    Friend WithEvents 工程項目BOM表_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 工程客變單_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 工程維修單_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 工程維修單_p As System.Windows.Forms.Panel
+    Friend WithEvents 工程維修單_lb As System.Windows.Forms.Label
+    Friend WithEvents 工程維修單_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 工程客變單_p As System.Windows.Forms.Panel
+    Friend WithEvents 工程客變單_lb As System.Windows.Forms.Label
+    Friend WithEvents 工程客變單_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 合約利潤預估表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約利潤預估表_p As System.Windows.Forms.Panel
+    Friend WithEvents 合約利潤預估表_lb As System.Windows.Forms.Label
+    Friend WithEvents 合約利潤預估表_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 合約文件簽回存檔_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約文件簽回存檔_p As System.Windows.Forms.Panel
+    Friend WithEvents 合約文件簽回存檔_lb As System.Windows.Forms.Label
+    Friend WithEvents 合約文件簽回存檔_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 合約文件簽核控制表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約文件簽核控制表_p As System.Windows.Forms.Panel
+    Friend WithEvents 合約文件簽核控制表_lb As System.Windows.Forms.Label
+    Friend WithEvents 合約文件簽核控制表_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 合約報價單審核_tsm As System.Windows.Forms.ToolStripMenuItem
+End Class

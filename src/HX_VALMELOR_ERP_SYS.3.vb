@@ -1,0 +1,4 @@
+Partial Public Class HX_VALMELOR_ERP_SYS
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class HX_VALMELOR_ERP_SYS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 排列圖示_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 全部關閉_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 開新視窗_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 視窗_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 重疊顯示_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 垂直並排_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 水平並排_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents 結束_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 檔案_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents 資料庫系統管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 系統使用者管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FTP資料夾管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 系統執行檔版本管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 個人帳號管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 業務系統管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 採購系統管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 財務系統管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 工程系統管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 倉儲系統管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 系統編碼規則_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 供應商管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 物料資料庫_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 零用金支付申請_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 零用金支付審核_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 零用金支付核准_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 零用金支付單一覽表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 零用金支付對帳表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 系統開發用共享文件_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 簽名檔管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 人事系統管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 人員ID卡系統配置設定_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 樣品請購單申請_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 樣品請購單核准_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 樣品請購單一覽表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 樣品採購單生成_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 樣品採購單一級核准_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 樣品採購單一覽表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 樣品採購驗收對帳表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 請購單申請_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 請購單核準_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 請購一覽表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 採購單編輯_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 採購單一級核准_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 採購單一覽表_tsm As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,55 @@
+Partial Class HX_VALMELOR_ERP_SYS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 請購單_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 詢價單_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 採購核准11_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 採購核准12_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 系統組織結構與權限設定_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 倉儲分區控制表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 倉儲控制表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 倉儲入庫驗收_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 物料轉倉申請_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 物料轉倉審核_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 物料轉倉出庫_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 營運收支單申請_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 營運收支單審核_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 營運收支單一覽表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 營運收支單對帳表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 營運收支決算表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 匯率管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 會計科目管理_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SYS_SET_tsm As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents 系統語言1_cb As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents 使用者1_cb As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents 合計_TSSL As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents 字體大小調整_lb As System.Windows.Forms.Label
+    Friend WithEvents 字體_NUD As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TEST_FORM_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 工程分區控制表1_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 工程日報表編輯_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Message_tb As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 開發模板庫_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 公司組織結構_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 文件伺服器_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約執行進度_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約報價單_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約本文_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約請款控制表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約請款單_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約驗收控制表_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約驗收單_tsm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 合約工程圖庫管理_tsm As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class HX_VALMELOR_ERP_SYS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 樣品採購驗收對帳表_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 樣品來料驗收單_p As System.Windows.Forms.Panel
+    Friend WithEvents 樣品來料驗收單_lb As System.Windows.Forms.Label
+    Friend WithEvents 樣品來料驗收單_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 樣品採購單一覽表_p As System.Windows.Forms.Panel
+    Friend WithEvents 樣品採購單一覽表_lb As System.Windows.Forms.Label
+    Friend WithEvents 樣品採購單一覽表_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 樣品採購單二級核准_p As System.Windows.Forms.Panel
+    Friend WithEvents 樣品採購單二級核准_lb As System.Windows.Forms.Label
+    Friend WithEvents 樣品採購單二級核准_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 樣品採購單一級核准_p As System.Windows.Forms.Panel
+    Friend WithEvents 樣品採購單一級核准_lb As System.Windows.Forms.Label
+    Friend WithEvents 樣品採購單一級核准_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 樣品採購單生成_p As System.Windows.Forms.Panel
+    Friend WithEvents 樣品採購單生成_lb As System.Windows.Forms.Label
+    Friend WithEvents 樣品採購單生成_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 樣品請購單一覽表_p As System.Windows.Forms.Panel
+    Friend WithEvents 樣品請購單一覽表_lb As System.Windows.Forms.Label
+    Friend WithEvents 樣品請購單一覽表_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 樣品請購單核准_p As System.Windows.Forms.Panel
+    Friend WithEvents 樣品請購單核准_lb As System.Windows.Forms.Label
+    Friend WithEvents 樣品請購單核准_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 樣品請購單申請_p As System.Windows.Forms.Panel
+    Friend WithEvents 樣品請購單申請_lb As System.Windows.Forms.Label
+    Friend WithEvents 樣品請購單申請_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 工程進度表_p As System.Windows.Forms.Panel
+    Friend WithEvents 工程進度表_lb As System.Windows.Forms.Label
+    Friend WithEvents 工程進度表_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 合約結案控制表1_p As System.Windows.Forms.Panel
+    Friend WithEvents 合約結案控制表1_lb As System.Windows.Forms.Label
+    Friend WithEvents 合約結案控制表1_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 工程分區控制表1_p As System.Windows.Forms.Panel
+    Friend WithEvents 工程分區控制表1_lb As System.Windows.Forms.Label
+    Friend WithEvents 工程分區控制表1_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 系統組織結構與權限設定_p As System.Windows.Forms.Panel
+    Friend WithEvents 系統組織結構與權限設定_lb As System.Windows.Forms.Label
+    Friend WithEvents 系統組織結構與權限設定_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 人員ID卡系統配置設定_p As System.Windows.Forms.Panel
+    Friend WithEvents 人員ID卡系統配置設定_lb As System.Windows.Forms.Label
+    Friend WithEvents 人員ID卡系統配置設定_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 公司組織結構_p As System.Windows.Forms.Panel
+    Friend WithEvents 公司組織結構_lb As System.Windows.Forms.Label
+    Friend WithEvents 公司組織結構_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 簽名檔管理_p As System.Windows.Forms.Panel
+    Friend WithEvents 簽名檔管理_lb As System.Windows.Forms.Label
+    Friend WithEvents 簽名檔管理_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents FTP資料夾管理_p As System.Windows.Forms.Panel
+    Friend WithEvents FTP資料夾管理_lb As System.Windows.Forms.Label
+    Friend WithEvents FTP資料夾管理_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 系統執行檔版本管理_p As System.Windows.Forms.Panel
+End Class

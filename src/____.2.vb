@@ -1,0 +1,134 @@
+Option Strict Off
+
+Partial Public Class 附錄合約
+    Inherits System.Windows.Forms.Form
+
+    '清單總表
+    Private Sub Set_合約清單()
+
+        Dim ds1 As New DataSet
+        合約_dgv.DataSource = Nothing
+        ds1.Clear()
+        合約_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+        合約_dgv.ColumnHeadersHeight = 25
+        合約_dgv.AllowUserToAddRows = False
+
+        ' The filter texts are copied into PA46 and PA47 before SQL_合約清單 runs, so the query is
+        ' built with the current party and phase selections.
+        PA46 = 合約編號1_cb.Text
+        PA47 = 工程期1_ch.Text
+        SQL_業務系統管理.SQL_合約清單()
+
+        ' This fills from the shared da prepared by the call above. The connection is closed right
+        ' after, so nothing may read from it past this point.
+        da.Fill(ds1)
+        合約_dgv.DataSource = ds1.Tables(0)
+        conn.Close()
+
+        合約_dgv.Columns(0).FillWeight = 160
+        合約_dgv.Columns(1).Visible = False
+        合約_dgv.Columns(2).Visible = False
+        合約_dgv.Columns(3).Visible = False
+        合約_dgv.Columns(4).Visible = False
+        合約_dgv.Columns(5).Visible = False
+        合約_dgv.Columns(6).Visible = False
+        合約_dgv.Columns(7).Visible = False
+        合約_dgv.Columns(8).Visible = False
+        合約_dgv.Columns(9).Visible = False
+        合約_dgv.Columns(10).Visible = False
+        合約_dgv.Columns(11).Visible = False
+        合約_dgv.Columns(12).Visible = False
+        合約_dgv.Columns(13).Visible = False
+        合約_dgv.Columns(14).Visible = False
+        合約_dgv.Columns(15).Visible = False
+        合約_dgv.Columns(16).Visible = False
+        合約_dgv.Columns(17).Visible = False
+        合約_dgv.Columns(18).Visible = False
+        合約_dgv.Columns(19).Visible = False
+        合約_dgv.Columns(20).Visible = False
+        合約_dgv.Columns(21).Visible = False
+        合約_dgv.Columns(22).Visible = False
+        合約_dgv.Columns(23).Visible = False
+        合約_dgv.Columns(24).FillWeight = 100
+        合約_dgv.Columns(25).Visible = False
+        合約_dgv.Columns(26).Visible = False
+        合約_dgv.Columns(27).Visible = False
+        合約_dgv.Columns(28).Visible = False
+        合約_dgv.Columns("工程").FillWeight = 300
+        合約_dgv.Columns("Project").FillWeight = 300
+
+        ' Rebinding regenerates the columns as visible, so only the column for the current
+        ' language is switched by 放大 here.
+        If 系統語言 = "繁體中文" Then
+            If 放大 = True Then
+                合約_dgv.Columns("工程").Visible = True
+            Else
+                合約_dgv.Columns("工程").Visible = False
+            End If
+        Else
+            If 放大 = True Then
+                合約_dgv.Columns("Project").Visible = True
+            Else
+                合約_dgv.Columns("Project").Visible = False
+            End If
+        End If
+
+    End Sub
+
+    Private Sub Set_附錄清單()
+
+        Dim ds As New DataSet
+        合約附錄_dgv.DataSource = Nothing
+        ds.Clear()
+        合約附錄_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+        合約附錄_dgv.ColumnHeadersHeight = 25
+        合約附錄_dgv.AllowUserToAddRows = False
+
+        SQL_業務系統管理.SQL_附錄合約_清單查詢()
+
+        da.Fill(ds)
+        合約附錄_dgv.DataSource = ds.Tables(0)
+        conn.Close()
+
+        合約附錄_dgv.Columns(0).Visible = False
+        合約附錄_dgv.Columns(1).FillWeight = 160
+        合約附錄_dgv.Columns(2).Visible = False
+        合約附錄_dgv.Columns(3).Visible = False
+        合約附錄_dgv.Columns(4).Visible = False
+        合約附錄_dgv.Columns(5).Visible = False
+        合約附錄_dgv.Columns(6).Visible = False
+        合約附錄_dgv.Columns(7).FillWeight = 70
+    End Sub
+    '查詢選項
+    Private Sub 甲方條件下拉清單讀取()
+
+        Call SQL_業務系統管理.SQL合約條件讀取()
+        合約編號1_cb.Items.Clear()
+        合約編號1_cb.Items.Add("")
+        ' This reads rows from the shared dr opened by SQL合約條件讀取. The connection is closed once
+        ' all rows are read.
+        While dr.Read()
+            合約編號1_cb.Items.Add(dr("約號甲方"))
+        End While
+        conn.Close()
+
+    End Sub
+
+    Private Sub Set_語言()
+        語言_dgv.DataSource = Nothing
+        ' ds8 is reused across calls, so its rows are cleared first and refills do not pile onto
+        ' earlier results.
+        ds8.Clear()
+        語言_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+        語言_dgv.ColumnHeadersHeight = 25
+        語言_dgv.AllowUserToAddRows = False
+
+        SQL_跨介面共用.SQL_系統語言導入()
+
+        da.Fill(ds8)
+        語言_dgv.DataSource = ds8.Tables(0)
+        conn.Close()
+
+    End Sub
+
+End Class

@@ -1,0 +1,13 @@
+Imports System.Data.OleDb
+
+Partial Public Class 採購單編輯
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Refresh command; reloads both lists so staff see current order data.
+    ''' </summary>
+    Private Sub 重新整理ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        Set_清單1()
+        Set_清單2()
+    End Sub
+End Class

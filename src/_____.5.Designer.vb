@@ -1,0 +1,63 @@
+Partial Class 合約報價單
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 合約編號2_n_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 合約編號1_n_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 合約編號_n_cb As System.Windows.Forms.ComboBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents 合約編號3_o_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 合約編號2_o_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 合約編號1_o_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 合約編號_o_cb As System.Windows.Forms.ComboBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents 複製轉移_bt As System.Windows.Forms.Button
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents 歷史單價_tb As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents 最後採購日_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 帶上歷史單價_ch As System.Windows.Forms.CheckBox
+    Friend WithEvents 縮放2_bt As System.Windows.Forms.Button
+    Friend WithEvents 視窗3_pl As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents 報價係數1_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 座標1_lb As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents 鍵盤鎖定2_ch As System.Windows.Forms.CheckBox
+    Friend WithEvents 等於1_bt As System.Windows.Forms.Button
+    Friend WithEvents NUD_06 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents 清除1_bt As System.Windows.Forms.Button
+    Friend WithEvents NUD_04 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents 小數點1_bt As System.Windows.Forms.Button
+    Friend WithEvents 倒退1_bt As System.Windows.Forms.Button
+    Friend WithEvents 計算2_ch As System.Windows.Forms.ComboBox
+    Friend WithEvents A0_bt As System.Windows.Forms.Button
+    Friend WithEvents A9_bt As System.Windows.Forms.Button
+    Friend WithEvents NUD_05 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents A8_bt As System.Windows.Forms.Button
+    Friend WithEvents A7_bt As System.Windows.Forms.Button
+    Friend WithEvents A6_bt As System.Windows.Forms.Button
+    Friend WithEvents 選擇1_lb As System.Windows.Forms.Label
+    Friend WithEvents A5_bt As System.Windows.Forms.Button
+    Friend WithEvents A4_bt As System.Windows.Forms.Button
+    Friend WithEvents A3_bt As System.Windows.Forms.Button
+    Friend WithEvents A2_bt As System.Windows.Forms.Button
+    Friend WithEvents A1_bt As System.Windows.Forms.Button
+    Friend WithEvents 除1_bt As System.Windows.Forms.Button
+    Friend WithEvents 乘1_bt As System.Windows.Forms.Button
+    Friend WithEvents 減1_bt As System.Windows.Forms.Button
+    Friend WithEvents 加1_bt As System.Windows.Forms.Button
+    Friend WithEvents 文字資料輸入2_bt As System.Windows.Forms.Button
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents 選擇項1_tb As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents 合計項1_cb As System.Windows.Forms.ComboBox
+    Friend WithEvents 單位1_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 備註1_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 內容1_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 數字2_ch As System.Windows.Forms.CheckBox
+    Friend WithEvents 中文小寫2_ch As System.Windows.Forms.CheckBox
+    Friend WithEvents 中文大寫2_ch As System.Windows.Forms.CheckBox
+    Friend WithEvents ITEM2_cb As System.Windows.Forms.ComboBox
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class 合約文件簽回存檔
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 合約_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 縮放2_bt As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents 合約編號1_cb As System.Windows.Forms.ComboBox
+    Friend WithEvents 查詢_bt As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents 關鍵字搜尋_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 垂直翻轉1_bt As System.Windows.Forms.Button
+    Friend WithEvents 水平翻轉1_bt As System.Windows.Forms.Button
+    Friend WithEvents 逆時鐘90度旋轉1_bt As System.Windows.Forms.Button
+    Friend WithEvents 順時鐘90度旋轉1_bt As System.Windows.Forms.Button
+    Friend WithEvents 圖片清單1_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 圖片1_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 垂直翻轉2_bt As System.Windows.Forms.Button
+    Friend WithEvents 水平翻轉2_bt As System.Windows.Forms.Button
+    Friend WithEvents 逆時鐘90度旋轉2_bt As System.Windows.Forms.Button
+    Friend WithEvents 順時鐘90度旋轉2_bt As System.Windows.Forms.Button
+    Friend WithEvents 圖片清單2_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 圖片2_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 垂直翻轉3_bt As System.Windows.Forms.Button
+    Friend WithEvents 水平翻轉3_bt As System.Windows.Forms.Button
+    Friend WithEvents 逆時鐘90度旋轉3_bt As System.Windows.Forms.Button
+    Friend WithEvents 順時鐘90度旋轉3_bt As System.Windows.Forms.Button
+    Friend WithEvents 圖片清單3_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 圖片3_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 垂直翻轉4_bt As System.Windows.Forms.Button
+    Friend WithEvents 水平翻轉4_bt As System.Windows.Forms.Button
+    Friend WithEvents 逆時鐘90度旋轉4_bt As System.Windows.Forms.Button
+    Friend WithEvents 順時鐘90度旋轉4_bt As System.Windows.Forms.Button
+    Friend WithEvents 圖片清單4_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 圖片4_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents 垂直翻轉5_bt As System.Windows.Forms.Button
+    Friend WithEvents 水平翻轉5_bt As System.Windows.Forms.Button
+    Friend WithEvents 逆時鐘90度旋轉5_bt As System.Windows.Forms.Button
+    Friend WithEvents 順時鐘90度旋轉5_bt As System.Windows.Forms.Button
+    Friend WithEvents 圖片清單5_dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents 圖片5_pb As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents 客戶名稱_tb As System.Windows.Forms.ComboBox
+    Friend WithEvents Label375 As System.Windows.Forms.Label
+    Friend WithEvents 工程名稱_中_tb As System.Windows.Forms.TextBox
+    Friend WithEvents 工程名稱_英_tb As System.Windows.Forms.TextBox
+    Friend WithEvents Label378 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents 合約編號_tb As System.Windows.Forms.TextBox
+    Friend WithEvents Label372 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+End Class
