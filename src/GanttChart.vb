@@ -1,0 +1,4 @@
+' Placeholder: being written.
+Public Class GanttChart
+    Inherits Control
+End Class

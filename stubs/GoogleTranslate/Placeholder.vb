@@ -1,0 +1,3 @@
+' Stand-in placeholder: being filled.
+Friend Module Placeholder_GoogleTranslate
+End Module
