@@ -1,3 +1,0 @@
-' Stand-in placeholder: being filled.
-Friend Module Placeholder_Jet
-End Module
