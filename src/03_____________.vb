@@ -9,7 +9,7 @@ Partial Public Class 營運成本收支決算表
     ''' for 月4_dgv to 月10_dgv repeat this logic, each reading its own named grid rather than sender,
     ''' so a change here has to be made in all eight.
     ''' </summary>
-    Private Sub 月3_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 月3_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月3_dgv.RowPostPaint
         ' Blue marks a change in column 1, whatever column 2 holds. Red marks a change in column 2
         ' within the same column-1 group.
         Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
@@ -81,7 +81,7 @@ Partial Public Class 營運成本收支決算表
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月4_dgv: blue for a column 1 change, red for a
     ''' column 2 change, recolour when both match.
     ''' </summary>
-    Private Sub 月4_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 月4_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月4_dgv.RowPostPaint
         Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
         Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
@@ -129,7 +129,7 @@ Partial Public Class 營運成本收支決算表
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月5_dgv.
     ''' </summary>
-    Private Sub 月5_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 月5_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月5_dgv.RowPostPaint
         Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
         Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
@@ -177,7 +177,7 @@ Partial Public Class 營運成本收支決算表
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月6_dgv.
     ''' </summary>
-    Private Sub 月6_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 月6_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月6_dgv.RowPostPaint
         Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
         Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
@@ -225,7 +225,7 @@ Partial Public Class 營運成本收支決算表
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月7_dgv.
     ''' </summary>
-    Private Sub 月7_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 月7_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月7_dgv.RowPostPaint
         Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
         Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
@@ -273,7 +273,7 @@ Partial Public Class 營運成本收支決算表
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月8_dgv.
     ''' </summary>
-    Private Sub 月8_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 月8_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月8_dgv.RowPostPaint
         Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
         Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
@@ -321,7 +321,7 @@ Partial Public Class 營運成本收支決算表
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月9_dgv.
     ''' </summary>
-    Private Sub 月9_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 月9_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月9_dgv.RowPostPaint
         Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
         Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
@@ -369,7 +369,7 @@ Partial Public Class 營運成本收支決算表
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月10_dgv.
     ''' </summary>
-    Private Sub 月10_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 月10_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月10_dgv.RowPostPaint
         Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
         Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.

@@ -3,9 +3,9 @@ Imports System.Data.SqlClient
 Partial Public Class 營運成本收支決算表
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly ds6 As DataSet '設定資料庫、表單
-    Private ReadOnly ds7 As DataSet '設定資料庫、表單
-    Private ReadOnly ds8 As DataSet '設定資料庫、表單
+    Private ReadOnly ds6 As New DataSet '設定資料庫、表單
+    Private ReadOnly ds7 As New DataSet '設定資料庫、表單
+    Private ReadOnly ds8 As New DataSet '設定資料庫、表單
 
     ''' <summary>
     ''' TextBox83, 82 and 81 show the change from the previous month for June, July and August.

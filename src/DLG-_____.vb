@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class 合約報價單
     Inherits System.Windows.Forms.Form
 
-    Private Sub 加_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 加_bt_Click(sender As Object, e As EventArgs) Handles 加_bt.Click
         等於_bt.PerformClick()
 
         ' When only the second value is filled in, it becomes the running value.
@@ -18,7 +18,7 @@ Partial Public Class 合約報價單
         End If
         計算式_tb.Text = "+"
     End Sub
-    Private Sub 減_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 減_bt_Click(sender As Object, e As EventArgs) Handles 減_bt.Click
         等於_bt.PerformClick()
 
         If 數值2_tb.Text <> "" And 數值1_tb.Text = "" Then
@@ -32,7 +32,7 @@ Partial Public Class 合約報價單
         End If
         計算式_tb.Text = "-"
     End Sub
-    Private Sub 清除_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 清除_bt_Click(sender As Object, e As EventArgs) Handles 清除_bt.Click
         數值2_tb.Text = ""
         數值1_tb.Text = ""
         計算式_tb.Text = ""
@@ -41,7 +41,7 @@ Partial Public Class 合約報價單
     ''' <summary>
     ''' The first value is also shown as the result and copied into NUD_01.
     ''' </summary>
-    Private Sub 數值1_tb_TextChanged(sender As Object, e As EventArgs)
+    Private Sub 數值1_tb_TextChanged(sender As Object, e As EventArgs) Handles 數值1_tb.TextChanged
         結果_tb.Text = 數值1_tb.Text
 
         If 數值1_tb.Text <> "" Then
@@ -61,17 +61,17 @@ Partial Public Class 合約報價單
         End If
 
     End Sub
-    Private Sub 計算式_tb_TextChanged(sender As Object, e As EventArgs)
+    Private Sub 計算式_tb_TextChanged(sender As Object, e As EventArgs) Handles 計算式_tb.TextChanged
         計算1_ch.Text = 計算式_tb.Text
     End Sub
-    Private Sub 數值2_tb_TextChanged(sender As Object, e As EventArgs)
+    Private Sub 數值2_tb_TextChanged(sender As Object, e As EventArgs) Handles 數值2_tb.TextChanged
         If 數值2_tb.Text <> "" Then
             NUD_02.Value = 數值2_tb.Text
         Else
             NUD_02.Value = 0
         End If
     End Sub
-    Private Sub 結果_tb_TextChanged(sender As Object, e As EventArgs)
+    Private Sub 結果_tb_TextChanged(sender As Object, e As EventArgs) Handles 結果_tb.TextChanged
         ' Only numeric text is passed on to NUD_03.
         If IsNumeric(結果_tb.Text) Then
             If 結果_tb.Text <> "" Then
@@ -81,7 +81,7 @@ Partial Public Class 合約報價單
             End If
         End If
     End Sub
-    Private Sub 等於_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 等於_bt_Click(sender As Object, e As EventArgs) Handles 等於_bt.Click
         ' Both values are needed. The stored operator decides the step, and the result goes back
         ' into the first value while the second is cleared.
         If 數值2_tb.Text <> "" And 數值1_tb.Text <> "" Then

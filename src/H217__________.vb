@@ -290,7 +290,7 @@ Partial Public Class 樣品採購單歷史檔案
     ''' The language is reloaded before the lists are rebuilt so that the new header names are in
     ''' place.
     ''' </summary>
-    Private Sub 語轉扭_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 語轉扭_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 語轉扭_bt.Click
         介面 = "H217"
         語言轉換讀取()
         Set_清單2()
@@ -317,7 +317,7 @@ Partial Public Class 樣品採購單歷史檔案
     ''' stays True once a selection starts in another column, and only a single-cell selection
     ''' resets it.
     ''' </summary>
-    Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 明細_dgv.MouseUp
         If 明細_dgv.SelectedCells.Count = 1 Then
             已超出 = False
         End If
@@ -354,7 +354,7 @@ Partial Public Class 樣品採購單歷史檔案
         End If
     End Sub
 
-    Private Sub 明細_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 明細_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_dgv.CellContentClick
         總金額_tb.Text = "0"
         For i As Integer = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Rows(i).Cells(表頭(27)).Value = 明細_dgv.Rows(i).Cells(表頭(26)).Value * 明細_dgv.Rows(i).Cells(表頭(15)).Value
@@ -363,7 +363,7 @@ Partial Public Class 樣品採購單歷史檔案
         總金額_tb.Text = Format(Val(總金額_tb.Text), "#,##0")
     End Sub
 
-    Private Sub 已核准_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 已核准_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 已核准_dgv.CellContentClick
         ' A click on the header row gives RowIndex -1.
         If e.RowIndex = -1 Then
             Exit Sub
@@ -446,7 +446,7 @@ Partial Public Class 樣品採購單歷史檔案
     ''' <summary>
     ''' Unlike the approved list, this handler does not update 驗證碼1_tb or redraw the QR images.
     ''' </summary>
-    Private Sub 已作廢_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 已作廢_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 已作廢_dgv.CellContentClick
 
         If e.RowIndex = -1 Then
             Exit Sub
@@ -489,7 +489,7 @@ Partial Public Class 樣品採購單歷史檔案
     ''' <summary>
     ''' If no supplier matches, the contact fields keep their previous values.
     ''' </summary>
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 廠商_cb.SelectedIndexChanged
         PA1 = 廠商_cb.Text '傳輸變數
         SQL_跨介面共用.SQL_行政物料採購單生成_供應商資料二()
         ' 執行SQL
@@ -508,7 +508,7 @@ Partial Public Class 樣品採購單歷史檔案
     ''' <summary>
     ''' This loads the second signature. The text is set from column 10 by the order click handlers.
     ''' </summary>
-    Private Sub 圖片編碼_tb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 圖片編碼_tb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 圖片編碼_tb.TextChanged
         PA1 = 圖片編碼_tb.Text '傳輸變數
         SQL_跨介面共用.SQL_主管簽名檔管理_圖片流水號() '調用SQL內容
         簽名檔2_pb.Image = Nothing
@@ -527,7 +527,7 @@ Partial Public Class 樣品採購單歷史檔案
     ''' <summary>
     ''' Saves the spacing choice before rebuilding the detail list so the new spacing takes effect.
     ''' </summary>
-    Private Sub 小間距1_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 小間距1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 小間距1_ch.Click
         小間距1_ch.Checked = True
         中間距1_ch.Checked = False
         大間距1_ch.Checked = False

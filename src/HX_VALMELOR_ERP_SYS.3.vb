@@ -1,4 +1,30 @@
 Partial Public Class HX_VALMELOR_ERP_SYS
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Index of the to-do tree node that 更新_bt_Click has just added.
+    ''' </summary>
+    Private NN1 As Integer
+
+    ''' <summary>
+    ''' User switch for rank "00": takes on the chosen user's rank, permissions and name, then applies
+    ''' the menus, the desktop and the to-do list again.
+    ''' </summary>
+    Private Sub 使用者1_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 使用者1_cb.SelectedIndexChanged
+        If 使用者1_cb.Text = gUserName Then Exit Sub
+        SQL_使用者級別宣告_主畫面()
+        If dr.Read Then 登入人級別 = dr("級別").ToString.Trim
+        conn.Close()
+        SQL_使用者權限宣告_主畫面()
+        If dr.Read Then
+            For i As Integer = 1 To 權限數量
+                CC(i) = Not IsDBNull(dr(i - 1)) AndAlso CBool(dr(i - 1))
+            Next
+        End If
+        conn.Close()
+        gUserName = 使用者1_cb.Text
+        HXGPSERPSYS_Load(Me, EventArgs.Empty)
+        HXGPSERPSYS_Siz()
+        更新_bt.PerformClick()
+    End Sub
 End Class

@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 Partial Public Class 合約報價單
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Form_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Ctrl+S saves by tab: the first tab saves the quote summary and every other tab saves the
         ' quote details.
         If e.Control = True And e.KeyCode = Keys.S Then

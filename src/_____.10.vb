@@ -86,7 +86,7 @@ Partial Public Class 合約報價單
     ''' Order: save the summary, save the details, reload the details, then save the estimated
     ''' profit.
     ''' </summary>
-    Private Sub 報價總表存檔_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 報價總表存檔_bt_Click(sender As Object, e As EventArgs) Handles 報價總表存檔_bt.Click
 
         If 報價總表_dgv.Rows.Count = 0 Then
             If 系統語言 = "繁體中文" Then
@@ -121,7 +121,7 @@ Partial Public Class 合約報價單
 
     End Sub
 
-    Private Sub 總表選擇刪除_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 總表選擇刪除_bt_Click(sender As Object, e As EventArgs) Handles 總表選擇刪除_bt.Click
 
         If 總表流水_tb.Text = "" Then
             If 系統語言 = "繁體中文" Then
@@ -148,7 +148,7 @@ Partial Public Class 合約報價單
     ''' <summary>
     ''' Toggles the visibility of the first summary column. Does nothing when the grid is empty.
     ''' </summary>
-    Private Sub 排序1_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 排序1_bt_Click(sender As Object, e As EventArgs) Handles 排序1_bt.Click
         If 報價總表_dgv.Rows.Count = 0 Then Exit Sub
         If 報價總表_dgv.Columns(0).Visible = False Then '隱藏
             報價總表_dgv.Columns(0).Visible = True
@@ -439,7 +439,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub 中文大寫1_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 中文大寫1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 中文大寫1_ch.Click
         中文大寫1_ch.Checked = True
         中文小寫1_ch.Checked = False
         數字1_ch.Checked = False
@@ -470,7 +470,7 @@ Partial Public Class 合約報價單
 
     End Sub
 
-    Private Sub 中文小寫1_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 中文小寫1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 中文小寫1_ch.Click
         中文大寫1_ch.Checked = False
         中文小寫1_ch.Checked = True
         數字1_ch.Checked = False
@@ -500,7 +500,7 @@ Partial Public Class 合約報價單
 
     End Sub
 
-    Private Sub 數字1_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 數字1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 數字1_ch.Click
         中文大寫1_ch.Checked = False
         中文小寫1_ch.Checked = False
         數字1_ch.Checked = True
@@ -514,7 +514,7 @@ Partial Public Class 合約報價單
 
     End Sub
 
-    Private Sub 合計項_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 合計項_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 合計項_cb.SelectedIndexChanged
         內容_tb.Text = 合計項_cb.Text
         ITEM1_cb.Text = ""
         單位_tb.Text = ""
@@ -531,36 +531,36 @@ Partial Public Class 合約報價單
 
     End Sub
 
-    Private Sub 總表編輯_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 總表編輯_bt_Click(sender As Object, e As EventArgs) Handles 總表編輯_bt.Click
         總表編輯()
         視窗3_pl.Visible = False
         Set_報價明細表_dgv_利潤表關閉()
     End Sub
 
-    Private Sub NUD_01_Click(sender As Object, e As EventArgs)
+    Private Sub NUD_01_Click(sender As Object, e As EventArgs) Handles NUD_01.Click
         目前選擇 = "讀取資料"
         座標_lb.Text = 目前選擇
     End Sub
 
-    Private Sub NUD_02_Click(sender As Object, e As EventArgs)
+    Private Sub NUD_02_Click(sender As Object, e As EventArgs) Handles NUD_02.Click
         目前選擇 = "讀取資料"
         座標_lb.Text = 目前選擇
 
     End Sub
 
-    Private Sub NUD_03_Click(sender As Object, e As EventArgs)
+    Private Sub NUD_03_Click(sender As Object, e As EventArgs) Handles NUD_03.Click
         目前選擇 = "寫入資料"
         座標_lb.Text = 目前選擇
 
     End Sub
 
-    Private Sub 選擇_lb_Click(sender As Object, e As EventArgs)
+    Private Sub 選擇_lb_Click(sender As Object, e As EventArgs) Handles 選擇_lb.Click
         目前選擇 = "寫入資料"
         座標_lb.Text = 目前選擇
 
     End Sub
 
-    Private Sub 文字資料輸入1_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 文字資料輸入1_bt_Click(sender As Object, e As EventArgs) Handles 文字資料輸入1_bt.Click
 
         If 選擇項_tb.Text = "" Then
             If 系統語言 = "繁體中文" Then
@@ -600,7 +600,7 @@ Partial Public Class 合約報價單
     ''' <summary>
     ''' Digit keys append to 數值2_tb, the entry being typed. 數值1_tb holds the running result.
     ''' </summary>
-    Private Sub B1_bt_Click(sender As Object, e As EventArgs)
+    Private Sub B1_bt_Click(sender As Object, e As EventArgs) Handles b1_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & 1
         Else
@@ -608,7 +608,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub B2_bt_Click(sender As Object, e As EventArgs)
+    Private Sub B2_bt_Click(sender As Object, e As EventArgs) Handles b2_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & 2
         Else
@@ -616,7 +616,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub B3_bt_Click(sender As Object, e As EventArgs)
+    Private Sub B3_bt_Click(sender As Object, e As EventArgs) Handles b3_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & 3
         Else
@@ -624,7 +624,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub B4_bt_Click(sender As Object, e As EventArgs)
+    Private Sub B4_bt_Click(sender As Object, e As EventArgs) Handles b4_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & 4
         Else
@@ -632,7 +632,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub B5_bt_Click(sender As Object, e As EventArgs)
+    Private Sub B5_bt_Click(sender As Object, e As EventArgs) Handles b5_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & 5
         Else
@@ -640,7 +640,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub B6_bt_Click(sender As Object, e As EventArgs)
+    Private Sub B6_bt_Click(sender As Object, e As EventArgs) Handles b6_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & 6
         Else
@@ -648,7 +648,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub B7_bt_Click(sender As Object, e As EventArgs)
+    Private Sub B7_bt_Click(sender As Object, e As EventArgs) Handles b7_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & 7
         Else
@@ -656,7 +656,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub B8_bt_Click(sender As Object, e As EventArgs)
+    Private Sub B8_bt_Click(sender As Object, e As EventArgs) Handles b8_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & 8
         Else
@@ -664,7 +664,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub B9_bt_Click(sender As Object, e As EventArgs)
+    Private Sub B9_bt_Click(sender As Object, e As EventArgs) Handles b9_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & 9
         Else
@@ -672,7 +672,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub B0_bt_Click(sender As Object, e As EventArgs)
+    Private Sub B0_bt_Click(sender As Object, e As EventArgs) Handles b0_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & 0
         Else
@@ -680,7 +680,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub 小數點_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 小數點_bt_Click(sender As Object, e As EventArgs) Handles 小數點_bt.Click
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = 數值2_tb.Text & "."
         Else
@@ -688,7 +688,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub 倒退_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 倒退_bt_Click(sender As Object, e As EventArgs) Handles 倒退_bt.Click
         ' Drops the last digit by integer division, e.g. 123 becomes 12.
         If 數值2_tb.Text <> "" Then
             數值2_tb.Text = Int(Val(數值2_tb.Text) / 10)
@@ -707,7 +707,7 @@ Partial Public Class 合約報價單
     ''' <summary>
     ''' Pressing equals first folds any pending operation into 數值1_tb before this one is recorded.
     ''' </summary>
-    Private Sub 除_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 除_bt_Click(sender As Object, e As EventArgs) Handles 除_bt.Click
 
         等於_bt.PerformClick()
 
@@ -726,7 +726,7 @@ Partial Public Class 合約報價單
 
     End Sub
 
-    Private Sub 乘_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 乘_bt_Click(sender As Object, e As EventArgs) Handles 乘_bt.Click
 
         等於_bt.PerformClick()
 

@@ -323,6 +323,7 @@ Partial Public Class 合約請款單
     End Sub
 
     Private Sub 存檔_tb_Click(sender As Object, e As EventArgs) Handles 存檔_tb.Click
+        PA = 合約編號_tb.Text
         合約明細存檔()
         If 系統語言 = "繁體中文" Then
             MsgBox("存檔完成!!")

@@ -164,7 +164,7 @@ Partial Public Class 合約請款單
         B22_tb.Text = 合約編號_tb.Text
         B23_tb.Text = 工程名稱_英_tb.Text
 
-        If Strings.Left(合約編號_tb.Text, 2) = "MIVETRO" Then
+        If Strings.Left(合約編號_tb.Text, 7) = "MIVETRO" Then
             B12_tb.Text = "CV CONTOSO TEKNIK"
             B43_tb.Text = "CV CONTOSO TEKNIK"
         Else

@@ -1,7 +1,7 @@
 Partial Public Class 採購單驗收
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly 對話框() As String
+    Private ReadOnly 對話框(9) As String
 
     Friend WithEvents 開立指定入庫單_bt As System.Windows.Forms.Button
     Friend WithEvents 選定內容加入指定入庫申請單_bt As System.Windows.Forms.Button
@@ -10,13 +10,13 @@ Partial Public Class 採購單驗收
     Friend WithEvents 指定入庫申請單建立完成_bt As System.Windows.Forms.Button
     Friend WithEvents 採購單號1_tb As System.Windows.Forms.TextBox
 
-    Private Sub 全部選擇PilihSemuaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 全部選擇PilihSemuaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 全部選擇_tsm.Click
         For a As Integer = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Rows(a).Cells(表頭(25)).Value = True
         Next
     End Sub
 
-    Private Sub 全部取消BatalkanSemuaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 全部取消BatalkanSemuaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 全部取消_tsm.Click
         For a As Integer = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Rows(a).Cells(表頭(25)).Value = False
         Next
@@ -27,7 +27,7 @@ Partial Public Class 採購單驗收
     ''' PerformClick raises Click only when the button can be selected, so a disabled or hidden
     ''' button makes this item do nothing.
     ''' </summary>
-    Private Sub 確定收貨BertekadUntukMenerimaBarangToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 確定收貨BertekadUntukMenerimaBarangToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 確定收貨_tsm.Click
         確定收貨_bt.PerformClick()
     End Sub
 
@@ -37,7 +37,7 @@ Partial Public Class 採購單驗收
         Next
     End Sub
 
-    Private Sub FFFToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FFFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 採購單號選取_tsm.Click
         For a As Integer = 0 To 未入庫_dgv.Rows.Count - 1
             ' Exact match on the order number, unlike the partial LIKE match in
             ' EEEToolStripMenuItem_Click.
@@ -47,7 +47,7 @@ Partial Public Class 採購單驗收
         Next
     End Sub
 
-    Private Sub EEEToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub EEEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 採購單號篩選_tsm.Click
         ' Cancel or blank input returns an empty string, giving LIKE N'%%', which lists every
         ' order.
         PA = InputBox(對話框(3))

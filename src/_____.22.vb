@@ -289,7 +289,7 @@ Partial Public Class 採購單編輯
         Call 廠商_cb_下拉表單資料載入()
     End Sub
 
-    Private Sub 採購單編輯_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 採購單編輯_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = HX_VALMELOR_ERP_SYS
         Me.WindowState = FormWindowState.Maximized
         Me.AutoScroll = True
@@ -336,7 +336,7 @@ Partial Public Class 採購單編輯
         明細_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", HX_VALMELOR_ERP_SYS.字體_NUD.Value)
         料號_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", HX_VALMELOR_ERP_SYS.字體_NUD.Value)
     End Sub
-    Private Sub 採購單編輯_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 採購單編輯_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         清單字體大小調整()
 
         採購單_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", HX_VALMELOR_ERP_SYS.字體_NUD.Value)
@@ -344,11 +344,11 @@ Partial Public Class 採購單編輯
         料號_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", HX_VALMELOR_ERP_SYS.字體_NUD.Value)
     End Sub
 
-    Private Sub 採購單編輯_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub 採購單編輯_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         H(205) = False
         Call 虛擬桌面開啟()
     End Sub
-    Private Sub 語轉扭_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 語轉扭_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 語轉扭_bt.Click
         介面 = "H205"  '導入各語言'
         ' After the language changes, every grid is reloaded so headers and messages use the new
         ' text.
@@ -362,14 +362,14 @@ Partial Public Class 採購單編輯
         '料號比價表'
         Label4.Text = 對話框(6) & 比例1 & 對話框(7) & 比例2 & 對話框(8) & 比例2 & 對話框(7) & 比例3 & 對話框(9) & 比例3
     End Sub
-    Private Sub 登入閒置控制_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 登入閒置控制_MouseMove(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseMove
         timeNow = 0                             '鼠標滑動就等於用戶有在進行作業'
         ' Turning the timer off and then on restarts its interval, so the idle count starts again
         ' from now.
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = False   '當鼠標或鍵盤有被觸發時停止計時'
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = True    '重新開始計時'
     End Sub
-    Private Sub 登入閒置控制_KeyPress(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 登入閒置控制_KeyPress(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.KeyPress
         timeNow = 0                             '鼠標按下任意鍵就等於用戶有在進行作業'
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = False   '當鼠標或鍵盤有被觸發時停止計時'
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = True    '重新開始計時'
@@ -417,14 +417,14 @@ Partial Public Class 採購單編輯
             End If
         Next
     End Sub
-    Private Sub 單價_rb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 單價_rb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 單價_rb.CheckedChanged
         Set_明細清單()
     End Sub
-    Private Sub 日期_rb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 日期_rb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 日期_rb.CheckedChanged
         Call Set_明細清單()
     End Sub
 
-    Private Sub 明細_dgv_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub 明細_dgv_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 明細_dgv.MouseUp
         Dim TPA As Double
         ' A single-cell click resets 已超出, which ends the zero-total state.
         If 明細_dgv.SelectedCells.Count = 1 Then

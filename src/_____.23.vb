@@ -16,7 +16,7 @@ Partial Public Class 採購單編輯
     ''' order was picked and saving updates it. Any other value makes the save button do nothing.
     ''' </summary>
     Dim 採購選擇 As String
-    Dim 對話框() As String
+    Dim 對話框(10) As String
 
     Friend WithEvents 稅金比_tb As TextBox
     Friend WithEvents 稅金計算_ch As CheckBox
@@ -48,7 +48,7 @@ Partial Public Class 採購單編輯
     Friend WithEvents 料號1_tb As TextBox
     Friend WithEvents 料號_dgv As DataGridView
 
-    Private Sub 明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_dgv.CellClick
         If e.RowIndex = -1 Then
         Else
             物料圖2_pb.Image = Nothing
@@ -76,12 +76,12 @@ Partial Public Class 採購單編輯
         價格()
     End Sub
 
-    Private Sub 明細_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 明細_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_dgv.CellContentClick
         總金額計算()
         價格()
     End Sub
 
-    Private Sub 請購單_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 請購單_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 請購單_dgv.CellContentClick
         選擇公司_cb.Enabled = True
         採購選擇 = "A"
         If e.RowIndex = -1 Then
@@ -104,7 +104,7 @@ Partial Public Class 採購單編輯
         Set_明細清單()
     End Sub
 
-    Private Sub 採購單_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 採購單_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 採購單_dgv.CellContentClick
         ' PA is the supplier filter, and it is cleared so the supplier list is not limited to the
         ' previous category.
         PA = ""
@@ -153,7 +153,7 @@ Partial Public Class 採購單編輯
         DTP2 = Format(需求日期_dtp.Value, "yyyy/MM/dd") '某日
     End Sub
 
-    Private Sub 類別管理_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 類別管理_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 類別管理_cb.SelectedIndexChanged
         PA20 = 類別管理_cb.Text
         SQL_供應商類別管理_查詢()
         ' An unknown category leaves the short code empty, and the supplier list below is then
@@ -167,7 +167,7 @@ Partial Public Class 採購單編輯
         廠商_cb_下拉表單資料載入()
     End Sub
 
-    Private Sub 廠商_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 廠商_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 廠商_cb.SelectedIndexChanged
         PA1 = 廠商_cb.Text
         SQL_建築物料採購單生成_供應商資料二()
         If dr.Read Then
@@ -180,11 +180,11 @@ Partial Public Class 採購單編輯
         conn.Close()
     End Sub
 
-    Private Sub 供應商編碼_tb_TextChanged(sender As Object, e As EventArgs)
+    Private Sub 供應商編碼_tb_TextChanged(sender As Object, e As EventArgs) Handles 供應商編碼_tb.TextChanged
         Set_清單3()
     End Sub
 
-    Private Sub 清空供應商_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 清空供應商_bt_Click(sender As Object, e As EventArgs) Handles 清空供應商_bt.Click
         If 採購單號_tb.Text = "" Then
         Else
             SQL_採購單供應商_清空()
@@ -192,31 +192,31 @@ Partial Public Class 採購單編輯
         End If
     End Sub
 
-    Private Sub 折扣比_tb_TextChanged(sender As Object, e As EventArgs)
+    Private Sub 折扣比_tb_TextChanged(sender As Object, e As EventArgs) Handles 折扣比_tb.TextChanged
         總金額計算()
     End Sub
 
-    Private Sub 稅金計算_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 稅金計算_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 稅金計算_ch.CheckedChanged
         總金額計算()
     End Sub
 
-    Private Sub 稅金比_tb_TextChanged(sender As Object, e As EventArgs)
+    Private Sub 稅金比_tb_TextChanged(sender As Object, e As EventArgs) Handles 稅金比_tb.TextChanged
         總金額計算()
     End Sub
 
-    Private Sub 全部選擇_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 全部選擇_bt_Click(sender As Object, e As EventArgs) Handles 全部選擇_bt.Click
         For I = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Rows(I).Cells(表頭(28)).Value = True
         Next I
     End Sub
 
-    Private Sub 全部取消_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 全部取消_bt_Click(sender As Object, e As EventArgs) Handles 全部取消_bt.Click
         For I = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Rows(I).Cells(表頭(28)).Value = False
         Next I
     End Sub
 
-    Private Sub 生成採購單_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 生成採購單_bt_Click(sender As Object, e As EventArgs) Handles 生成採購單_bt.Click
         If 採購選擇 = "A" Then
             生成新的採購訂單()
         ElseIf 採購選擇 = "B" Then
@@ -384,7 +384,7 @@ Partial Public Class 採購單編輯
         End If
     End Sub
 
-    Private Sub 料號_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 料號_bt_Click(sender As Object, e As EventArgs) Handles 料號_bt.Click
         ' The price comparison list is loaded before the empty check, so the chart can use it as
         ' soon as the panel opens.
         Set_料號比價()
@@ -435,7 +435,7 @@ Partial Public Class 採購單編輯
             End If
         Next
     End Sub
-    Private Sub 小間距_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 小間距_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 小間距_ch.Click
 
         小間距_ch.Checked = True
         中間距_ch.Checked = False
@@ -447,7 +447,7 @@ Partial Public Class 採購單編輯
         Set_明細清單()
     End Sub
 
-    Private Sub 中間距_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 中間距_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 中間距_ch.Click
 
         小間距_ch.Checked = False
         中間距_ch.Checked = True
@@ -458,7 +458,7 @@ Partial Public Class 採購單編輯
         Set_明細清單()
     End Sub
 
-    Private Sub 大間距_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 大間距_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 大間距_ch.Click
 
         小間距_ch.Checked = False
         中間距_ch.Checked = False
@@ -469,7 +469,7 @@ Partial Public Class 採購單編輯
         Set_明細清單()
     End Sub
 
-    Private Sub 物料圖1_pb_Click(sender As Object, e As EventArgs)
+    Private Sub 物料圖1_pb_Click(sender As Object, e As EventArgs) Handles 物料圖1_pb.Click
         ' The enlarge dialog only opens when an image is loaded.
         If IsNothing(物料圖1_pb.Image) Then
         Else

@@ -6,7 +6,7 @@ Partial Public Class 採購單編輯
     ''' <summary>
     ''' Refresh command; reloads both lists so staff see current order data.
     ''' </summary>
-    Private Sub 重新整理ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 重新整理ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 重新整理_tsm.Click
         Set_清單1()
         Set_清單2()
     End Sub

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class 請購單核准
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly ds8 As DataSet
+    Private ReadOnly ds8 As New DataSet
 
     Friend WithEvents 作廢清單_dgv As System.Windows.Forms.DataGridView
     Friend WithEvents 未核准_dgv As System.Windows.Forms.DataGridView

@@ -174,7 +174,7 @@ Partial Public Class 請購單核准
         Next
     End Sub
 
-    Private Sub 請購單核准_Load(sender As Object, e As EventArgs)
+    Private Sub 請購單核准_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.MdiParent = HX_VALMELOR_ERP_SYS
         Me.WindowState = FormWindowState.Maximized
         Me.AutoScroll = True
@@ -226,12 +226,12 @@ Partial Public Class 請購單核准
 
     End Sub
 
-    Private Sub 請購單核准_Closed(sender As Object, e As EventArgs)
+    Private Sub 請購單核准_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         H(202) = False
         虛擬桌面開啟()
     End Sub
 
-    Private Sub 請購單核准_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub 請購單核准_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         清單字體大小調整()
         作廢清單_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", HX_VALMELOR_ERP_SYS.字體_NUD.Value)
         未核准_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", HX_VALMELOR_ERP_SYS.字體_NUD.Value)
@@ -242,7 +242,7 @@ Partial Public Class 請購單核准
     ''' <summary>
     ''' The lists are reloaded after the new texts are read, in the same order as in Load.
     ''' </summary>
-    Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs) Handles 語轉扭_bt.Click
         介面 = "H202"
         語言轉換讀取()
         Call Set_請購單清單()
@@ -252,7 +252,7 @@ Partial Public Class 請購單核准
         Set_清單3()
     End Sub
 
-    Private Sub 登入閒置控制_MouseMove(sender As Object, e As EventArgs)
+    Private Sub 登入閒置控制_MouseMove(sender As Object, e As EventArgs) Handles Me.MouseMove
         ' Turning Enabled off and on restarts the Windows Forms timer's interval. Together with
         ' timeNow = 0, any mouse move or key press pushes the idle timeout back to a full period.
         timeNow = 0
@@ -260,7 +260,7 @@ Partial Public Class 請購單核准
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = True
     End Sub
 
-    Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs)
+    Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs) Handles Me.KeyPress
         timeNow = 0
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = False
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = True
@@ -271,7 +271,7 @@ Partial Public Class 請購單核准
     ''' stay set until another click or the approve button overwrites them. 零用金選擇 is True for
     ''' pending and approved rows.
     ''' </summary>
-    Private Sub 未核准_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 未核准_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 未核准_dgv.CellClick
         If e.RowIndex = -1 Then
         Else
             PA = 未核准_dgv.Item(0, e.RowIndex).Value.ToString
@@ -338,7 +338,7 @@ Partial Public Class 請購單核准
     ''' <summary>
     ''' Approve and row delete are turned off after any click here, header clicks included.
     ''' </summary>
-    Private Sub 已核准_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 已核准_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 已核准_dgv.CellClick
         If e.RowIndex = -1 Then
         Else
             PA = 已核准_dgv.Item(0, e.RowIndex).Value.ToString
@@ -381,7 +381,7 @@ Partial Public Class 請購單核准
     ''' <summary>
     ''' Row delete is turned off after any click here. 零用金選擇 is False only for voided rows.
     ''' </summary>
-    Private Sub 作廢清單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 作廢清單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 作廢清單_dgv.CellClick
         If e.RowIndex = -1 Then
         Else
             PA = 作廢清單_dgv.Item(0, e.RowIndex).Value.ToString
@@ -418,7 +418,7 @@ Partial Public Class 請購單核准
 
     End Sub
 
-    Private Sub 請購明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 請購明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 請購明細_dgv.CellClick
         If e.RowIndex = -1 Then
             Exit Sub
         End If
@@ -445,7 +445,7 @@ Partial Public Class 請購單核准
 
     End Sub
 
-    Private Sub 指定倉庫_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 指定倉庫_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 指定倉庫_cb.SelectedIndexChanged
         PA6 = 指定倉庫_cb.Text
         SQL_跨介面共用.SQL_指定倉儲_資料讀取()
         ' With no matching warehouse row, the previous number and level stay in the boxes.
@@ -460,7 +460,7 @@ Partial Public Class 請購單核准
     ''' buttons are no longer checked. The detail grid, number, applicant and item are cleared so
     ''' nothing from the other list stays on screen.
     ''' </summary>
-    Private Sub 未審核_rb_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 未審核_rb_CheckedChanged(sender As Object, e As EventArgs) Handles 未審核_rb.CheckedChanged
         If 未審核_rb.Checked = True Then
             未審核_rb.Checked = True
             已作廢_rb.Checked = False
@@ -477,7 +477,7 @@ Partial Public Class 請購單核准
             項次_tb.Text = ""
         End If
     End Sub
-    Private Sub 已作廢_rb_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 已作廢_rb_CheckedChanged(sender As Object, e As EventArgs) Handles 已作廢_rb.CheckedChanged
         If 已作廢_rb.Checked = True Then
             未審核_rb.Checked = False
             已作廢_rb.Checked = True
@@ -496,7 +496,7 @@ Partial Public Class 請購單核准
 
     End Sub
 
-    Private Sub 已審核_rb_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 已審核_rb_CheckedChanged(sender As Object, e As EventArgs) Handles 已審核_rb.CheckedChanged
         If 已審核_rb.Checked = True Then
             未審核_rb.Checked = False
             已作廢_rb.Checked = False
@@ -514,7 +514,7 @@ Partial Public Class 請購單核准
         End If
     End Sub
 
-    Private Sub 請購單核准_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 請購單核准_bt_Click(sender As Object, e As EventArgs) Handles 請購單核准_bt.Click
         Set_日期格式轉換()
         ' Set_日期格式轉換 runs first, even when the number is empty and the method stops here.
         If 請購單號_tb.Text = "" Then

@@ -230,7 +230,7 @@ Partial Public Class 合約報價單
         第5期_dgv.DataSource = Nothing
         ds11.Clear()
     End Sub
-    Private Sub 合約報價單_Load(sender As Object, e As EventArgs)
+    Private Sub 合約報價單_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         MdiParent = HX_VALMELOR_ERP_SYS
         WindowState = FormWindowState.Maximized
         AutoScroll = True
@@ -349,7 +349,7 @@ Partial Public Class 合約報價單
         End If
         合約報價單_Siz()
     End Sub
-    Private Sub 合約報價單_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub 合約報價單_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         合約報價單_Siz()
         ' Positions are re-read on every resize. Sizes are re-read only while the matching area is
         ' hidden, so the stored size stays the one taken at the last hidden moment.
@@ -388,7 +388,7 @@ Partial Public Class 合約報價單
         報價明細表1_dgv.RowsDefaultCellStyle.Font = New Drawing.Font("微軟正黑體", 7.6F)
         報價明細表2_dgv.RowsDefaultCellStyle.Font = New Drawing.Font("微軟正黑體", 7.6F)
     End Sub
-    Private Sub 合約報價單_Shown(sender As Object, e As EventArgs)
+    Private Sub 合約報價單_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Data loads in Shown rather than Load, so the window is already on screen while the
         ' queries run.
         Set_合約清單1()
@@ -408,20 +408,20 @@ Partial Public Class 合約報價單
         ' sets.
         Set_合約文件圖庫資料庫狀態()
     End Sub
-    Private Sub 合約報價單_Closing(sender As Object, e As EventArgs)
+    Private Sub 合約報價單_Closing(sender As Object, e As EventArgs) Handles Me.FormClosing
         ' The main window goes back to Normal, undoing the maximized state used while this screen
         ' was open.
         HX_VALMELOR_ERP_SYS.WindowState = FormWindowState.Normal
         MyModule1.虛擬桌面開啟()
     End Sub
-    Private Sub 登入閒置控制_MouseMove(sender As Object, e As EventArgs)
+    Private Sub 登入閒置控制_MouseMove(sender As Object, e As EventArgs) Handles Me.MouseMove
         ' Any mouse movement resets the idle count. Turning the timer off and on again restarts
         ' its interval from zero.
         timeNow = 0
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = False
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = True
     End Sub
-    Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs)
+    Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs) Handles Me.KeyPress
         ' Key presses reset the idle count the same way mouse movement does.
         timeNow = 0
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = False

@@ -564,10 +564,7 @@ Partial Public Class 合約報價單
 
         End If
     End Sub
-    ''' <summary>
-    ''' This handler has no Handles clause, so it runs only where it is attached with AddHandler.
-    ''' </summary>
-    Private Sub 報價總表_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價總表_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 報價總表_dgv.CellClick
         If e.RowIndex = -1 Then
             Exit Sub
         Else

@@ -118,7 +118,7 @@ Partial Class 合約請款單
         Me.Panel1 = New Panel()
         Me.甲方_tb = New TextBox()
         Me.J2_PB = New PictureBox()
-        Me.RENRAVEL_PB = New PictureBox()
+        Me.JCS_PB = New PictureBox()
         Me.DTP1 = New DateTimePicker()
         Me.PictureBox2 = New PictureBox()
         Me.PictureBox1 = New PictureBox()
@@ -263,7 +263,7 @@ Partial Class 合約請款單
         CType(Me.請款單_dgv, ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
         CType(Me.J2_PB, ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.RENRAVEL_PB, ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.JCS_PB, ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox2, ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox1, ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.報價總表_dgv, ComponentModel.ISupportInitialize).BeginInit()
@@ -1392,7 +1392,7 @@ Partial Class 合約請款單
         Me.Panel1.BorderStyle = BorderStyle.FixedSingle
         Me.Panel1.Controls.Add(Me.甲方_tb)
         Me.Panel1.Controls.Add(Me.J2_PB)
-        Me.Panel1.Controls.Add(Me.RENRAVEL_PB)
+        Me.Panel1.Controls.Add(Me.JCS_PB)
         Me.Panel1.Controls.Add(Me.DTP1)
         Me.Panel1.Controls.Add(Me.PictureBox2)
         Me.Panel1.Controls.Add(Me.PictureBox1)
@@ -1423,15 +1423,15 @@ Partial Class 合約請款單
         Me.J2_PB.TabIndex = 1670
         Me.J2_PB.TabStop = False
         '
-        'RENRAVEL_PB
+        'JCS_PB
         '
-        Me.RENRAVEL_PB.BorderStyle = BorderStyle.FixedSingle
-        Me.RENRAVEL_PB.Image = My.Resources.Resources.JCSLOG01
-        Me.RENRAVEL_PB.Location = New Point(338, 2)
-        Me.RENRAVEL_PB.Name = "RENRAVEL_PB"
-        Me.RENRAVEL_PB.Size = New Size(193, 61)
-        Me.RENRAVEL_PB.TabIndex = 1669
-        Me.RENRAVEL_PB.TabStop = False
+        Me.JCS_PB.BorderStyle = BorderStyle.FixedSingle
+        Me.JCS_PB.Image = My.Resources.Resources.JCSLOG01
+        Me.JCS_PB.Location = New Point(338, 2)
+        Me.JCS_PB.Name = "JCS_PB"
+        Me.JCS_PB.Size = New Size(193, 61)
+        Me.JCS_PB.TabIndex = 1669
+        Me.JCS_PB.TabStop = False
         '
         'DTP1
         '
@@ -2810,7 +2810,7 @@ Partial Class 合約請款單
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
         CType(Me.J2_PB, ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.RENRAVEL_PB, ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.JCS_PB, ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox2, ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox1, ComponentModel.ISupportInitialize).EndInit()
         CType(Me.報價總表_dgv, ComponentModel.ISupportInitialize).EndInit()

@@ -94,7 +94,7 @@ Partial Public Class 合約報價單
             數值4_tb.Text = 報價係數1_dgv.Rows(e.RowIndex).Cells(3).Value
         End If
     End Sub
-    Private Sub 報價明細表1_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價明細表1_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 報價明細表1_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
 
         ' Column 6 is the value shown in 數值2_tb, and DBNull shows as 0.
@@ -111,14 +111,14 @@ Partial Public Class 合約報價單
     ''' <summary>
     ''' Links the summary row at DGV位置1 to this detail row by writing the detail 流水號 into 明細連動.
     ''' </summary>
-    Private Sub 報價明細表1_dgv_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價明細表1_dgv_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles 報價明細表1_dgv.CellDoubleClick
         If e.RowIndex = -1 Then Exit Sub
 
         報價總表_dgv.Rows(DGV位置1.Value).Cells("明細連動").Value = 報價明細表1_dgv.Rows(e.RowIndex).Cells("流水號").Value.ToString
 
     End Sub
 
-    Private Sub 報價總表_dgv_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價總表_dgv_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles 報價總表_dgv.CellDoubleClick
         Dim 找到 As Boolean
         If e.RowIndex = -1 Then Exit Sub
         If 視窗2_pl.Visible = True Then
@@ -172,7 +172,7 @@ Partial Public Class 合約報價單
             End If
         End If
     End Sub
-    Private Sub 報價總表_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價總表_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 報價總表_dgv.CellEndEdit
         If 啟動運算 = True Then
             Call 報價總表_dgv_自動計算()
 

@@ -1,7 +1,7 @@
 Partial Public Class 合約報價單
     Inherits System.Windows.Forms.Form
 
-    Private Sub 報價總表_dgv_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub 報價總表_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 報價總表_dgv.MouseUp
         If 報價總表_dgv.SelectedCells.Count = 1 Then
             已超出 = 0
         End If
@@ -343,7 +343,7 @@ Partial Public Class 合約報價單
     End Sub
 
 
-    Private Sub 合約種類_cb_SelectedIndexChanged_1(sender As Object, e As EventArgs)
+    Private Sub 合約種類_cb_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles 合約種類_cb.SelectedIndexChanged
 
         PA10 = 合約種類_cb.Text
         SQL_合約種類英文讀取()
@@ -364,7 +364,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub 合約編號_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 合約編號_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 合約編號_cb.SelectedIndexChanged
         ' Any prefix other than MIVETRO maps to SOUTHFIELD TRADING.
         If 合約編號_cb.Text = "MIVETRO" Then
             選擇公司_cb.Text = "NORTHWIND MANUFACTURING"
@@ -379,7 +379,7 @@ Partial Public Class 合約報價單
         Set_合約清單()
     End Sub
 
-    Private Sub NUD3_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NUD3_ValueChanged(sender As Object, e As EventArgs) Handles NUD3.ValueChanged
         ' Runs only in gross-entry mode (CH2). Here NUD3 drives NUD2 and NUD1, and the CH1 check
         ' in NUD1_ValueChanged stops that handler from acting on the NUD1 value written here.
         If CH2.Checked = True Then
@@ -407,7 +407,7 @@ Partial Public Class 合約報價單
         End If
     End Sub
 
-    Private Sub NUD1_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NUD1_ValueChanged(sender As Object, e As EventArgs) Handles NUD1.ValueChanged
         ' Runs only in net-entry mode (CH1), where NUD1 drives NUD2 and NUD3.
         If CH1.Checked = True Then
             If 稅額顯示_lb.Text = "PPN 10%稅額 = Rp. " Then

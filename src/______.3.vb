@@ -409,6 +409,39 @@ Partial Public Class 物料轉倉申請
         出庫單據_dgv.Columns(2).FillWeight = 88.5
     End Sub
     ''' <summary>
+    ''' Stock of the source warehouse (倉名編號1_tb) in 庫存_dgv; PA10 holds the search condition. Only 申請數 and
+    ''' 選擇 can be edited.
+    ''' </summary>
+    Private Sub Set_清單()
+        Dim DataSet1 As New DataSet
+        庫存_dgv.DataSource = Nothing
+        庫存_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+        庫存_dgv.ColumnHeadersHeight = 40
+        庫存_dgv.AllowUserToAddRows = False
+        If Not 小間距_ch.Checked And Not 中間距_ch.Checked And 大間距_ch.Checked Then
+            庫存_dgv.RowTemplate.Height = 75
+        ElseIf Not 小間距_ch.Checked And 中間距_ch.Checked And Not 大間距_ch.Checked Then
+            庫存_dgv.RowTemplate.Height = 45
+        ElseIf 小間距_ch.Checked And Not 中間距_ch.Checked And Not 大間距_ch.Checked Then
+            庫存_dgv.RowTemplate.Height = 25
+        End If
+        SQL_倉儲系統管理.SQL_倉儲指定出庫申請_庫存清單(倉名編號1_tb.Text)
+        da.Fill(DataSet1)
+        庫存_dgv.DataSource = DataSet1.Tables(0)
+        conn.Close()
+        For Each 欄 As DataGridViewColumn In 庫存_dgv.Columns
+            欄.ReadOnly = 欄.Index <> 7 And 欄.Index <> 8
+            欄.Visible = 欄.Index > 2 And 欄.Index < 9
+        Next
+        庫存_dgv.Columns(3).FillWeight = 200
+        庫存_dgv.Columns(4).FillWeight = 200
+        For i As Integer = 5 To 7
+            庫存_dgv.Columns(i).DefaultCellStyle.Format = "#,##0"
+            庫存_dgv.Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Next
+        庫存_dgv.EditMode = DataGridViewEditMode.EditOnEnter
+    End Sub
+    ''' <summary>
     ''' The list is cleared before reading, so calling this again refreshes instead of appending.
     ''' Names are added as returned, including any duplicates. An empty result leaves the list
     ''' empty.

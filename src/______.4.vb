@@ -286,7 +286,7 @@ Partial Public Class 物料轉倉申請
         Next
 
     End Sub
-    Private Sub 倉儲指定出庫_Load(sender As Object, e As EventArgs)
+    Private Sub 倉儲指定出庫_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         分母 = 100
         分段1 = 0.1
         分段2 = 0.09
@@ -340,14 +340,14 @@ Partial Public Class 物料轉倉申請
         出庫明細_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", Convert.ToSingle(HX_VALMELOR_ERP_SYS.字體_NUD.Value))
     End Sub
 
-    Private Sub 倉儲指定出庫_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub 倉儲指定出庫_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         Call MyModule1.清單字體大小調整()
         庫存_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", Convert.ToSingle(HX_VALMELOR_ERP_SYS.字體_NUD.Value))
         出庫單據_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", Convert.ToSingle(HX_VALMELOR_ERP_SYS.字體_NUD.Value))
         出庫明細_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", Convert.ToSingle(HX_VALMELOR_ERP_SYS.字體_NUD.Value))
     End Sub
 
-    Private Sub 倉儲指定出庫_Closed(sender As Object, e As EventArgs)
+    Private Sub 倉儲指定出庫_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         H(503) = False
         Call MyModule1.虛擬桌面開啟()
         ' The open-slip button stays disabled while a slip is open and not yet completed. Closing
@@ -375,17 +375,17 @@ Partial Public Class 物料轉倉申請
     ''' Turning the timer off and on restarts its countdown, and timeNow is reset to 0, so any mouse
     ''' activity postpones the automatic logout.
     ''' </summary>
-    Private Sub 登入閒置控制_MouseMove(sender As Object, e As EventArgs)           '開啟自動登出計時器
+    Private Sub 登入閒置控制_MouseMove(sender As Object, e As EventArgs) Handles Me.MouseMove '開啟自動登出計時器
         timeNow = 0
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = False
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = True
     End Sub
-    Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs)           '開啟自動登出計時器
+    Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs) Handles Me.KeyPress '開啟自動登出計時器
         timeNow = 0
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = False
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = True
     End Sub
-    Private Sub 開立指定入庫單_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 開立指定入庫單_bt_Click(sender As Object, e As EventArgs) Handles 開立指定入庫單_bt.Click
         ' A slip needs both warehouses selected, and they must differ. Otherwise only message 4 is
         ' shown and no number is created.
         If 當前倉庫_cb.Text = "" Or 指定倉庫_cb.Text = "" Or 當前倉庫_cb.Text = 指定倉庫_cb.Text Then
@@ -439,7 +439,7 @@ Partial Public Class 物料轉倉申請
     ''' After confirmation the slip's lines are deleted and the screen returns to its unlocked state
     ''' with the lists reloaded.
     ''' </summary>
-    Private Sub 刪除指定出庫單_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 刪除指定出庫單_bt_Click(sender As Object, e As EventArgs) Handles 刪除指定出庫單_bt.Click
         Dim msgbox1 As MsgBoxResult = MsgBox(對話框(8), MsgBoxStyle.OkCancel)
         If msgbox1 = MsgBoxResult.Ok Then
             ' PA1 is set before each shared SQL call, because those calls take no arguments.
@@ -462,7 +462,7 @@ Partial Public Class 物料轉倉申請
     ''' Completing the slip keeps its saved rows and only unlocks the screen. Because the open-slip
     ''' button is enabled again, closing the form afterwards no longer deletes the slip.
     ''' </summary>
-    Private Sub 指定入庫申請單建立完成_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 指定入庫申請單建立完成_bt_Click(sender As Object, e As EventArgs) Handles 指定入庫申請單建立完成_bt.Click
 
         Call 當前倉庫_cb_下拉表單資料載入()
         Call 指定倉庫_cb_下拉表單資料載入()
@@ -475,7 +475,7 @@ Partial Public Class 物料轉倉申請
         Call Set_清單1()
     End Sub
     '無CONN======================================================
-    Private Sub 全部選擇_cb_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 全部選擇_cb_CheckedChanged(sender As Object, e As EventArgs) Handles 全部選擇_cb.Click
         ' Cells are addressed by the translated header text held in 表頭. The language load must run
         ' first, and the grid column names must match those texts.
         For i As Integer = 0 To 庫存_dgv.Rows.Count - 1 Step +1
@@ -493,14 +493,14 @@ Partial Public Class 物料轉倉申請
     ''' This clears every tick and resets every request quantity to 0, including rows the select-all
     ''' pass skipped.
     ''' </summary>
-    Private Sub 全部取消_cb_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 全部取消_cb_CheckedChanged(sender As Object, e As EventArgs) Handles 全部取消_cb.Click
         For i As Integer = 0 To 庫存_dgv.Rows.Count - 1 Step +1
             庫存_dgv.Rows(i).Cells(表頭(44)).Value = False
             庫存_dgv.Rows(i).Cells(表頭(83)).Value = 0
         Next
     End Sub
 
-    Private Sub 刪除選中的明細_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 刪除選中的明細_bt_Click(sender As Object, e As EventArgs) Handles 刪除選中的明細_bt.Click
         ' A row count of 1 is treated as an empty detail list, so nothing is deleted.
         If 出庫明細_dgv.Rows.Count = 1 Then
             MsgBox(對話框(7))
@@ -518,7 +518,7 @@ Partial Public Class 物料轉倉申請
         End If
     End Sub
 
-    Private Sub 庫存_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 庫存_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 庫存_dgv.RowPostPaint
         Dim lineColor As New Pen(Color.Blue, 2)
         ' The last row has no following row to compare with, so it is skipped to avoid reading
         ' past the end.

@@ -3,7 +3,8 @@ Partial Public Class 物料轉倉申請
 
     Private KKKJJ2 As String
     Private DTP As String, DTP1 As String, EDR As Integer, ESTR As String
-    Private ReadOnly 對話框() As String
+    Private ReadOnly 對話框(14) As String
+    Private ReadOnly ds12 As New DataSet
 
     Friend WithEvents 倉名編號2_tb As TextBox
     Friend WithEvents 倉級2_tb As TextBox
@@ -36,7 +37,7 @@ Partial Public Class 物料轉倉申請
     Friend WithEvents 申請數_nud As NumericUpDown
     Friend WithEvents 料號_tb As TextBox
 
-    Private Sub 庫存_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 庫存_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 庫存_dgv.CellContentClick
         For I As Integer = 0 To 庫存_dgv.Rows.Count - 1 Step +1
             If 庫存_dgv.Rows(I).Cells(表頭(83)).Value.ToString <> "" Then
                 If 庫存_dgv.Rows(I).Cells(表頭(83)).Value <= 庫存_dgv.Rows(I).Cells(表頭(81)).Value Then
@@ -51,7 +52,7 @@ Partial Public Class 物料轉倉申請
             End If
         Next
     End Sub
-    Private Sub 庫存_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 庫存_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 庫存_dgv.CellClick
         If e.RowIndex <> -1 Then
             料號_tb.Text = 庫存_dgv.Rows(e.RowIndex).Cells(表頭(77)).Value
             可申請_tb.Text = 庫存_dgv.Rows(e.RowIndex).Cells(表頭(81)).Value
@@ -155,7 +156,7 @@ Partial Public Class 物料轉倉申請
             End If
         End If
     End Sub
-    Private Sub 出庫明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 出庫明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 出庫明細_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
         選擇_tb.Text = 出庫明細_dgv.Rows(e.RowIndex).Cells("資料流水號").Value
         品名確認_tb.Text = 出庫明細_dgv.Rows(e.RowIndex).Cells(表頭(12)).Value
@@ -172,7 +173,7 @@ Partial Public Class 物料轉倉申請
         conn.Close()
         圖片檔1_pb.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
-    Private Sub 出庫單據_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 出庫單據_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 出庫單據_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
         倉儲單號_tb.Text = 出庫單據_dgv.Rows(e.RowIndex).Cells(表頭(47)).Value
         倉儲單號1_tb.Text = 出庫單據_dgv.Rows(e.RowIndex).Cells(表頭(47)).Value
@@ -182,7 +183,7 @@ Partial Public Class 物料轉倉申請
         品名確認_tb.Text = ""
         Set_清單2()
     End Sub
-    Private Sub 當前倉庫_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 當前倉庫_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 當前倉庫_cb.SelectedIndexChanged
         PA6 = 當前倉庫_cb.Text
         SQL_指定倉儲_資料讀取()
         If dr.Read() Then
@@ -192,7 +193,7 @@ Partial Public Class 物料轉倉申請
         conn.Close()
         Set_清單()
     End Sub
-    Private Sub 指定倉庫_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 指定倉庫_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 指定倉庫_cb.SelectedIndexChanged
         PA6 = 指定倉庫_cb.Text
         SQL_指定倉儲_資料讀取()
         If dr.Read() Then
@@ -201,13 +202,13 @@ Partial Public Class 物料轉倉申請
         End If
         conn.Close()
     End Sub
-    Private Sub 申請數_nud_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub 申請數_nud_ValueChanged(sender As Object, e As EventArgs) Handles 申請數_nud.ValueChanged
         If 申請數_nud.Value > Val(可申請_tb.Text) Then
             MsgBox(對話框(1) & 可申請_tb.Text & 對話框(2))
             申請數_nud.Value = 0
         End If
     End Sub
-    Private Sub 選定內容加入指定入庫申請單_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 選定內容加入指定入庫申請單_bt_Click(sender As Object, e As EventArgs) Handles 選定內容加入指定入庫申請單_bt.Click
         If 倉儲單號_tb.Text = "" Then
             MsgBox(對話框(5))
             Exit Sub
@@ -355,18 +356,18 @@ Partial Public Class 物料轉倉申請
         最終數 = 0
     End Sub
 #Region "圖片放大"
-    Private Sub 圖片檔1_pb_Click(sender As Object, e As EventArgs)
+    Private Sub 圖片檔1_pb_Click(sender As Object, e As EventArgs) Handles 圖片檔1_pb.Click
         If IsNothing(圖片檔1_pb.Image) Then Exit Sub
         圖片傳遞 = 圖片檔1_pb.Image
         圖片放大視窗.ShowDialog()
     End Sub
 #End Region
-    Private Sub 重新整理_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 重新整理_tsm_Click(sender As Object, e As EventArgs) Handles 重新整理_tsm.Click
         Set_清單()
         格式控制1()
         Set_清單1()
     End Sub
-    Private Sub 查詢_tsm_Click(sender As Object, e As EventArgs)
+    Private Sub 查詢_tsm_Click(sender As Object, e As EventArgs) Handles 查詢_tsm.Click
         PA = InputBox(對話框(3))
         Dim 查詢字 As String = Replace(PA, "'", "''")
         KKKJJ2 = " AND (倉儲分區控制表.倉名 LIKE N'%" & 查詢字 & "%' OR 物料規格表.群組碼 LIKE N'%" & 查詢字 & "%' OR 物料資訊控制表.品名 LIKE N'%" & 查詢字 & "%' OR 倉儲明細表.料號 LIKE N'%" & 查詢字 & "%') "

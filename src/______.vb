@@ -91,7 +91,7 @@ Public Class 合約執行進度
                 合約清單_dgv.Rows(i).Cells("日期").Value = 合約清單_dgv.Rows(i).Cells("B2").Value.ToString
                 合約清單_dgv.Rows(i).Cells("序號").Value = 合約清單_dgv.Rows(i).Cells("B3").Value.ToString
             End If
-            If Left(合約清單_dgv.Rows(i).Cells(表頭(134)).Value.ToString, 2) = "MIVETRO" Then
+            If Strings.Left(合約清單_dgv.Rows(i).Cells(表頭(134)).Value.ToString, 7) = "MIVETRO" Then
                 合約清單_dgv.Rows(i).Cells("乙方").Value = "MIVETRO"
             Else
                 合約清單_dgv.Rows(i).Cells("乙方").Value = "VALMELOR"

@@ -84,7 +84,7 @@ Partial Public Class 採購單歷史檔案
         MyModule1.虛擬桌面開啟()
     End Sub
 
-    Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs) Handles 語轉扭_bt.Click
 
         介面 = "H208"
 
@@ -110,7 +110,7 @@ Partial Public Class 採購單歷史檔案
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = True
     End Sub
 
-    Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 明細_dgv.MouseUp
 
         ' A single-cell selection clears 已超出 so a fresh selection can be summed again. An empty
         ' selection sets it, and the status bar then shows 0.
@@ -154,7 +154,7 @@ Partial Public Class 採購單歷史檔案
 
     End Sub
 
-    Private Sub 明細_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 明細_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_dgv.CellContentClick
         總金額_tb.Text = "0"
         ' Each line amount is 表頭(26) times 表頭(15), written into 表頭(27). The running total stays
         ' unformatted until after the loop because Val would stop at a comma. For example, 3 ×
@@ -166,7 +166,7 @@ Partial Public Class 採購單歷史檔案
         總金額_tb.Text = Format(Val(總金額_tb.Text), "#,##0")
     End Sub
 
-    Private Sub 明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_dgv.CellClick
         ' Header clicks carry row index -1 and are ignored.
         If e.RowIndex = -1 Then Exit Sub
 
@@ -193,7 +193,7 @@ Partial Public Class 採購單歷史檔案
 
     End Sub
 
-    Private Sub 已核准_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 已核准_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 已核准_dgv.CellContentClick
         If e.RowIndex = -1 Then Exit Sub
 
         採購單號_tb.Text = 已核准_dgv.Item(0, e.RowIndex).Value.ToString
@@ -288,7 +288,7 @@ Partial Public Class 採購單歷史檔案
 
     End Sub
 
-    Private Sub 已作廢_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 已作廢_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 已作廢_dgv.CellContentClick
         If e.RowIndex = -1 Then Exit Sub
 
         採購單號_tb.Text = 已作廢_dgv.Item(0, e.RowIndex).Value.ToString
@@ -331,7 +331,7 @@ Partial Public Class 採購單歷史檔案
     ''' <summary>
     ''' Contact fields are filled from the first supplier row matching the displayed name.
     ''' </summary>
-    Private Sub 廠商_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 廠商_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 廠商_cb.SelectedIndexChanged
         PA1 = 廠商_cb.Text
 
         SQL_建築物料採購單生成_供應商資料二()
@@ -345,7 +345,7 @@ Partial Public Class 採購單歷史檔案
         conn.Close()
     End Sub
 
-    Private Sub 圖片編碼_tb_TextChanged(sender As Object, e As EventArgs)
+    Private Sub 圖片編碼_tb_TextChanged(sender As Object, e As EventArgs) Handles 圖片編碼_tb.TextChanged
         PA1 = 圖片編碼_tb.Text
         SQL_主管簽名檔管理_圖片流水號()
         簽名檔2_pb.Image = Nothing
@@ -364,7 +364,7 @@ Partial Public Class 採購單歷史檔案
     ''' The three spacing boxes act as one choice. The choice is saved before the list is rebuilt
     ''' with it.
     ''' </summary>
-    Private Sub 小間距1_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 小間距1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 小間距1_ch.Click
         小間距1_ch.Checked = True
         中間距1_ch.Checked = False
         大間距1_ch.Checked = False
@@ -373,7 +373,7 @@ Partial Public Class 採購單歷史檔案
         Set_清單()
     End Sub
 
-    Private Sub 中間距1_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 中間距1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 中間距1_ch.Click
         小間距1_ch.Checked = False
         中間距1_ch.Checked = True
         大間距1_ch.Checked = False
@@ -381,7 +381,7 @@ Partial Public Class 採購單歷史檔案
         Set_清單()
     End Sub
 
-    Private Sub 大間距1_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 大間距1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 大間距1_ch.Click
         小間距1_ch.Checked = False
         中間距1_ch.Checked = False
         大間距1_ch.Checked = True
@@ -389,7 +389,7 @@ Partial Public Class 採購單歷史檔案
         Set_清單()
     End Sub
 
-    Private Sub 物料圖檔_pb_Click(sender As Object, e As EventArgs)
+    Private Sub 物料圖檔_pb_Click(sender As Object, e As EventArgs) Handles 物料圖檔_pb.Click
         ' An empty picture box opens no enlarged view.
         If IsNothing(物料圖檔_pb.Image) Then
             Exit Sub
@@ -399,7 +399,7 @@ Partial Public Class 採購單歷史檔案
         End If
     End Sub
 
-    Private Sub 詳細資料2_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 詳細資料2_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 詳細資料2_ch.Click
         If 詳細資料2_ch.Checked = True Then
             詳細資料2_ch.Checked = True
         Else

@@ -383,7 +383,7 @@ Partial Public Class 樣品採購單編輯
 
     End Sub
 
-    Private Sub 樣品採購單編輯_Load(sender As Object, e As EventArgs)
+    Private Sub 樣品採購單編輯_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         MdiParent = HX_VALMELOR_ERP_SYS
         WindowState = FormWindowState.Maximized
@@ -437,14 +437,14 @@ Partial Public Class 樣品採購單編輯
         明細_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", Convert.ToSingle(HX_VALMELOR_ERP_SYS.字體_NUD.Value))
         採購單_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", Convert.ToSingle(HX_VALMELOR_ERP_SYS.字體_NUD.Value))
     End Sub
-    Private Sub 樣品採購單編輯_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub 樣品採購單編輯_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         Call MyModule1.清單字體大小調整()
         採購單_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", Convert.ToSingle(HX_VALMELOR_ERP_SYS.字體_NUD.Value))
         明細_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", Convert.ToSingle(HX_VALMELOR_ERP_SYS.字體_NUD.Value))
         採購單_dgv.RowsDefaultCellStyle.Font = New Font("微軟正黑體", Convert.ToSingle(HX_VALMELOR_ERP_SYS.字體_NUD.Value))
     End Sub
 
-    Private Sub 採購單詢價_Closed(sender As Object, e As EventArgs)
+    Private Sub 採購單詢價_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         H(214) = False
         Call MyModule1.虛擬桌面開啟()
     End Sub
@@ -453,7 +453,7 @@ Partial Public Class 樣品採購單編輯
     ''' The language is loaded first so that 表頭 holds the current column names before Set_明細清單 reads
     ''' cells by them.
     ''' </summary>
-    Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs) Handles 語轉扭_bt.Click
         介面 = "H214"
         語言轉換讀取()
         Set_清單2()
@@ -461,7 +461,7 @@ Partial Public Class 樣品採購單編輯
         Set_明細清單()
     End Sub
 
-    Private Sub 登入閒置控制_MouseMove(sender As Object, e As EventArgs)
+    Private Sub 登入閒置控制_MouseMove(sender As Object, e As EventArgs) Handles Me.MouseMove
         ' Turning the timer off and on again restarts its interval, so the idle countdown begins
         ' anew on each mouse move.
         timeNow = 0

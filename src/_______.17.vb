@@ -10,7 +10,7 @@ Partial Public Class 樣品採購單編輯
     Private QQQ2 As String '詢價員
     Private QQQ3 As String '詢價日期
     Private 採購選擇 As String  '控制表頭的新增與修改執行狀況 
-    Private ReadOnly 對話框() As String
+    Private ReadOnly 對話框(7) As String
     Private 已超出 As Boolean
 
     Friend WithEvents 請購單_dgv As DataGridView
@@ -43,7 +43,7 @@ Partial Public Class 樣品採購單編輯
     Friend WithEvents 中間距1_ch As CheckBox
     Friend WithEvents 大間距1_ch As CheckBox
 
-    Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs)
+    Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs) Handles Me.KeyPress
         ' Any key press resets the idle counter; turning Timer1 off and on again restarts its
         ' interval.
         timeNow = 0
@@ -59,7 +59,7 @@ Partial Public Class 樣品採購單編輯
     ''' cell is in column 8. A selection that starts elsewhere sets 已超出, and the total stays 0 until
     ''' a single cell is selected again, which clears the flag.
     ''' </summary>
-    Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 明細_dgv.MouseUp
         If 明細_dgv.SelectedCells.Count = 1 Then
             已超出 = False
         End If
@@ -92,7 +92,7 @@ Partial Public Class 樣品採購單編輯
         End If
     End Sub
 
-    Private Sub DataGridView1_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView1_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 明細_dgv.CellContentClick
         Call 總金額計算()
     End Sub
 
@@ -100,7 +100,7 @@ Partial Public Class 樣品採購單編輯
     ''' Switches the screen to new-order mode "A"; the purchase order grid handler switches it to
     ''' edit mode "B" with the opposite buttons enabled.
     ''' </summary>
-    Private Sub DataGridView2_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView2_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 請購單_dgv.CellContentClick
         生成採購單_bt.Enabled = True
         修改的採購單存檔_bt.Enabled = False
         選擇公司_cb.Enabled = True
@@ -124,7 +124,7 @@ Partial Public Class 樣品採購單編輯
         Call Set_明細清單()
     End Sub
 
-    Private Sub DataGridView3_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView3_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 採購單_dgv.CellContentClick
         生成採購單_bt.Enabled = False
         修改的採購單存檔_bt.Enabled = True
         選擇公司_cb.Enabled = False
@@ -182,7 +182,7 @@ Partial Public Class 樣品採購單編輯
 
     '取得供應商類別管理_資料
 
-    Private Sub 類別管理_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 類別管理_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 類別管理_cb.SelectedIndexChanged
         ' If no category matches, the abbreviation and PA become empty and the supplier list is
         ' reloaded with that empty value.
         PA20 = 類別管理_cb.Text
@@ -197,7 +197,7 @@ Partial Public Class 樣品採購單編輯
 
     End Sub
 
-    Private Sub 廠商_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 廠商_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 廠商_cb.SelectedIndexChanged
         PA1 = 廠商_cb.Text
         SQL_建築物料採購單生成_供應商資料二()
         ' When no supplier matches, the code, address, phone, mail and fax fields keep their
@@ -212,15 +212,15 @@ Partial Public Class 樣品採購單編輯
         conn.Close()
     End Sub
 
-    Private Sub TextBox9_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox9_TextChanged(sender As Object, e As EventArgs) Handles 折扣比_tb.TextChanged
         Call 總金額計算()
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles 稅金計算_ch.CheckedChanged
         Call 總金額計算()
     End Sub
 
-    Private Sub TextBox12_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox12_TextChanged(sender As Object, e As EventArgs) Handles 稅金比_tb.TextChanged
         Call 總金額計算()
     End Sub
 
@@ -394,7 +394,7 @@ Partial Public Class 樣品採購單編輯
     ''' Stops at the first unticked row. With no rows at all, 選擇 stays False, so 確定退回 runs and
     ''' reports 對話框(4) for the empty grid. 對話框(5) is shown only when every row is ticked.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 退回請購訂單_bt.Click
         ''檢查是否有確定生成採購單
         Dim 選擇 As Boolean
         Dim 最後列 As Integer = 明細_dgv.Rows.Count - 1
@@ -418,7 +418,7 @@ Partial Public Class 樣品採購單編輯
     ''' Behaves like a radio group: the box that raised the event ends up checked and the other two
     ''' unchecked, then the spacing is saved and the detail grid reloaded to apply it.
     ''' </summary>
-    Private Sub 小間距1_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 小間距1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 小間距1_ch.Click
         小間距1_ch.Checked = True
         中間距1_ch.Checked = False
         大間距1_ch.Checked = False
@@ -426,7 +426,7 @@ Partial Public Class 樣品採購單編輯
         Call Set_明細清單()
     End Sub
 
-    Private Sub 中間距1_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 中間距1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 中間距1_ch.Click
         小間距1_ch.Checked = False
         中間距1_ch.Checked = True
         大間距1_ch.Checked = False
@@ -434,7 +434,7 @@ Partial Public Class 樣品採購單編輯
         Call Set_明細清單()
     End Sub
 
-    Private Sub 大間距1_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 大間距1_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 大間距1_ch.Click
         小間距1_ch.Checked = False
         中間距1_ch.Checked = False
         大間距1_ch.Checked = True

@@ -13,7 +13,7 @@ Partial Public Class 樣品採購單編輯
     Friend WithEvents 折扣金額_tb As TextBox
     Friend WithEvents 稅金金額_tb As TextBox
 
-    Private Sub 列印成詢價單_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 列印成詢價單_bt_Click(sender As Object, e As EventArgs) Handles 列印成詢價單_bt.Click
         ' An empty order number stops the export before Excel is started.
         If 採購單號_tb.Text = "" Then
             MsgBox(對話框(2))

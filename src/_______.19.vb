@@ -6,7 +6,7 @@ Partial Public Class 樣品採購單編輯
     '宣告對話框 (陣列)
 
     '重新整理
-    Private Sub 重新整理ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub 重新整理ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 重新整理_tsm.Click
         Call Set_清單1()
         Call Set_清單2()
     End Sub
@@ -14,7 +14,7 @@ Partial Public Class 樣品採購單編輯
     '選取、取消選取--------------------------------------------------------------------------------------------
 
     '全部取消
-    Private Sub 全部取消_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 全部取消_bt_Click(sender As Object, e As EventArgs) Handles 全部取消_bt.Click
 
         ' Column 表頭(28) is the selection flag that the new-order button checks.
         For i As Integer = 0 To 明細_dgv.Rows.Count - 1
@@ -23,14 +23,14 @@ Partial Public Class 樣品採購單編輯
     End Sub
 
     '全部選擇
-    Private Sub 全部選擇_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 全部選擇_bt_Click(sender As Object, e As EventArgs) Handles 全部選擇_bt.Click
 
         For i As Integer = 0 To 明細_dgv.Rows.Count - 1
             明細_dgv.Rows(i).Cells(表頭(28)).Value = True
         Next
     End Sub
 
-    Private Sub 修改的採購單存檔_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 修改的採購單存檔_bt_Click(sender As Object, e As EventArgs) Handles 修改的採購單存檔_bt.Click
 
         Call Set_日期格式轉換()
 
@@ -79,7 +79,7 @@ Partial Public Class 樣品採購單編輯
 
     End Sub
 
-    Private Sub 生成新的採購訂單_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 生成新的採購訂單_bt_Click(sender As Object, e As EventArgs) Handles 生成採購單_bt.Click
         Dim 選擇行 As Boolean
         ' Stops at the first checked row; with no rows or none checked, 選擇行 stays False and
         ' message 5 is shown.

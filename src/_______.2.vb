@@ -53,7 +53,7 @@ Partial Public Class 合約報價單審核
     End Sub
 
 
-    Private Sub 合約報價單審核_Load(sender As Object, e As EventArgs)
+    Private Sub 合約報價單審核_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.MdiParent = HX_VALMELOR_ERP_SYS
         Me.WindowState = FormWindowState.Maximized  '設定本體視窗狀態 (隨父視窗開啟)
@@ -118,7 +118,7 @@ Partial Public Class 合約報價單審核
 
     End Sub
 
-    Private Sub 合約報價單_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub 合約報價單_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
 
         Call 合約報價單_Siz()
 
@@ -156,7 +156,7 @@ Partial Public Class 合約報價單審核
 
     End Sub
 
-    Private Sub 合約報價單_Shown(sender As Object, e As EventArgs)
+    Private Sub 合約報價單_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
         Call Set_合約清單()
 
@@ -172,7 +172,7 @@ Partial Public Class 合約報價單審核
 
     End Sub
 
-    Private Sub 合約報價單_Closing(sender As Object, e As EventArgs)
+    Private Sub 合約報價單_Closing(sender As Object, e As EventArgs) Handles Me.Closed
 
         ' The parent window returns to normal when this form closes.
         HX_VALMELOR_ERP_SYS.WindowState = FormWindowState.Normal
@@ -182,14 +182,14 @@ Partial Public Class 合約報價單審核
     End Sub
 
 
-    Private Sub 登入閒置控制_MouseMove(sender As Object, e As EventArgs)
+    Private Sub 登入閒置控制_MouseMove(sender As Object, e As EventArgs) Handles Me.MouseMove
         ' Setting Enabled to False and then True restarts Timer1's interval, so idle time counts
         ' from this event.
         timeNow = 0
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = False
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = True
     End Sub
-    Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs)
+    Private Sub 登入閒置控制_KeyPress(sender As Object, e As EventArgs) Handles Me.KeyPress
         timeNow = 0
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = False
         HX_VALMELOR_ERP_SYS.Timer1.Enabled = True
@@ -208,7 +208,7 @@ Partial Public Class 合約報價單審核
         Call 我司負責人下拉清單讀取()
 
 
-        If Microsoft.VisualBasic.Left(合約_dgv.Item("合約編號", 選取位置).Value.ToString, 2) = "MIVETRO" Then
+        If Microsoft.VisualBasic.Left(合約_dgv.Item("合約編號", 選取位置).Value.ToString, 7) = "MIVETRO" Then
             合約編號_cb.Text = "MIVETRO"
         Else
             合約編號_cb.Text = "VALMELOR"
@@ -368,7 +368,7 @@ Partial Public Class 合約報價單審核
 
     End Sub
 
-    Private Sub 試算表_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 試算表_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 試算表_dgv.CellClick
         If e.RowIndex = -1 Then
             Exit Sub
         Else
@@ -406,7 +406,7 @@ Partial Public Class 合約報價單審核
         End If
     End Sub
 
-    Private Sub 報價係數_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價係數_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 報價係數_dgv.CellClick
         If e.RowIndex = -1 Then
             Exit Sub
         Else
@@ -415,7 +415,7 @@ Partial Public Class 合約報價單審核
         End If
     End Sub
 
-    Private Sub 報價總表_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價總表_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 報價總表_dgv.CellClick
         If e.RowIndex = -1 Then
             Exit Sub
         Else
@@ -442,7 +442,7 @@ Partial Public Class 合約報價單審核
 
     End Sub
 
-    Private Sub 報價明細表_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價明細表_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 報價明細表_dgv.CellClick
         If e.RowIndex = -1 Then
             Exit Sub
         Else
@@ -499,7 +499,7 @@ Partial Public Class 合約報價單審核
     ''' The summary row is matched to a detail row by identical DESCRIPTION text, and the first
     ''' match wins.
     ''' </summary>
-    Private Sub 報價總表_dgv_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價總表_dgv_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles 報價總表_dgv.CellDoubleClick
         If e.RowIndex = -1 Then
             Exit Sub
         Else
@@ -531,7 +531,7 @@ Partial Public Class 合約報價單審核
         End If
     End Sub
 
-    Private Sub 報價總表_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價總表_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 報價總表_dgv.CellEndEdit
         ' Recalculation runs only while 啟動運算 is True.
         If 啟動運算 = True Then
             Call 報價總表_dgv_自動計算()
@@ -540,7 +540,7 @@ Partial Public Class 合約報價單審核
 
     End Sub
 
-    Private Sub 報價明細表_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 報價明細表_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 報價明細表_dgv.CellEndEdit
         If 啟動運算 = True Then
             Call 報價明細表_dgv_物料顯示()
             Call 報價明細表_dgv_自動計算()
@@ -550,7 +550,7 @@ Partial Public Class 合約報價單審核
 
     End Sub
 
-    Private Sub 試算表_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub 試算表_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 試算表_dgv.CellEnter
         Call 試算表計算()
     End Sub
 End Class

@@ -1,151 +1,151 @@
 Partial Public Class 系統使用者管理
     Inherits System.Windows.Forms.Form
 
-    Private Sub CheckBox89_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox89_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox89.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox24_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox24_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox24.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox23_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox23_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox23.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox103_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox103_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox103.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox102_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox102_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox102.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox101_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox101_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox101.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox100_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox100_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox100.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox99_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox99_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox99.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox98_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox98_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox98.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox66_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox66_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox66.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox65_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox65_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox65.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox64_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox64_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox64.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox63_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox63_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox63.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox62_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox62_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox62.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox61_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox61_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox61.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox60_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox60_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox60.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox59_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox59_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox59.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox58_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox58_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox58.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox57_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox57_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox57.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox56_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox56_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox56.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox55_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox55_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox55.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox54_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox54_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox54.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox53_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox53_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox53.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox52_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox52_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox52.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox51_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox51_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox51.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox50_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox50_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox50.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox49_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox49_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox49.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox48_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox48_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox48.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox47_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox47_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox47.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox46_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox46_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox46.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox86_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox86_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox86.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox85_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox85_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox85.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox71_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox71_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox71.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox70_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox70_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox70.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox69_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox69_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox69.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox68_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox68_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox68.CheckedChanged
 
     End Sub
 
-    Private Sub CheckBox67_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub CheckBox67_CheckedChanged_1(sender As Object, e As EventArgs) Handles CheckBox67.CheckedChanged
 
     End Sub
 
@@ -380,5 +380,229 @@ Partial Public Class 系統使用者管理
 
     Private Sub 系統使用者管理_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         MyModule1.虛擬桌面開啟()
+    End Sub
+
+    ''' <summary>Ticks CheckBox1..CheckBox(權限數量) from the CC## cells of a list row.</summary>
+    Private Sub 權限勾選(ByVal 列 As DataGridViewRow)
+        For i As Integer = 1 To 權限數量
+            HH = If(i < 10, "0" & i, i.ToString)
+            Dim cb As CheckBox = CType(Controls.Find("CheckBox" & i.ToString, True)(0), CheckBox)
+            cb.Checked = CBool(列.Cells("CC" & HH).Value)
+        Next
+    End Sub
+
+    Private Sub 完成訊息(ByVal 中文 As String, ByVal 英文 As String)
+        If 系統語言 = "繁體中文" Then
+            MsgBox(中文)
+        Else
+            MsgBox(英文)
+        End If
+    End Sub
+
+    ''' <summary>The most specific unit chosen (組, 課, 處, 部門), else the title, filters the list.</summary>
+    Private Sub 查詢_bt_Click(sender As Object, e As EventArgs) Handles 查詢_bt.Click
+        PA = 組別_cb.Text
+        If PA = "" Then PA = 課別_cb.Text
+        If PA = "" Then PA = 處別_cb.Text
+        If PA = "" Then PA = 部門_cb.Text
+        If PA = "" Then PA = 職稱_cb.Text
+        Set_使用者清單()
+        PA = ""
+    End Sub
+
+    Private Sub 新增_bt_Click(sender As Object, e As EventArgs) Handles 新增_bt.Click
+        帳號_tb.Text = "" : 密碼_tb.Text = "" : 姓名_tb.Text = "" : NAS帳號_tb.Text = "" : NAS密碼_tb.Text = ""
+        帳號_tb.Enabled = True
+        密碼_tb.Enabled = True
+        姓名_tb.Enabled = True
+        確認新增_bt.Enabled = True
+        修改_bt.Enabled = False
+        For i As Integer = 1 To 權限數量
+            CType(Controls.Find("CheckBox" & i.ToString, True)(0), CheckBox).Checked = False
+        Next
+        帳號_tb.Focus()
+    End Sub
+
+    Private Sub 確認新增_bt_Click(sender As Object, e As EventArgs) Handles 確認新增_bt.Click
+        If 帳號_tb.Text = "" Or 密碼_tb.Text = "" Or 姓名_tb.Text = "" Then
+            完成訊息("帳號、密碼、姓名不可空白!!", "Account, password and name are required!!")
+            Exit Sub
+        End If
+        SQL_系統使用者管理_帳號查詢()
+        If dr.Read Then
+            conn.Close()
+            完成訊息("帳號已存在!!", "The account already exists!!")
+            Exit Sub
+        End If
+        conn.Close()
+        SQL_系統使用者管理_新增()
+        conn.Close()
+        確認新增_bt.Enabled = False
+        帳號_tb.Enabled = False
+        修改_bt.Enabled = True
+        ComboBox1下拉表單資料載入()
+        Set_使用者清單()
+        完成訊息("新增完成!!", "Added!!")
+    End Sub
+
+    Private Sub 修改_bt_Click(sender As Object, e As EventArgs) Handles 修改_bt.Click
+        If 帳號_tb.Text = "" Then
+            完成訊息("沒有選擇資料!!", "No Data Selected!!")
+            Exit Sub
+        End If
+        SQL_系統使用者管理_修改()
+        conn.Close()
+        Set_使用者清單()
+        完成訊息("存檔完成!!", "Save complete!!")
+    End Sub
+
+    ''' <summary>Saves the ticked permissions of the selected account.</summary>
+    Private Sub 修改1_bt_Click(sender As Object, e As EventArgs) Handles 修改1_bt.Click
+        If 帳號_tb.Text = "" Then
+            完成訊息("沒有選擇資料!!", "No Data Selected!!")
+            Exit Sub
+        End If
+        SQL_系統使用者管理_權限修改()
+        conn.Close()
+        Set_使用者清單()
+        完成訊息("存檔完成!!", "Save complete!!")
+    End Sub
+
+    Private Sub 刪除_bt_Click(sender As Object, e As EventArgs) Handles 刪除_bt.Click
+        If 帳號_tb.Text = "" Then
+            完成訊息("沒有選擇資料!!", "No Data Selected!!")
+            Exit Sub
+        End If
+        If MsgBox(If(系統語言 = "繁體中文", "確定要刪除該筆資料!!", "Delete this account?!!"), vbOKCancel) <> vbOK Then Exit Sub
+        SQL_系統使用者管理_刪除()
+        conn.Close()
+        帳號_tb.Text = "" : 密碼_tb.Text = "" : 姓名_tb.Text = "" : NAS帳號_tb.Text = "" : NAS密碼_tb.Text = ""
+        修改_bt.Enabled = False
+        Set_使用者清單()
+        完成訊息("刪除完成!!", "Delete complete!!")
+    End Sub
+
+    ''' <summary>
+    ''' Shows the row in the boxes and its permissions in the checkboxes. The password box is filled
+    ''' only while passwords are shown; left empty, a save keeps the stored password.
+    ''' </summary>
+    Private Sub 清單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 清單_dgv.CellClick
+        If e.RowIndex = -1 Then Exit Sub
+        Dim 列 As DataGridViewRow = 清單_dgv.Rows(e.RowIndex)
+        帳號_tb.Text = 列.Cells("帳號").Value.ToString
+        密碼_tb.Text = If(隱藏密碼_bt.Enabled, 列.Cells("密碼").Value.ToString, "")
+        姓名_tb.Text = 列.Cells("姓名").Value.ToString
+        部門_cb.Text = 列.Cells("部門").Value.ToString
+        處別_cb.Text = 列.Cells("處別").Value.ToString
+        課別_cb.Text = 列.Cells("課別").Value.ToString
+        組別_cb.Text = 列.Cells("組別").Value.ToString
+        職稱_cb.Text = 列.Cells("職稱").Value.ToString
+        NAS帳號_tb.Text = 列.Cells("NAS帳號").Value.ToString
+        NAS密碼_tb.Text = 列.Cells("NAS密碼").Value.ToString
+        權限勾選(列)
+        帳號_tb.Enabled = False
+        密碼_tb.Enabled = True
+        姓名_tb.Enabled = True
+        確認新增_bt.Enabled = False
+        修改_bt.Enabled = True
+    End Sub
+
+    ''' <summary>Draws a blue line under the last user of each department.</summary>
+    Private Sub 清單_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 清單_dgv.RowPostPaint
+        If e.RowIndex = 清單_dgv.Rows.Count - 1 Then Exit Sub
+        If 清單_dgv.Item("部門", e.RowIndex).Value.ToString <> 清單_dgv.Item("部門", e.RowIndex + 1).Value.ToString Then
+            Dim intX As Integer = If(清單_dgv.RowHeadersVisible, 清單_dgv.RowHeadersWidth, 0)
+            Dim intY As Integer = e.RowBounds.Top + e.RowBounds.Height - 1
+            Dim intEndX As Integer = intX + 清單_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 清單_dgv.HorizontalScrollingOffset
+            e.Graphics.DrawLine(New Pen(Color.Blue, 2), intX, intY, intEndX, intY)
+        End If
+    End Sub
+
+    Private Sub 部門_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 部門_cb.SelectedIndexChanged
+        ComboBox5下拉表單資料載入()
+    End Sub
+
+    Private Sub 處別_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 處別_cb.SelectedIndexChanged
+        ComboBox3下拉表單資料載入()
+    End Sub
+
+    Private Sub 課別_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 課別_cb.SelectedIndexChanged
+        ComboBox4下拉表單資料載入()
+    End Sub
+
+    ''' <summary>職稱 and 級別 were filled from the same rows, so one index selects both; the title's preset is shown.</summary>
+    Private Sub 職稱_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 職稱_cb.SelectedIndexChanged
+        級別_cb.SelectedIndex = 職稱_cb.SelectedIndex
+        預設權限_dgv.Visible = True
+        Set_權限清單()
+    End Sub
+
+    Private Sub 級別_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 級別_cb.SelectedIndexChanged
+        職稱_cb.SelectedIndex = 級別_cb.SelectedIndex
+    End Sub
+
+    ''' <summary>Ticks the boxes from the chosen title's preset; 修改1_bt or 確認新增_bt then saves them.</summary>
+    Private Sub 指定預設權限_bt_Click(sender As Object, e As EventArgs) Handles 指定預設權限_bt.Click
+        If 預設權限_dgv.Rows.Count = 0 Then
+            完成訊息("沒有預設權限資料!!", "No default permissions for this title!!")
+            Exit Sub
+        End If
+        權限勾選(預設權限_dgv.Rows(0))
+    End Sub
+
+    Private Sub 顯示密碼_bt_Click(sender As Object, e As EventArgs) Handles 顯示密碼_bt.Click
+        顯示密碼_bt.Enabled = False
+        隱藏密碼_bt.Enabled = True
+        Set_使用者清單()
+        清單_dgv.Columns(2).Visible = True
+    End Sub
+
+    Private Sub 隱藏密碼_bt_Click(sender As Object, e As EventArgs) Handles 隱藏密碼_bt.Click
+        顯示密碼_bt.Enabled = True
+        隱藏密碼_bt.Enabled = False
+        密碼_tb.Text = ""
+        Set_使用者清單()
+    End Sub
+
+    Private Sub 小間距1_ch_Click(sender As Object, e As EventArgs) Handles 小間距1_ch.Click
+        小間距1_ch.Checked = True
+        中間距1_ch.Checked = False
+        大間距1_ch.Checked = False
+        MyModule1.間距設定存檔_1()
+        Set_使用者清單()
+    End Sub
+
+    Private Sub 中間距1_ch_Click(sender As Object, e As EventArgs) Handles 中間距1_ch.Click
+        小間距1_ch.Checked = False
+        中間距1_ch.Checked = True
+        大間距1_ch.Checked = False
+        MyModule1.間距設定存檔_2()
+        Set_使用者清單()
+    End Sub
+
+    Private Sub 大間距1_ch_Click(sender As Object, e As EventArgs) Handles 大間距1_ch.Click
+        小間距1_ch.Checked = False
+        中間距1_ch.Checked = False
+        大間距1_ch.Checked = True
+        MyModule1.間距設定存檔_3()
+        Set_使用者清單()
+    End Sub
+
+    ''' <summary>Writes the visible columns of the list into a new Excel sheet and shows it.</summary>
+    Private Sub 導出_bt_Click(sender As Object, e As EventArgs) Handles 導出_bt.Click
+        xlApp = New Microsoft.Office.Interop.Excel.Application
+        Dim 活頁簿 As Microsoft.Office.Interop.Excel.Workbook = xlApp.Workbooks.Add()
+        xlSheet = CType(活頁簿.Worksheets(1), Microsoft.Office.Interop.Excel.Worksheet)
+        資料寬度 = 0
+        For Each 欄 As DataGridViewColumn In 清單_dgv.Columns
+            If 欄.Visible Then
+                資料寬度 += 1
+                xlSheet.Cells(1, 資料寬度).Value = 欄.HeaderText
+                For 資料長度 = 0 To 清單_dgv.Rows.Count - 1
+                    xlSheet.Cells(資料長度 + 2, 資料寬度).Value = 清單_dgv.Item(欄.Index, 資料長度).Value.ToString
+                Next
+            End If
+        Next
+        xlApp.Visible = True
     End Sub
 End Class

@@ -417,7 +417,7 @@ Partial Public Class 合約報價單審核
     ''' Sums the selected cells of the summary grid into the status bar of the main form. Only the
     ''' first selected cell's column is checked against columns 4 to 6.
     ''' </summary>
-    Private Sub 報價總表_dgv_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub 報價總表_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 報價總表_dgv.MouseUp
 
         ' A single-cell selection clears the flag. After a selection starts outside columns 4 to
         ' 6, the total stays 0 until one cell is selected again.

@@ -1,7 +1,7 @@
 Partial Public Class 合約報價單審核
     Inherits System.Windows.Forms.Form
 
-    Private Sub 報價明細表_dgv_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub 報價明細表_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 報價明細表_dgv.MouseUp
         If 報價明細表_dgv.SelectedCells.Count = 1 Then 已超出 = False
 
         If 報價明細表_dgv.SelectedCells.Count > 0 Then

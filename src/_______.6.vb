@@ -113,7 +113,7 @@ Partial Public Class 合約報價單審核
 #End Region
 
 #Region "合約報價試算表"
-    Private Sub 試算表_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 試算表_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 試算表_cb.SelectedIndexChanged
         PA = 合約編號_tb.Text
         PA2 = 表號_tb.Text
 
@@ -133,7 +133,7 @@ Partial Public Class 合約報價單審核
 #End Region
 
 #Region "合約報價試算控制表"
-    Private Sub 樓層_迴路_cb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 樓層_迴路_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 樓層_迴路_cb.SelectedIndexChanged
 
         PA = 合約編號_tb.Text
         PA2 = 表號_tb.Text
@@ -166,7 +166,7 @@ Partial Public Class 合約報價單審核
 #Region "合約報價試算表新增修改試算表名稱"
 
     ''新增試算表
-    Private Sub 新增試算表_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 新增試算表_bt_Click(sender As Object, e As EventArgs) Handles 新增試算表_bt.Click
 
         If 合約編號_tb.Text = "" Then
             ' Any language setting other than 繁體中文 shows the Indonesian message.
@@ -241,7 +241,7 @@ Partial Public Class 合約報價單審核
 
     End Sub
     ''修改試算表名稱
-    Private Sub 修改試算表名稱_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 修改試算表名稱_bt_Click(sender As Object, e As EventArgs) Handles 修改試算表名稱_bt.Click
 
         PA = 合約編號_tb.Text
 
@@ -279,7 +279,7 @@ Partial Public Class 合約報價單審核
 
 #Region "合約試算表新增修改樓層_迴圈&新增物件"
 
-    Private Sub 新增物件_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 新增物件_bt_Click(sender As Object, e As EventArgs) Handles 新增物件_bt.Click
         ' One worksheet holds at most 40 floor/circuit sections, counted from the control grid's
         ' rows.
         If 試算控制表_dgv.Rows.Count = 40 Then
@@ -357,7 +357,7 @@ Partial Public Class 合約報價單審核
         conn.Close()
     End Sub
 
-    Private Sub 修改樓層_迴圈_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 修改樓層_迴圈_bt_Click(sender As Object, e As EventArgs) Handles 修改樓層_迴圈_bt.Click
 
         PA = 合約編號_tb.Text
         PA2 = 表號_tb.Text
@@ -398,7 +398,7 @@ Partial Public Class 合約報價單審核
 
 
 #Region "建立試算明細表"
-    Private Sub 材料加入1_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 材料加入1_bt_Click(sender As Object, e As EventArgs) Handles 材料加入1_bt.Click
 
         If 合約編號_tb.Text = "" Then
             If 全域變數.系統語言 = "繁體中文" Then
@@ -463,7 +463,7 @@ Partial Public Class 合約報價單審核
     ''' Checking this box always ends with direct input on and the calculator off, so the grid edits
     ''' on Enter.
     ''' </summary>
-    Private Sub 直接輸入_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 直接輸入_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 直接輸入_ch.Click
         直接輸入_ch.Checked = True
         使用計算機_ch.Checked = False
 
@@ -479,7 +479,7 @@ Partial Public Class 合約報價單審核
     ''' Checking this box always ends with the calculator on and direct input off, so cells open for
     ''' editing only on F2.
     ''' </summary>
-    Private Sub 使用計算機_ch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 使用計算機_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 使用計算機_ch.Click
         直接輸入_ch.Checked = False
         使用計算機_ch.Checked = True
 
@@ -561,7 +561,7 @@ Partial Public Class 合約報價單審核
 
 
     End Sub
-    Private Sub 存檔_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 存檔_bt_Click(sender As Object, e As EventArgs) Handles 存檔_bt.Click
         ' The completion message follows the save call.
         Call 存檔()
 

@@ -190,8 +190,8 @@ Partial Public Class 系統通用變數管理
         ' as well.
         SQL_系統預測值修改()
         密碼時限 = 密碼重設天數_tb.Text
-        行政採購簽核級別基數 = NUP_2.Value
-        建築採購簽核級別基數 = NUP_1.Value
+        行政採購簽核級別基數 = NUP_1.Value
+        建築採購簽核級別基數 = NUP_2.Value
         比例1 = NUP_3.Value
         比例2 = NUP_4.Value
         比例3 = NUP_5.Value

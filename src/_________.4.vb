@@ -124,20 +124,20 @@ Partial Public Class 營運成本收支決算表
     ''' a new DataSet. None has an initializer, so each stays Nothing until a constructor assigns
     ''' it.
     ''' </summary>
-    Private ReadOnly ds As DataSet
-    Private ReadOnly ds1 As DataSet
-    Private ReadOnly ds2 As DataSet
-    Private ReadOnly ds3 As DataSet
-    Private ReadOnly ds4 As DataSet
-    Private ReadOnly ds5 As DataSet
-    Private ReadOnly ds9 As DataSet
-    Private ReadOnly ds10 As DataSet
-    Private ReadOnly ds11 As DataSet
-    Private ReadOnly ds12 As DataSet
+    Private ReadOnly ds As New DataSet
+    Private ReadOnly ds1 As New DataSet
+    Private ReadOnly ds2 As New DataSet
+    Private ReadOnly ds3 As New DataSet
+    Private ReadOnly ds4 As New DataSet
+    Private ReadOnly ds5 As New DataSet
+    Private ReadOnly ds9 As New DataSet
+    Private ReadOnly ds10 As New DataSet
+    Private ReadOnly ds11 As New DataSet
+    Private ReadOnly ds12 As New DataSet
     ''' <summary>
     ''' Unlike the fields above, ds13 is not ReadOnly, so any member can replace it with a new
     ''' DataSet at any time. Code that keeps an earlier reference to it may then hold an outdated
     ''' DataSet.
     ''' </summary>
-    Dim ds13 As DataSet
+    Dim ds13 As New DataSet
 End Class

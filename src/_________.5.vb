@@ -6,6 +6,14 @@ Partial Public Class 營運成本收支決算表
     ''' the query, so Set_清單 runs Set_DGV2開始 and SQL_營運報表_查詢清單 first. Columns are styled by
     ''' position, so the query's column order must match these indices.
     ''' </summary>
+    Private Sub Set_DGV2開始()
+        主表_dgv.DataSource = Nothing
+        ds2.Clear()
+        主表_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+        主表_dgv.ColumnHeadersHeight = 50
+        主表_dgv.AllowUserToAddRows = False
+    End Sub
+
     Private Sub Set_DGV2結束()
         cmd.Connection = conn
         cmd.CommandText = SQL1 'SQL語法

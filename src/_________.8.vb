@@ -285,7 +285,7 @@ Partial Public Class 營運成本收支決算表
 
     End Sub
 
-    Private Sub 營運成本收支決算表_Load(sender As Object, e As EventArgs)
+    Private Sub 營運成本收支決算表_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         介面 = "H305"
         ' Language texts and 表頭 are loaded before any list is filled, because the lists look up
         ' columns by those header texts.
@@ -317,7 +317,7 @@ Partial Public Class 營運成本收支決算表
         格式設定()
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 年份_cb.SelectedIndexChanged
         ' This repeats the full reload and formatting from Load, so the formatting always works on
         ' fresh numbers.
         Set_清單()
@@ -336,7 +336,7 @@ Partial Public Class 營運成本收支決算表
         格式設定()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 重新整理_bt.Click
         ' This is the same full reload as above.
         Set_清單()
         Set_清單1()
@@ -354,7 +354,7 @@ Partial Public Class 營運成本收支決算表
         格式設定()
     End Sub
 
-    Private Sub 主表_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 主表_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 主表_dgv.RowPostPaint
 
         Dim blackpen As New Pen(Color.Blue, 2)
         Dim redpen As New Pen(Color.Red, 2)
@@ -414,7 +414,7 @@ Partial Public Class 營運成本收支決算表
     ''' <summary>
     ''' This follows the same rules as 主表_dgv_RowPostPaint, for 月1_dgv.
     ''' </summary>
-    Private Sub 月1_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 月1_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月1_dgv.RowPostPaint
 
 
         Dim blackpen As New Pen(Color.Blue, 2)
@@ -471,7 +471,7 @@ Partial Public Class 營運成本收支決算表
     ''' <summary>
     ''' This follows the same rules as 主表_dgv_RowPostPaint, for 月2_dgv.
     ''' </summary>
-    Private Sub 月2_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs)
+    Private Sub 月2_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月2_dgv.RowPostPaint
 
 
         Dim blackpen As New Pen(Color.Blue, 2)

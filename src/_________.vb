@@ -515,4 +515,8 @@ Public Class 合約文件簽核控制表
         SQL4 = " AND (保固簽回 = 0 OR 保固簽回 IS NULL)"
         Set_合約清單()
     End Sub
+    Private Sub 查詢_bt_Click(sender As Object, e As EventArgs) Handles 查詢_bt.Click
+        Set_合約清單()
+    End Sub
+
 End Class

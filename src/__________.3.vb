@@ -404,6 +404,60 @@ Partial Public Class 營運成本收支單一覽表
         MsgBox(對話框(0))
     End Sub
 
+    Private Sub 重新讀取ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 重新讀取ToolStripMenuItem.Click
+        Set_清單1()
+        Set_清單2()
+        彙總計算()
+    End Sub
+
+    ''' <summary>Sheet layout shared by both exports: fonts, title and header rows, column widths.</summary>
+    Private Sub AA(myExcel As Excel.Application, xlSheet As Worksheet)
+        xlSheet.Cells.Select()
+        With myExcel.Selection.Font
+            .Name = "微軟正黑體"
+            .Size = 10
+        End With
+        xlSheet.Range("A1:I1").Select()
+        With myExcel.Selection
+            .Font.Size = 14
+            .Font.Bold = True
+            .RowHeight = 30
+        End With
+        xlSheet.Range("A2:I2").Select()
+        With myExcel.Selection
+            .Font.Bold = True
+            .HorizontalAlignment = Constants.xlCenter
+            .Interior.Color = RGB(221, 235, 247)
+        End With
+        xlSheet.Columns("A:A").ColumnWidth = 12
+        xlSheet.Columns("B:D").ColumnWidth = 22
+        xlSheet.Columns("E:I").ColumnWidth = 14
+    End Sub
+
+    ''' <summary>Detail sheet: amounts D:H as money, borders from row 2 to the total row N1 + 2.</summary>
+    Private Sub BB(myExcel As Excel.Application, xlSheet As Worksheet)
+        xlSheet.Columns("C:C").ColumnWidth = 40
+        xlSheet.Range("D3:H" & CStr(N1 + 2)).NumberFormatLocal = "#,##0.00"
+        表格框線(xlSheet.Range("A2:I" & CStr(N1 + 2)))
+        xlSheet.Range("A" & CStr(N1 + 2) & ":I" & CStr(N1 + 2)).Font.Bold = True
+    End Sub
+
+    ''' <summary>Summary sheet: the shared layout, amounts E:I as money, borders down to the total row.</summary>
+    Private Sub CC(myExcel As Excel.Application, xlSheet As Worksheet)
+        AA(myExcel, xlSheet)
+        xlSheet.Range("E3:I" & CStr(N1 + 2)).NumberFormatLocal = "#,##0.00"
+        表格框線(xlSheet.Range("A2:I" & CStr(N1 + 2)))
+        xlSheet.Range("A" & CStr(N1 + 2) & ":I" & CStr(N1 + 2)).Font.Bold = True
+    End Sub
+
+    Private Sub 表格框線(範圍 As Range)
+        For Each 邊 As XlBordersIndex In {XlBordersIndex.xlEdgeLeft, XlBordersIndex.xlEdgeTop, XlBordersIndex.xlEdgeBottom, XlBordersIndex.xlEdgeRight,
+                                          XlBordersIndex.xlInsideVertical, XlBordersIndex.xlInsideHorizontal}
+            範圍.Borders(邊).LineStyle = XlLineStyle.xlContinuous
+            範圍.Borders(邊).Weight = XlBorderWeight.xlThin
+        Next
+    End Sub
+
     Private Shared Function NewMethod(xlBook As Excel.Workbook) As Excel.Worksheet
         Return xlBook.Worksheets.Add(Missing.Value, Missing.Value, Missing.Value, Missing.Value)
     End Function

@@ -15,7 +15,7 @@ Partial Public Class 採購單編輯
     '如果沒有「採購單號」則不可選擇「列印成詢價單」按鈕!!!
     '把所有資料匯入到EXCEL範本
     Dim N1 As Integer
-    Private Sub 列印成詢價單_bt_Click(sender As Object, e As EventArgs)
+    Private Sub 列印成詢價單_bt_Click(sender As Object, e As EventArgs) Handles 列印成詢價單_bt.Click
         Dim j As Integer
         If 採購單號_tb.Text = "" Then
             MsgBox(對話框(2))

@@ -57,4 +57,5 @@ Public Module 全域變數
     Public DTP, DTP1, DTP2, DTP3 As String
     Public AAA1, AAA2, AAA3, AAA4, AAA5, AAA6, AAA7, AAA8 As String
     Public 列印用SQL, 列印用SQL2, PPAA As String
+    Public NUM1 As Integer
 End Module

@@ -1,0 +1,716 @@
+-- Schema of catalog MIVETRO-GPS-ERP-SYS (SQL Server). The SQL Server stand-in (stubs/SqlServer) creates the catalog
+-- from this script the first time it is opened.
+
+CREATE TABLE [BOM表控制] (
+    [流水號] nvarchar(100) NULL,
+    [項目] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [BOM表明細] (
+    [料號] nvarchar(100) NULL,
+    [項次] int NULL,
+    [項目] nvarchar(100) NULL,
+    [單位] nvarchar(100) NULL,
+    [數量] float NULL,
+    [控制流水號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [FTP資料夾管理] (
+    [資料夾名稱] nvarchar(100) NULL,
+    [指定頁面] nvarchar(100) NULL,
+    [備註] nvarchar(max) NULL,
+    [指定] int NULL
+)
+GO
+CREATE TABLE [FTP資料庫管理] (
+    [地區] nvarchar(100) NULL,
+    [FTP地址] nvarchar(max) NULL,
+    [FTP帳號] nvarchar(100) NULL,
+    [FTP密碼] nvarchar(100) NULL,
+    [FTP物理位置] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [HX主管簽名檔管理] (
+    [簽名檔圖片] varbinary(max) NULL,
+    [圖片流水號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [HX空白圖片] (
+    [選擇] varbinary(max) NULL
+)
+GO
+CREATE TABLE [HX選擇按鈕] (
+    [選擇] varbinary(max) NULL,
+    [對應] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [使用者權限管理表] (
+    [帳號] nvarchar(50) NOT NULL PRIMARY KEY,
+    [姓名] nvarchar(100) NULL,
+    [級別] nvarchar(100) NULL,
+    [ID卡號] nvarchar(100) NULL,
+    [部門] nvarchar(100) NULL,
+    [職稱] nvarchar(100) NULL,
+    [密碼] nvarchar(100) NULL,
+    [課別] nvarchar(100) NULL,
+    [組別] nvarchar(100) NULL,
+    [CC01] bit NOT NULL DEFAULT 0,
+    [CC02] bit NOT NULL DEFAULT 0,
+    [CC03] bit NOT NULL DEFAULT 0,
+    [CC04] bit NOT NULL DEFAULT 0,
+    [CC05] bit NOT NULL DEFAULT 0,
+    [CC06] bit NOT NULL DEFAULT 0,
+    [CC07] bit NOT NULL DEFAULT 0,
+    [CC08] bit NOT NULL DEFAULT 0,
+    [CC09] bit NOT NULL DEFAULT 0,
+    [CC10] bit NOT NULL DEFAULT 0,
+    [CC11] bit NOT NULL DEFAULT 0,
+    [CC12] bit NOT NULL DEFAULT 0,
+    [CC13] bit NOT NULL DEFAULT 0,
+    [CC14] bit NOT NULL DEFAULT 0,
+    [CC15] bit NOT NULL DEFAULT 0,
+    [CC16] bit NOT NULL DEFAULT 0,
+    [CC17] bit NOT NULL DEFAULT 0,
+    [CC18] bit NOT NULL DEFAULT 0,
+    [CC19] bit NOT NULL DEFAULT 0,
+    [CC20] bit NOT NULL DEFAULT 0,
+    [CC21] bit NOT NULL DEFAULT 0,
+    [CC22] bit NOT NULL DEFAULT 0,
+    [CC23] bit NOT NULL DEFAULT 0,
+    [CC24] bit NOT NULL DEFAULT 0,
+    [CC25] bit NOT NULL DEFAULT 0,
+    [CC26] bit NOT NULL DEFAULT 0,
+    [CC27] bit NOT NULL DEFAULT 0,
+    [CC28] bit NOT NULL DEFAULT 0,
+    [CC29] bit NOT NULL DEFAULT 0,
+    [CC30] bit NOT NULL DEFAULT 0,
+    [CC31] bit NOT NULL DEFAULT 0,
+    [CC32] bit NOT NULL DEFAULT 0,
+    [CC33] bit NOT NULL DEFAULT 0,
+    [CC34] bit NOT NULL DEFAULT 0,
+    [CC35] bit NOT NULL DEFAULT 0,
+    [CC36] bit NOT NULL DEFAULT 0,
+    [CC37] bit NOT NULL DEFAULT 0,
+    [CC38] bit NOT NULL DEFAULT 0,
+    [CC39] bit NOT NULL DEFAULT 0,
+    [CC40] bit NOT NULL DEFAULT 0,
+    [CC41] bit NOT NULL DEFAULT 0,
+    [CC42] bit NOT NULL DEFAULT 0,
+    [CC43] bit NOT NULL DEFAULT 0,
+    [CC44] bit NOT NULL DEFAULT 0,
+    [CC45] bit NOT NULL DEFAULT 0,
+    [CC46] bit NOT NULL DEFAULT 0,
+    [CC47] bit NOT NULL DEFAULT 0,
+    [CC48] bit NOT NULL DEFAULT 0,
+    [CC49] bit NOT NULL DEFAULT 0,
+    [CC50] bit NOT NULL DEFAULT 0,
+    [CC51] bit NOT NULL DEFAULT 0,
+    [CC52] bit NOT NULL DEFAULT 0,
+    [CC53] bit NOT NULL DEFAULT 0,
+    [CC54] bit NOT NULL DEFAULT 0,
+    [CC55] bit NOT NULL DEFAULT 0,
+    [CC56] bit NOT NULL DEFAULT 0,
+    [CC57] bit NOT NULL DEFAULT 0,
+    [CC58] bit NOT NULL DEFAULT 0,
+    [CC59] bit NOT NULL DEFAULT 0,
+    [CC60] bit NOT NULL DEFAULT 0,
+    [CC61] bit NOT NULL DEFAULT 0,
+    [CC62] bit NOT NULL DEFAULT 0,
+    [CC63] bit NOT NULL DEFAULT 0,
+    [CC64] bit NOT NULL DEFAULT 0,
+    [CC65] bit NOT NULL DEFAULT 0,
+    [CC66] bit NOT NULL DEFAULT 0,
+    [CC67] bit NOT NULL DEFAULT 0,
+    [CC68] bit NOT NULL DEFAULT 0,
+    [CC69] bit NOT NULL DEFAULT 0,
+    [CC70] bit NOT NULL DEFAULT 0,
+    [CC71] bit NOT NULL DEFAULT 0,
+    [CC72] bit NOT NULL DEFAULT 0,
+    [CC73] bit NOT NULL DEFAULT 0,
+    [CC74] bit NOT NULL DEFAULT 0,
+    [CC75] bit NOT NULL DEFAULT 0,
+    [CC76] bit NOT NULL DEFAULT 0,
+    [CC77] bit NOT NULL DEFAULT 0,
+    [CC78] bit NOT NULL DEFAULT 0,
+    [CC79] bit NOT NULL DEFAULT 0,
+    [CC80] bit NOT NULL DEFAULT 0,
+    [CC81] bit NOT NULL DEFAULT 0,
+    [CC82] bit NOT NULL DEFAULT 0,
+    [CC83] bit NOT NULL DEFAULT 0,
+    [CC84] bit NOT NULL DEFAULT 0,
+    [CC85] bit NOT NULL DEFAULT 0,
+    [CC86] bit NOT NULL DEFAULT 0,
+    [CC87] bit NOT NULL DEFAULT 0,
+    [CC88] bit NOT NULL DEFAULT 0,
+    [CC89] bit NOT NULL DEFAULT 0,
+    [CC90] bit NOT NULL DEFAULT 0,
+    [CC91] bit NOT NULL DEFAULT 0,
+    [CC92] bit NOT NULL DEFAULT 0,
+    [CC93] bit NOT NULL DEFAULT 0,
+    [CC94] bit NOT NULL DEFAULT 0,
+    [CC95] bit NOT NULL DEFAULT 0,
+    [CC96] bit NOT NULL DEFAULT 0,
+    [CC97] bit NOT NULL DEFAULT 0,
+    [CC98] bit NOT NULL DEFAULT 0,
+    [CC99] bit NOT NULL DEFAULT 0,
+    [CC100] bit NOT NULL DEFAULT 0,
+    [CC101] bit NOT NULL DEFAULT 0,
+    [CC102] bit NOT NULL DEFAULT 0,
+    [CC103] bit NOT NULL DEFAULT 0,
+    [CC104] bit NOT NULL DEFAULT 0,
+    [CC105] bit NOT NULL DEFAULT 0,
+    [CC106] bit NOT NULL DEFAULT 0,
+    [CC107] bit NOT NULL DEFAULT 0,
+    [CC108] bit NOT NULL DEFAULT 0,
+    [CC109] bit NOT NULL DEFAULT 0,
+    [CC110] bit NOT NULL DEFAULT 0,
+    [CC111] bit NOT NULL DEFAULT 0,
+    [CC112] bit NOT NULL DEFAULT 0,
+    [CC113] bit NOT NULL DEFAULT 0,
+    [CC114] bit NOT NULL DEFAULT 0,
+    [CC115] bit NOT NULL DEFAULT 0,
+    [CC116] bit NOT NULL DEFAULT 0,
+    [CC117] bit NOT NULL DEFAULT 0,
+    [CC118] bit NOT NULL DEFAULT 0,
+    [CC119] bit NOT NULL DEFAULT 0,
+    [CC120] bit NOT NULL DEFAULT 0,
+    [CC121] bit NOT NULL DEFAULT 0,
+    [CC122] bit NOT NULL DEFAULT 0,
+    [CC123] bit NOT NULL DEFAULT 0,
+    [CC124] bit NOT NULL DEFAULT 0,
+    [CC125] bit NOT NULL DEFAULT 0,
+    [CC126] bit NOT NULL DEFAULT 0,
+    [CC127] bit NOT NULL DEFAULT 0,
+    [CC128] bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE [供應商資料表] (
+    [公司名] nvarchar(100) NULL,
+    [供應商簡稱] nvarchar(100) NULL,
+    [公司地址] nvarchar(max) NULL,
+    [公司電話1] nvarchar(100) NULL,
+    [聯繫人1郵箱] nvarchar(100) NULL,
+    [供應商編碼] nvarchar(100) NULL,
+    [公司傳真1] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [供應商類別管理] (
+    [編碼] nvarchar(100) NULL,
+    [類別] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [倉儲分區控制表] (
+    [倉名] nvarchar(100) NULL,
+    [倉級] nvarchar(100) NULL,
+    [CXL] nvarchar(100) NULL,
+    [倉名編號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [倉儲明細執行單號] (
+    [執行單號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [倉儲明細表] (
+    [執行單號] nvarchar(100) NULL,
+    [資料流水號] nvarchar(100) NULL,
+    [料號] nvarchar(100) NULL,
+    [備註] nvarchar(max) NULL,
+    [審核人] nvarchar(100) NULL,
+    [審核日期] nvarchar(100) NULL,
+    [倉級] nvarchar(100) NULL,
+    [使用位置] nvarchar(100) NULL,
+    [入庫] float NULL,
+    [出庫] float NULL,
+    [倉名編號] nvarchar(100) NULL,
+    [申請人] nvarchar(100) NULL,
+    [申請日期] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [合約報價係數] (
+    [流水號] nvarchar(100) NULL,
+    [合約號碼] nvarchar(100) NULL,
+    [項目] nvarchar(100) NULL,
+    [單位] nvarchar(100) NULL,
+    [係數] float NULL
+)
+GO
+CREATE TABLE [合約報價明細表] (
+    [合約編號] nvarchar(100) NULL,
+    [流水號] nvarchar(100) NULL,
+    [料號] nvarchar(100) NULL,
+    [排序] int NULL,
+    [ITEM] nvarchar(100) NULL,
+    [DESCRIPTION] nvarchar(max) NULL,
+    [UNIT] nvarchar(100) NULL,
+    [QTY] float NULL,
+    [實際數量] float NULL,
+    [REMARKS] nvarchar(max) NULL,
+    [UNIT PRICE] float NULL,
+    [AMOUNT] float NULL,
+    [工資成本單價] float NULL,
+    [工資報價單價] float NULL,
+    [材料成本單價] float NULL,
+    [材料報價單價] float NULL,
+    [材料係數] float NULL,
+    [不計] bit NOT NULL DEFAULT 0,
+    [D1] nvarchar(100) NULL,
+    [D2] nvarchar(100) NULL,
+    [D3] nvarchar(100) NULL,
+    [D4] nvarchar(100) NULL,
+    [D5] nvarchar(100) NULL,
+    [D6] nvarchar(100) NULL,
+    [D7] nvarchar(100) NULL,
+    [D8] nvarchar(100) NULL,
+    [預設] bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE [合約報價總表] (
+    [合約編號] nvarchar(100) NULL,
+    [流水號] nvarchar(100) NULL,
+    [排序] int NULL,
+    [ITEM] nvarchar(100) NULL,
+    [DESCRIPTION] nvarchar(max) NULL,
+    [UNIT] nvarchar(100) NULL,
+    [QTY] float NULL,
+    [UNIT PRICE] float NULL,
+    [AMOUNT] float NULL,
+    [REMARKS] nvarchar(max) NULL,
+    [明細連動] bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE [合約控制表] (
+    [合約編號] nvarchar(100) NULL,
+    [工程名稱_中] nvarchar(100) NULL,
+    [工程名稱_英] nvarchar(100) NULL,
+    [工程主管] nvarchar(100) NULL,
+    [合約停止] bit NOT NULL DEFAULT 0,
+    [預付款] float NULL,
+    [到貨款] float NULL,
+    [施工款] float NULL,
+    [驗收款] float NULL,
+    [保留款] float NULL,
+    [驗收結果] bit NOT NULL DEFAULT 0,
+    [報價放行] bit NOT NULL DEFAULT 0,
+    [保固簽回] bit NOT NULL DEFAULT 0,
+    [驗收簽回] bit NOT NULL DEFAULT 0,
+    [合約簽回] bit NOT NULL DEFAULT 0,
+    [報價簽回] bit NOT NULL DEFAULT 0,
+    [利潤比1] float NULL,
+    [客戶名稱] nvarchar(100) NULL,
+    [約號甲方] nvarchar(100) NULL,
+    [報價說明] nvarchar(max) NULL,
+    [驗收開始日期] nvarchar(100) NULL,
+    [驗收完成日期] nvarchar(100) NULL,
+    [驗收備註] nvarchar(max) NULL,
+    [保固地址] nvarchar(max) NULL,
+    [結案備註] nvarchar(max) NULL,
+    [工地驗收備註] nvarchar(max) NULL,
+    [簽回檔圖庫] nvarchar(100) NULL,
+    [追加減] float NULL,
+    [結算金額] float NULL,
+    [已請款] float NULL,
+    [剩餘款] float NULL,
+    [保固期限] nvarchar(100) NULL,
+    [預估工資成本] float NULL,
+    [預估工資報價] float NULL,
+    [工資利潤比] float NULL,
+    [預估材料成本] float NULL,
+    [預估材料報價] float NULL,
+    [材料利潤比] float NULL,
+    [總成本] float NULL,
+    [總報價] float NULL,
+    [利潤比2] float NULL,
+    [預估利潤] float NULL,
+    [請款簽回] bit NOT NULL DEFAULT 0,
+    [其他文件] nvarchar(100) NULL,
+    [約號排序] nvarchar(100) NULL,
+    [約號尾序] nvarchar(100) NULL,
+    [合約種類] nvarchar(100) NULL,
+    [合約種類_英] nvarchar(100) NULL,
+    [負責人A] nvarchar(100) NULL,
+    [工程地點] nvarchar(100) NULL,
+    [客戶地址] nvarchar(max) NULL,
+    [我司名稱] nvarchar(100) NULL,
+    [負責人B] nvarchar(100) NULL,
+    [我司地址] nvarchar(max) NULL,
+    [工程總價] float NULL,
+    [第一期比例] float NULL,
+    [第二期比例] float NULL,
+    [第三期比例] float NULL,
+    [第四期比例] float NULL,
+    [第五期比例] float NULL,
+    [工期] nvarchar(100) NULL,
+    [逾期_中] nvarchar(100) NULL,
+    [最高扣罰_中] nvarchar(100) NULL,
+    [逾期_英] nvarchar(100) NULL,
+    [最高扣罰_英] nvarchar(100) NULL,
+    [減價] float NULL,
+    [工程廠區] nvarchar(100) NULL,
+    [頁數] int NULL,
+    [立約日期] nvarchar(100) NULL,
+    [工程期] nvarchar(100) NULL,
+    [折讓比例] float NULL,
+    [歸零位數] int NULL,
+    [稅前歸零] nvarchar(100) NULL,
+    [稅後歸零] nvarchar(100) NULL,
+    [幣別] nvarchar(100) NULL,
+    [執行驗收] bit NOT NULL DEFAULT 0,
+    [開始保固] bit NOT NULL DEFAULT 0,
+    [報價完成] bit NOT NULL DEFAULT 0,
+    [簽回] bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE [合約明細表] (
+    [合約編號] nvarchar(100) NULL,
+    [期數] int NULL,
+    [細項] nvarchar(100) NULL,
+    [內容] nvarchar(max) NULL,
+    [比例] float NULL,
+    [金額] float NULL
+)
+GO
+CREATE TABLE [合約種類表] (
+    [中] nvarchar(100) NULL,
+    [英] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [合約試算分表] (
+    [合約編號] nvarchar(100) NULL,
+    [試算表] nvarchar(100) NULL,
+    [表號] nvarchar(100) NULL,
+    [係數] float NULL
+)
+GO
+CREATE TABLE [合約試算控制表] (
+    [合約編號] nvarchar(100) NULL,
+    [表頭] nvarchar(100) NULL,
+    [樓層/迴路] nvarchar(100) NULL,
+    [表號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [合約試算明細表] (
+    [合約編號] nvarchar(100) NULL,
+    [流水號] nvarchar(100) NULL,
+    [料號] nvarchar(100) NULL,
+    [係數] float NULL,
+    [Total] float NULL,
+    [表號] nvarchar(100) NULL,
+    [A1] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [年份清單] (
+    [年份] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [授權碼資料表] (
+    [授權碼] nvarchar(100) NULL,
+    [授權人] nvarchar(100) NULL,
+    [授權功能] nvarchar(100) NULL,
+    [已使用] bit NOT NULL DEFAULT 0,
+    [驗證碼] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [採購單控制表] (
+    [請購單號] nvarchar(100) NULL,
+    [採購單號] nvarchar(100) NULL,
+    [核准日期] nvarchar(100) NULL,
+    [供應商編號] nvarchar(100) NULL,
+    [需求日期] nvarchar(100) NULL,
+    [使用地點] nvarchar(100) NULL,
+    [核對日期] nvarchar(100) NULL,
+    [DISC] float NULL,
+    [稅] bit NOT NULL DEFAULT 0,
+    [PPN] float NULL,
+    [核對員] nvarchar(100) NULL,
+    [核准] nvarchar(100) NULL,
+    [一級核准] nvarchar(100) NULL,
+    [詢價員] nvarchar(100) NULL,
+    [尋價日期] nvarchar(100) NULL,
+    [圖片編碼] nvarchar(100) NULL,
+    [驗證碼] nvarchar(100) NULL,
+    [一級核准核准日期] nvarchar(100) NULL,
+    [採購員] nvarchar(100) NULL,
+    [採購日期] nvarchar(100) NULL,
+    [一級核准簽名檔編號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [採購單明細表] (
+    [請購單號] nvarchar(100) NULL,
+    [採購單號] nvarchar(100) NULL,
+    [合約號] nvarchar(100) NULL,
+    [群組碼] nvarchar(100) NULL,
+    [料號原則] nvarchar(100) NULL,
+    [料號] nvarchar(100) NULL,
+    [項次] int NULL,
+    [數量] float NULL,
+    [單價] float NULL,
+    [採購日] nvarchar(100) NULL,
+    [品名] nvarchar(100) NULL,
+    [規格] nvarchar(100) NULL,
+    [備註] nvarchar(max) NULL,
+    [單位] nvarchar(100) NULL,
+    [已收貨] bit NOT NULL DEFAULT 0,
+    [收貨人] nvarchar(100) NULL,
+    [收貨日期] nvarchar(100) NULL,
+    [已入庫] bit NOT NULL DEFAULT 0,
+    [指定入庫單號] nvarchar(100) NULL,
+    [申請人] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [樣品採購單控制表] (
+    [請購單號] nvarchar(100) NULL,
+    [行政物料請購單號] nvarchar(100) NULL,
+    [驗證碼] nvarchar(100) NULL,
+    [核准] nvarchar(100) NULL,
+    [供應商編號] nvarchar(100) NULL,
+    [需求日期] nvarchar(100) NULL,
+    [使用地點] nvarchar(100) NULL,
+    [核對日期] nvarchar(100) NULL,
+    [DISC] float NULL,
+    [稅] bit NOT NULL DEFAULT 0,
+    [PPN] float NULL,
+    [核對員] nvarchar(100) NULL,
+    [詢價員] nvarchar(100) NULL,
+    [尋價日期] nvarchar(100) NULL,
+    [圖片編碼] nvarchar(100) NULL,
+    [一級核准] nvarchar(100) NULL,
+    [一級核准核准日期] nvarchar(100) NULL,
+    [核准日期] nvarchar(100) NULL,
+    [採購員] nvarchar(100) NULL,
+    [採購日期] nvarchar(100) NULL,
+    [一級核准簽名檔編號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [樣品採購單明細表] (
+    [行政物料請購單號] nvarchar(100) NULL,
+    [項次] int NULL,
+    [品名] nvarchar(100) NULL,
+    [規格] nvarchar(100) NULL,
+    [備註] nvarchar(max) NULL,
+    [單價] float NULL,
+    [數量] float NULL,
+    [單位] nvarchar(100) NULL,
+    [申請人] nvarchar(100) NULL,
+    [樣品請購單號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [樣品請購單控制表] (
+    [請購單號] nvarchar(100) NULL,
+    [轉採] bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE [樣品請購單明細表] (
+    [請購單號] nvarchar(100) NULL,
+    [項次] int NULL,
+    [品名] nvarchar(100) NULL,
+    [規格] nvarchar(100) NULL,
+    [備註] nvarchar(max) NULL,
+    [數量] float NULL,
+    [單位] nvarchar(100) NULL,
+    [用途] nvarchar(100) NULL,
+    [已採購] bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE [版本號管理] (
+    [系統認證版本號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [物料圖庫] (
+    [群組碼] nvarchar(100) NULL,
+    [料號原則] nvarchar(100) NULL,
+    [圖檔] varbinary(max) NULL,
+    [圖片流水號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [物料編碼庫] (
+    [群組碼] nvarchar(100) NULL,
+    [料號原則] nvarchar(100) NULL,
+    [原則說明] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [物料群組] (
+    [群組碼] nvarchar(100) NULL,
+    [群組名稱_中] nvarchar(100) NULL,
+    [群組名稱_英] nvarchar(100) NULL,
+    [群組名稱_印] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [物料群組轉語言] (
+    [群組碼] nvarchar(100) NULL,
+    [群組] nvarchar(100) NULL,
+    [語言] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [物料規格表] (
+    [群組碼] nvarchar(100) NULL,
+    [料號原則] nvarchar(100) NULL,
+    [料號] nvarchar(100) NULL,
+    [A1] nvarchar(100) NULL,
+    [A2] nvarchar(100) NULL,
+    [A3] nvarchar(100) NULL,
+    [A4] nvarchar(100) NULL,
+    [A5] nvarchar(100) NULL,
+    [A6] nvarchar(100) NULL,
+    [A7] nvarchar(100) NULL,
+    [A8] nvarchar(100) NULL,
+    [圖檔編號] nvarchar(100) NULL,
+    [最低庫存量] float NULL,
+    [最高庫存量] float NULL
+)
+GO
+CREATE TABLE [物料資訊控制表] (
+    [群組碼] nvarchar(100) NULL,
+    [料號原則] nvarchar(100) NULL,
+    [品名] nvarchar(100) NULL,
+    [規格庫編號] nvarchar(100) NULL,
+    [規格庫抬頭指定] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [系統介面語言] (
+    [編碼] nvarchar(100) NULL,
+    [控件] nvarchar(100) NULL,
+    [內容] nvarchar(max) NULL,
+    [語言] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [系統綁定電腦資訊] (
+    [MAC碼] nvarchar(100) NULL,
+    [硬碟ID] nvarchar(100) NULL,
+    [硬碟序列] nvarchar(100) NULL,
+    [磁盘型態] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [系統跨部門權限表] (
+    [帳號] nvarchar(50) NULL,
+    [姓名] nvarchar(100) NULL,
+    [職稱] nvarchar(100) NULL,
+    [時效] nvarchar(100) NULL,
+    [授權] bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE [系統閒置時間設定] (
+    [timeExit] int NULL,
+    [timeExit2] int NULL
+)
+GO
+CREATE TABLE [系統預設值] (
+    [密碼重設天數] int NULL,
+    [行政採購二級] float NULL,
+    [建築採購二級] float NULL,
+    [比例1] float NULL,
+    [比例2] float NULL,
+    [比例3] float NULL,
+    [圖片伺服器上限] int NULL
+)
+GO
+CREATE TABLE [規格庫抬頭] (
+    [規格庫抬頭指定] nvarchar(100) NULL,
+    [A1] nvarchar(100) NULL,
+    [A2] nvarchar(100) NULL,
+    [A3] nvarchar(100) NULL,
+    [A4] nvarchar(100) NULL,
+    [A5] nvarchar(100) NULL,
+    [A6] nvarchar(100) NULL,
+    [A7] nvarchar(100) NULL,
+    [A8] nvarchar(100) NULL,
+    [語言] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [請款單] (
+    [合約編號] nvarchar(100) NULL,
+    [請款編號] nvarchar(100) NULL,
+    [期數] int NULL,
+    [請款內容] nvarchar(max) NULL,
+    [請款金額] float NULL,
+    [稅金] float NULL,
+    [請款總額] float NULL,
+    [比例] float NULL,
+    [付款期限] nvarchar(100) NULL,
+    [申請日期] nvarchar(100) NULL,
+    [其他意見] nvarchar(max) NULL
+)
+GO
+CREATE TABLE [請購單控制表] (
+    [請購單號] nvarchar(100) NULL,
+    [合約號] nvarchar(100) NULL,
+    [需求日期] nvarchar(100) NULL,
+    [申請人] nvarchar(100) NULL,
+    [核准人] nvarchar(100) NULL,
+    [核准日期] nvarchar(100) NULL,
+    [乙方] nvarchar(100) NULL,
+    [甲方] nvarchar(100) NULL,
+    [立約日] nvarchar(100) NULL,
+    [序號] nvarchar(100) NULL,
+    [申請日期] nvarchar(100) NULL,
+    [備註] nvarchar(max) NULL,
+    [轉採] bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE [請購單明細表] (
+    [請購單號] nvarchar(100) NULL,
+    [群組碼] nvarchar(100) NULL,
+    [料號] nvarchar(100) NULL,
+    [項次] int NULL,
+    [備註] nvarchar(max) NULL,
+    [數量] float NULL,
+    [單位] nvarchar(100) NULL,
+    [用途] nvarchar(100) NULL,
+    [群組原則] nvarchar(100) NULL,
+    [已採購] bit NOT NULL DEFAULT 0
+)
+GO
+CREATE TABLE [附錄合約] (
+    [合約編號] nvarchar(100) NULL,
+    [附錄編號] nvarchar(100) NULL,
+    [原合約金額] float NULL,
+    [追加減金額] float NULL,
+    [結算總金額] float NULL,
+    [其他內容] nvarchar(max) NULL,
+    [建立日期] nvarchar(100) NULL,
+    [停用] bit NOT NULL DEFAULT 0
+)
+GO
+
+-- Seed rows for a first start.
+INSERT INTO 使用者權限管理表 (帳號, 密碼, 姓名, 部門, 職稱, 級別, CC01, CC02, CC03, CC04, CC05, CC06, CC07, CC08, CC09, CC10, CC11, CC12, CC13, CC14, CC15, CC16, CC17, CC18, CC19, CC20, CC21, CC22, CC23, CC24, CC25, CC26, CC27, CC28, CC29, CC30, CC31, CC32, CC33, CC34, CC35, CC36, CC37, CC38, CC39, CC40, CC41, CC42, CC43, CC44, CC45, CC46, CC47, CC48, CC49, CC50, CC51, CC52, CC53, CC54, CC55, CC56, CC57, CC58, CC59, CC60, CC61, CC62, CC63, CC64, CC65, CC66, CC67, CC68, CC69, CC70, CC71, CC72, CC73, CC74, CC75, CC76, CC77, CC78, CC79, CC80, CC81, CC82, CC83, CC84, CC85, CC86, CC87, CC88, CC89, CC90, CC91, CC92, CC93, CC94, CC95, CC96, CC97, CC98, CC99, CC100, CC101, CC102, CC103, CC104, CC105, CC106, CC107, CC108, CC109, CC110, CC111, CC112, CC113, CC114, CC115, CC116, CC117, CC118, CC119, CC120, CC121, CC122, CC123, CC124, CC125, CC126, CC127, CC128)
+VALUES (N'admin', N'admin123', N'系統管理員', N'管理部', N'系統管理員', N'00', 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
+INSERT INTO 版本號管理 (系統認證版本號) VALUES (N'1.0.0.0')
+INSERT INTO FTP資料庫管理 (地區, FTP地址, FTP帳號, FTP密碼, FTP物理位置) VALUES (N'本地伺服器', N'ftp://127.0.0.1:2121/', N'hxftp', N'hxftp', N'/tmp/hx_ftp/')
+INSERT INTO FTP資料夾管理 (資料夾名稱, 指定頁面, 備註, 指定) VALUES (N'UPLOAD', N'合約文件簽回存檔、工程日報表、會議記錄、部門聯絡函', N'上傳後由資料庫讀入的檔案', 2)
+INSERT INTO FTP資料夾管理 (資料夾名稱, 指定頁面, 備註, 指定) VALUES (N'SYSTEM', N'系統通用變數管理', N'系統檔案', 4)
+INSERT INTO 系統預設值 (密碼重設天數, 行政採購二級, 建築採購二級, 比例1, 比例2, 比例3, 圖片伺服器上限) VALUES (90, 50, 50, 10, 10, 10, 100)
+INSERT INTO 系統閒置時間設定 (timeExit, timeExit2) VALUES (1800, 60)
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'檔案_tsm', N'檔案(&F)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'視窗_tsm', N'視窗(&W)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'結束_tsm', N'結束/End(&X)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'開新視窗_tsm', N'開新視窗(&N)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'重疊顯示_tsm', N'重疊顯示(&C)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'垂直並排_tsm', N'垂直並排(&V)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'水平並排_tsm', N'水平並排(&H)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'個人帳號管理_tsm', N'個人帳號管理')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'低網速模式_ch', N'低網速模式')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'執行進度_tss', N'執行進度')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'繁體中文', N'系統版本', N'系統版本')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'檔案_tsm', N'File(&F)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'視窗_tsm', N'Window(&W)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'結束_tsm', N'Exit(&X)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'開新視窗_tsm', N'New Window(&N)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'重疊顯示_tsm', N'Cascade(&C)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'垂直並排_tsm', N'Tile Vertically(&V)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'水平並排_tsm', N'Tile Horizontally(&H)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'個人帳號管理_tsm', N'Personal Account')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'低網速模式_ch', N'Low network mode')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'執行進度_tss', N'Progress')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'English', N'系統版本', N'System version')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'檔案_tsm', N'Berkas(&F)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'視窗_tsm', N'Jendela(&W)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'結束_tsm', N'Keluar(&X)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'開新視窗_tsm', N'Jendela Baru(&N)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'重疊顯示_tsm', N'Bertumpuk(&C)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'垂直並排_tsm', N'Susun Vertikal(&V)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'水平並排_tsm', N'Susun Horizontal(&H)')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'個人帳號管理_tsm', N'Akun Pribadi')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'低網速模式_ch', N'Mode jaringan lambat')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'執行進度_tss', N'Kemajuan')
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H001', N'Indonesian', N'系統版本', N'Versi sistem')
+GO

@@ -1,0 +1,11 @@
+Partial Module SQL_登入與主程式
+    ''' <summary>
+    ''' Password, name and department of one account, for the sign-in.
+    ''' </summary>
+    Friend Sub SQL_使用者登入資料(ByVal 帳號 As String)
+        ConnOpen()
+        SQL1 = "SELECT 密碼, 姓名, 部門 FROM 使用者權限管理表 WHERE (帳號 = @帳號)"
+        SQL參數("@帳號", 帳號)
+        CmdSet_For_dr()
+    End Sub
+End Module
