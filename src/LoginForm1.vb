@@ -45,15 +45,17 @@ Public Class LoginForm1
             MsgBox(訊息("無法連線到伺服器 : ", "Tidak dapat terhubung ke server : ") & 伺服器區域_cb.Text)
             Exit Sub
         End If
+        Dim 通過 As Boolean
         Try
-            If 登入驗證() Then
-                Me.Hide()
-                HX_VALMELOR_ERP_SYS.Show()
-            End If
+            通過 = 登入驗證()
         Catch ex As Exception
             If conn IsNot Nothing Then conn.Close()
             MsgBox(ex.Message)
         End Try
+        If 通過 Then
+            Me.Hide()
+            HX_VALMELOR_ERP_SYS.Show()
+        End If
     End Sub
 
     ''' <summary>

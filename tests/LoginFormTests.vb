@@ -6,7 +6,7 @@ Public Class LoginFormTests
     <Fact>
     Public Sub 登入視窗顯示伺服器區域帳號與密碼()
         UiThread.Run(Sub()
-                         Dim 登入 = HX_VALMELOR_ERP_SYS.My.MyProject.Forms.LoginForm1
+                         Dim 登入 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.LoginForm1
                          登入.Show()
                          處理訊息()
                          Assert.True(登入.Visible)

@@ -7,3 +7,4 @@ Imports System.Runtime.InteropServices
 <Assembly: ComVisible(False)>
 <Assembly: AssemblyVersion("1.0.0.0")>
 <Assembly: AssemblyFileVersion("1.0.0.0")>
+<Assembly: Runtime.CompilerServices.InternalsVisibleTo("HX_VALMELOR_ERP_SYS.Tests")>
