@@ -1,0 +1,49 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports HX_VALMELOR_ERP_SYS
+
+''' <summary>
+''' Starts the SQL Server stand-in once for the test run (a free port on 127.0.0.1, a fresh data folder, the
+''' program's own schema scripts) and points the program's connection strings at it, as the login does.
+''' </summary>
+Friend Module 測試環境
+    Private 伺服器 As Process
+    Friend 根目錄, 資料目錄, 結構目錄, 伺服器程式 As String
+    Friend 伺服器位址 As String
+
+    Friend Sub 啟動()
+        If 伺服器 IsNot Nothing Then Return
+        根目錄 = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", ".."))
+        結構目錄 = Path.Combine(根目錄, "src", "Database")
+        伺服器程式 = Path.Combine(根目錄, "stubs", "SqlServer", "bin", "Debug", "net48", "SqlServer.exe")
+        資料目錄 = Path.Combine(Path.GetTempPath(), "hx_test_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(資料目錄)
+        Dim 聽 As New TcpListener(IPAddress.Loopback, 0)
+        聽.Start()
+        Dim 埠 = CType(聽.LocalEndpoint, IPEndPoint).Port
+        聽.Stop()
+        伺服器 = Process.Start(New ProcessStartInfo("mono", $"""{伺服器程式}"" {埠} ""{資料目錄}"" ""{結構目錄}""") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True})
+        伺服器.StandardOutput.ReadLine()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() 伺服器.Kill()
+        伺服器位址 = "127.0.0.1," & 埠
+        全域變數.登入人IP = 伺服器位址
+        Global.HX_VALMELOR_ERP_SYS.My.MySettings.Default("伺服器位址") = 伺服器位址
+        SQL_連線字串_正式()
+        SQL_連線字串_正式_工程SQL()
+        SQL_連線字串_正式_管理SQL()
+        SQL_連線字串_正式_LINE_SQL()
+        SQL_連線字串_本機()
+    End Sub
+
+    ''' <summary>Runs a statement with the stand-in's command line, as README tells an administrator to.</summary>
+    Friend Function 管理員執行(ByVal 資料庫 As String, ByVal 指令 As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("mono", $"""{伺服器程式}"" --exec ""{資料庫}"" ""{指令.Replace("""", "\""")}"" ""{資料目錄}"" ""{結構目錄}""") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        Dim 輸出 = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
+        p.WaitForExit()
+        If p.ExitCode <> 0 Then Throw New Exception(輸出)
+        Return 輸出
+    End Function
+End Module
