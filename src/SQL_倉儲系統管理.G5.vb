@@ -12,11 +12,11 @@ Partial Module SQL_倉儲系統管理
     ''' <summary>Stock of warehouse 倉名編號 per part: the lines of 庫存_dgv (PA10 holds the search fragment).</summary>
     Private Sub 庫存清單(ByVal 倉名編號 As String)
         Call ConnOpen()
-        SQL1 = "SELECT 物料規格表.料號原則, 物料資訊控制表.規格庫抬頭指定, 物料規格表.群組碼, 物料資訊控制表.品名 AS [" + 表頭(12) + "],
+        SQL1 = "SELECT ISNULL(物料規格表.料號原則, N'') AS 料號原則, ISNULL(物料資訊控制表.規格庫抬頭指定, N'') AS 規格庫抬頭指定, 物料規格表.群組碼, ISNULL(物料資訊控制表.品名, N'') AS [" + 表頭(12) + "],
                        物料規格表.料號 AS [" + 表頭(77) + "], SUM(ISNULL(倉儲明細表.入庫, 0) - ISNULL(倉儲明細表.出庫, 0)) AS [" + 表頭(78) + "],
                        SUM(ISNULL(倉儲明細表.入庫, 0) - ISNULL(倉儲明細表.出庫, 0)) AS [" + 表頭(81) + "], CAST(0 AS float) AS [" + 表頭(83) + "],
-                       CAST(0 AS bit) AS [" + 表頭(44) + "], 物料規格表.A1, 物料規格表.A2, 物料規格表.A3, 物料規格表.A4, 物料規格表.A5, 物料規格表.A6,
-                       物料規格表.A7, 物料規格表.A8, 物料規格表.圖檔編號
+                       CAST(0 AS bit) AS [" + 表頭(44) + "], ISNULL(物料規格表.A1, N'') AS A1, ISNULL(物料規格表.A2, N'') AS A2, ISNULL(物料規格表.A3, N'') AS A3, ISNULL(物料規格表.A4, N'') AS A4, ISNULL(物料規格表.A5, N'') AS A5, ISNULL(物料規格表.A6, N'') AS A6,
+                       ISNULL(物料規格表.A7, N'') AS A7, ISNULL(物料規格表.A8, N'') AS A8, ISNULL(物料規格表.圖檔編號, N'') AS 圖檔編號
                 FROM 倉儲明細表 INNER JOIN 物料規格表 ON 倉儲明細表.料號 = 物料規格表.料號
                        LEFT OUTER JOIN 物料資訊控制表 ON 物料規格表.群組碼 = 物料資訊控制表.群組碼 AND 物料規格表.料號原則 = 物料資訊控制表.料號原則
                        LEFT OUTER JOIN 倉儲分區控制表 ON 倉儲明細表.倉名編號 = 倉儲分區控制表.倉名編號
@@ -32,9 +32,9 @@ Partial Module SQL_倉儲系統管理
     ''' <summary>Lines of slip 執行單號 for 出庫明細_dgv (12 columns with Image; 表頭(13) first holds 規格庫抬頭指定).</summary>
     Private Sub 單據明細(ByVal 執行單號 As String)
         Call ConnOpen()
-        SQL1 = "SELECT 倉儲明細表.資料流水號, 物料資訊控制表.品名 AS [" + 表頭(12) + "], 物料資訊控制表.規格庫抬頭指定 AS [" + 表頭(13) + "],
-                       倉儲明細表.出庫 AS [" + 表頭(46) + "], 倉儲明細表.入庫 AS [" + 表頭(45) + "], 倉儲分區控制表.倉名 AS [" + 表頭(48) + "],
-                       倉儲明細表.使用位置, 物料規格表.料號原則, 物料資訊控制表.規格庫編號, 倉儲明細表.備註 AS [" + 表頭(14) + "], 倉儲明細表.料號 AS [" + 表頭(77) + "]" + 圖檔欄() + "
+        SQL1 = "SELECT 倉儲明細表.資料流水號, ISNULL(物料資訊控制表.品名, N'') AS [" + 表頭(12) + "], ISNULL(物料資訊控制表.規格庫抬頭指定, N'') AS [" + 表頭(13) + "],
+                       倉儲明細表.出庫 AS [" + 表頭(46) + "], 倉儲明細表.入庫 AS [" + 表頭(45) + "], ISNULL(倉儲分區控制表.倉名, N'') AS [" + 表頭(48) + "],
+                       ISNULL(倉儲明細表.使用位置, N'') AS 使用位置, ISNULL(物料規格表.料號原則, N'') AS 料號原則, ISNULL(物料資訊控制表.規格庫編號, N'') AS 規格庫編號, ISNULL(倉儲明細表.備註, N'') AS [" + 表頭(14) + "], 倉儲明細表.料號 AS [" + 表頭(77) + "]" + 圖檔欄() + "
                 FROM 倉儲明細表" + 明細連結 + "
                        LEFT OUTER JOIN 倉儲分區控制表 ON 倉儲明細表.備註 = 倉儲分區控制表.倉名編號
                        LEFT OUTER JOIN 物料圖庫 ON 物料規格表.群組碼 = 物料圖庫.群組碼 AND 物料規格表.料號原則 = 物料圖庫.料號原則
@@ -46,7 +46,7 @@ Partial Module SQL_倉儲系統管理
     ''' <summary>Pending slips of kind 狀態: number, source warehouse, and the warehouse/site named in 備註.</summary>
     Private Sub 待審單據(ByVal 狀態 As String, ByVal 目的欄 As String)
         Call ConnOpen()
-        SQL1 = "SELECT 倉儲明細表.執行單號 AS [" + 表頭(47) + "], 來源.倉名 AS [" + 表頭(84) + "], 目的.倉名 AS [" + 目的欄 + "]
+        SQL1 = "SELECT 倉儲明細表.執行單號 AS [" + 表頭(47) + "], ISNULL(來源.倉名, N'') AS [" + 表頭(84) + "], ISNULL(目的.倉名, N'') AS [" + 目的欄 + "]
                 FROM 倉儲明細表 LEFT OUTER JOIN 倉儲分區控制表 AS 來源 ON 倉儲明細表.倉名編號 = 來源.倉名編號
                        LEFT OUTER JOIN 倉儲分區控制表 AS 目的 ON 倉儲明細表.備註 = 目的.倉名編號
                 WHERE 倉儲明細表.狀態 = @狀態 AND ISNULL(倉儲明細表.審核人, N'') = N'' AND ISNULL(倉儲明細表.倉庫作業, N'') = N''
@@ -133,13 +133,13 @@ Partial Module SQL_倉儲系統管理
     ''' <summary>Lines matching the status condition in PA1 (19 columns; 料號原則 and 圖檔編號 last).</summary>
     Friend Sub SQL_倉儲單據狀態看板_清單()
         Call ConnOpen()
-        SQL1 = "SELECT 倉儲明細表.資料流水號, 倉儲明細表.執行單號 AS [" + 表頭(47) + "], 倉儲明細表.狀態 AS [" + 表頭(71) + "], 物料資訊控制表.品名 AS [" + 表頭(12) + "],
-                       倉儲明細表.入庫 AS [" + 表頭(45) + "], 倉儲明細表.出庫 AS [" + 表頭(46) + "], 倉.倉名 AS [" + 表頭(48) + "], 倉儲明細表.使用位置,
-                       CASE WHEN 倉儲明細表.狀態 = N'領料出庫' THEN N'' ELSE 目的.倉名 END AS [" + 表頭(74) + "], 倉儲明細表.申請人 AS [" + 表頭(19) + "],
+        SQL1 = "SELECT 倉儲明細表.資料流水號, 倉儲明細表.執行單號 AS [" + 表頭(47) + "], 倉儲明細表.狀態 AS [" + 表頭(71) + "], ISNULL(物料資訊控制表.品名, N'') AS [" + 表頭(12) + "],
+                       倉儲明細表.入庫 AS [" + 表頭(45) + "], 倉儲明細表.出庫 AS [" + 表頭(46) + "], ISNULL(倉.倉名, N'') AS [" + 表頭(48) + "], ISNULL(倉儲明細表.使用位置, N'') AS 使用位置,
+                       CASE WHEN 倉儲明細表.狀態 = N'領料出庫' THEN N'' ELSE ISNULL(目的.倉名, N'') END AS [" + 表頭(74) + "], 倉儲明細表.申請人 AS [" + 表頭(19) + "],
                        倉儲明細表.申請日期 AS [" + 表頭(20) + "], 倉儲明細表.審核人 AS [" + 表頭(21) + "], 倉儲明細表.審核日期 AS [" + 表頭(22) + "],
                        倉儲明細表.倉庫作業 AS [" + 表頭(72) + "], 倉儲明細表.作業日期 AS [" + 表頭(73) + "],
-                       CASE WHEN 倉儲明細表.狀態 = N'領料出庫' THEN 目的.倉名 ELSE N'' END AS [" + 表頭(75) + "], 倉儲明細表.備註 AS [" + 表頭(14) + "],
-                       物料規格表.料號原則, 物料規格表.圖檔編號
+                       CASE WHEN 倉儲明細表.狀態 = N'領料出庫' THEN ISNULL(目的.倉名, N'') ELSE N'' END AS [" + 表頭(75) + "], ISNULL(倉儲明細表.備註, N'') AS [" + 表頭(14) + "],
+                       ISNULL(物料規格表.料號原則, N'') AS 料號原則, ISNULL(物料規格表.圖檔編號, N'') AS 圖檔編號
                 FROM 倉儲明細表" + 明細連結 + "
                        LEFT OUTER JOIN 倉儲分區控制表 AS 倉 ON 倉儲明細表.倉名編號 = 倉.倉名編號
                        LEFT OUTER JOIN 倉儲分區控制表 AS 目的 ON 倉儲明細表.備註 = 目的.倉名編號" +
@@ -152,11 +152,11 @@ Partial Module SQL_倉儲系統管理
     Friend Sub SQL_盤盈盤損審核_清單()
         Call ConnOpen()
         Dim 條件 As String = If(盤盈盤損審核.同級別全資料_ch.Checked, "倉儲明細表.倉級 = @倉級", "倉儲明細表.倉名編號 = @倉名編號")
-        SQL1 = "SELECT 倉儲明細表.資料流水號, 倉儲明細表.執行單號 AS [" + 表頭(47) + "], 物料資訊控制表.規格庫抬頭指定, 倉儲明細表.狀態 AS [" + 表頭(71) + "],
-                       倉儲明細表.料號, 物料資訊控制表.品名 AS [" + 表頭(12) + "], N'' AS [" + 表頭(13) + "], 倉儲明細表.入庫 AS [" + 表頭(45) + "],
-                       倉儲明細表.出庫 AS [" + 表頭(46) + "], 倉.倉名 AS [" + 表頭(48) + "], 倉儲明細表.備註 AS [" + 表頭(14) + "], 倉儲明細表.申請人,
-                       倉儲明細表.申請日期, 物料資訊控制表.規格庫編號, 物料規格表.料號原則, 物料規格表.圖檔編號, 物料規格表.群組碼, 倉儲明細表.倉級,
-                       倉儲明細表.倉名編號, CAST(0 AS bit) AS [" + 表頭(44) + "], 倉儲明細表.審核人, 倉儲明細表.審核日期, 倉儲明細表.使用位置,
+        SQL1 = "SELECT 倉儲明細表.資料流水號, 倉儲明細表.執行單號 AS [" + 表頭(47) + "], ISNULL(物料資訊控制表.規格庫抬頭指定, N'') AS 規格庫抬頭指定, 倉儲明細表.狀態 AS [" + 表頭(71) + "],
+                       倉儲明細表.料號, ISNULL(物料資訊控制表.品名, N'') AS [" + 表頭(12) + "], N'' AS [" + 表頭(13) + "], 倉儲明細表.入庫 AS [" + 表頭(45) + "],
+                       倉儲明細表.出庫 AS [" + 表頭(46) + "], ISNULL(倉.倉名, N'') AS [" + 表頭(48) + "], ISNULL(倉儲明細表.備註, N'') AS [" + 表頭(14) + "], 倉儲明細表.申請人,
+                       倉儲明細表.申請日期, ISNULL(物料資訊控制表.規格庫編號, N'') AS 規格庫編號, ISNULL(物料規格表.料號原則, N'') AS 料號原則, ISNULL(物料規格表.圖檔編號, N'') AS 圖檔編號, 物料規格表.群組碼, 倉儲明細表.倉級,
+                       倉儲明細表.倉名編號, CAST(0 AS bit) AS [" + 表頭(44) + "], 倉儲明細表.審核人, 倉儲明細表.審核日期, ISNULL(倉儲明細表.使用位置, N'') AS 使用位置,
                        倉儲明細表.執行單號 AS [" + 表頭(24) + "]" + 圖檔欄() + "
                 FROM 倉儲明細表" + 明細連結 + "
                        LEFT OUTER JOIN 倉儲分區控制表 AS 倉 ON 倉儲明細表.倉名編號 = 倉.倉名編號

@@ -133,8 +133,8 @@ Partial Public Class 請購單申請
         da.Fill(ds)
         物料規格_dgv.DataSource = ds.Tables(0)
         conn.Close()
-        For Each c As Integer In {0, 1, 3, 13, 15}
-            物料規格_dgv.Columns(c).Visible = False
+        For Each 名 As String In {"群組碼", "料號原則", "圖檔編號", "Pilih", "原則說明", "Nomor_Bagian"}
+            If 物料規格_dgv.Columns.Contains(名) Then 物料規格_dgv.Columns(名).Visible = False
         Next
         ' SQLB03 shows the spec columns 4 to 6, SQLB08 the columns 4 to 11.
         For c As Integer = 4 To 11
@@ -144,8 +144,8 @@ Partial Public Class 請購單申請
         物料規格_dgv.Columns(2).ReadOnly = True
         物料規格_dgv.EditMode = DataGridViewEditMode.EditOnEnter
         For j As Integer = 0 To 物料規格_dgv.Rows.Count - 1
+            物料規格_dgv.Rows(j).Cells("No").Value = j + 1
             物料規格_dgv.Rows(j).Cells("申請數 Terapkan").Value = 0
-            物料規格_dgv.Rows(j).Cells("Pilih").Value = False
         Next
     End Sub
 #End Region
@@ -466,15 +466,14 @@ Partial Public Class 請購單申請
         可申請_tb.Text = Math.Max(0, Val(最大庫存量_tb.Text) - Val(庫存量_tb.Text))
     End Sub
 
-    ''' <summary>A row is ticked (Pilih) exactly when its requested amount is above 0.</summary>
+    ''' <summary>The requested amounts typed into the spec grid must be numbers; a row with an amount above 0 is added by 新增_bt.</summary>
     Private Sub 物料規格_dgv_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles 物料規格_dgv.CellEnter
         For j As Integer = 0 To 物料規格_dgv.Rows.Count - 1
             Dim 數 As Object = 物料規格_dgv.Rows(j).Cells("申請數 Terapkan").Value
             If Not IsNumeric(數) Then
-                MsgBox(對話框(0))
+                If Convert.ToString(數) <> "" Then MsgBox(對話框(0))
                 物料規格_dgv.Rows(j).Cells("申請數 Terapkan").Value = 0
             End If
-            物料規格_dgv.Rows(j).Cells("Pilih").Value = Val(物料規格_dgv.Rows(j).Cells("申請數 Terapkan").Value.ToString) > 0
         Next
     End Sub
 
@@ -528,7 +527,7 @@ Partial Public Class 請購單申請
         作業狀態()
     End Sub
 
-    ''' <summary>Adds the ticked spec rows with their amounts, or else the part in 料號_tb with 申請數_nud.</summary>
+    ''' <summary>Adds the spec rows that have an amount, or else the part in 料號_tb with 申請數_nud.</summary>
     Private Sub 新增_bt_Click(sender As Object, e As EventArgs) Handles 新增_bt.Click
         If 請購單號_tb.Text = "" Or 倉庫編號_tb.Text = "" Then
             MsgBox(對話框(3))
@@ -536,7 +535,7 @@ Partial Public Class 請購單申請
         End If
         Dim 料號清單 As New List(Of String), 數量清單 As New List(Of Double)
         For j As Integer = 0 To 物料規格_dgv.Rows.Count - 1
-            If 物料規格_dgv.Rows(j).Cells("Pilih").Value = True And Val(物料規格_dgv.Rows(j).Cells("申請數 Terapkan").Value.ToString) > 0 Then
+            If Val(物料規格_dgv.Rows(j).Cells("申請數 Terapkan").Value.ToString) > 0 Then
                 料號清單.Add(物料規格_dgv.Rows(j).Cells("Nomor_Bagian").Value.ToString)
                 數量清單.Add(Val(物料規格_dgv.Rows(j).Cells("申請數 Terapkan").Value.ToString))
             End If
