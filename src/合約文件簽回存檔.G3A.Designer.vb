@@ -346,48 +346,48 @@ Partial Class 合約文件簽回存檔
         Me.Label5.Name = "Label5"
         Me.Label5.TabIndex = 41
         Me.Label5.Text = "保固"
-        Me.客戶名稱_tb.Location = New Point(124, 6)
+        Me.客戶名稱_tb.Location = New Point(366, 6)
         Me.客戶名稱_tb.Size = New Size(120, 22)
         Me.客戶名稱_tb.Name = "客戶名稱_tb"
         Me.客戶名稱_tb.TabIndex = 42
-        Me.Label375.Location = New Point(8, 9)
+        Me.Label375.Location = New Point(250, 9)
         Me.Label375.AutoSize = True
         Me.Label375.Name = "Label375"
         Me.Label375.TabIndex = 43
         Me.Label375.Text = "客戶名稱"
-        Me.工程名稱_中_tb.Location = New Point(366, 6)
+        Me.工程名稱_中_tb.Location = New Point(608, 6)
         Me.工程名稱_中_tb.Size = New Size(120, 22)
         Me.工程名稱_中_tb.Name = "工程名稱_中_tb"
         Me.工程名稱_中_tb.TabIndex = 44
-        Me.工程名稱_英_tb.Location = New Point(608, 6)
+        Me.工程名稱_英_tb.Location = New Point(850, 6)
         Me.工程名稱_英_tb.Size = New Size(120, 22)
         Me.工程名稱_英_tb.Name = "工程名稱_英_tb"
         Me.工程名稱_英_tb.TabIndex = 45
-        Me.Label378.Location = New Point(250, 9)
+        Me.Label378.Location = New Point(492, 9)
         Me.Label378.AutoSize = True
         Me.Label378.Name = "Label378"
         Me.Label378.TabIndex = 46
         Me.Label378.Text = "工程名稱 中"
-        Me.Label6.Location = New Point(492, 9)
+        Me.Label6.Location = New Point(734, 9)
         Me.Label6.AutoSize = True
         Me.Label6.Name = "Label6"
         Me.Label6.TabIndex = 47
         Me.Label6.Text = "工程名稱 英"
-        Me.合約編號_tb.Location = New Point(850, 6)
+        Me.合約編號_tb.Location = New Point(124, 6)
         Me.合約編號_tb.Size = New Size(120, 22)
         Me.合約編號_tb.Name = "合約編號_tb"
         Me.合約編號_tb.TabIndex = 48
-        Me.Label372.Location = New Point(734, 9)
+        Me.Label372.Location = New Point(8, 9)
         Me.Label372.AutoSize = True
         Me.Label372.Name = "Label372"
         Me.Label372.TabIndex = 49
         Me.Label372.Text = "合約編號"
-        Me.Label8.Location = New Point(220, 37)
+        Me.Label8.Location = New Point(376, 37)
         Me.Label8.AutoSize = True
         Me.Label8.Name = "Label8"
         Me.Label8.TabIndex = 50
         Me.Label8.Text = "文件號"
-        Me.Label9.Location = New Point(462, 37)
+        Me.Label9.Location = New Point(8, 37)
         Me.Label9.AutoSize = True
         Me.Label9.Name = "Label9"
         Me.Label9.TabIndex = 51
@@ -400,17 +400,17 @@ Partial Class 合約文件簽回存檔
         Me.總表編輯_bt.Name = "總表編輯_bt"
         Me.總表編輯_bt.TabIndex = 53
         Me.總表編輯_bt.Text = "總表編輯"
-        Me.導成圖片_bt.Location = New Point(8, 34)
+        Me.導成圖片_bt.Location = New Point(618, 34)
         Me.導成圖片_bt.Size = New Size(100, 22)
         Me.導成圖片_bt.Name = "導成圖片_bt"
         Me.導成圖片_bt.TabIndex = 54
         Me.導成圖片_bt.Text = "導成圖片"
-        Me.刪除圖片_bt.Location = New Point(114, 34)
+        Me.刪除圖片_bt.Location = New Point(724, 34)
         Me.刪除圖片_bt.Size = New Size(100, 22)
         Me.刪除圖片_bt.Name = "刪除圖片_bt"
         Me.刪除圖片_bt.TabIndex = 55
         Me.刪除圖片_bt.Text = "刪除圖片"
-        Me.文件號_tb.Location = New Point(336, 34)
+        Me.文件號_tb.Location = New Point(492, 34)
         Me.文件號_tb.Size = New Size(120, 22)
         Me.文件號_tb.Name = "文件號_tb"
         Me.文件號_tb.TabIndex = 56
@@ -498,11 +498,11 @@ Partial Class 合約文件簽回存檔
         Me.報價簽回_ch.Name = "報價簽回_ch"
         Me.報價簽回_ch.TabIndex = 72
         Me.報價簽回_ch.Text = "報價簽回"
-        Me.簽回檔圖庫_tb.Location = New Point(578, 34)
+        Me.簽回檔圖庫_tb.Location = New Point(124, 34)
         Me.簽回檔圖庫_tb.Size = New Size(120, 22)
         Me.簽回檔圖庫_tb.Name = "簽回檔圖庫_tb"
         Me.簽回檔圖庫_tb.TabIndex = 73
-        Me.階段_tb.Location = New Point(704, 34)
+        Me.階段_tb.Location = New Point(250, 34)
         Me.階段_tb.Size = New Size(120, 22)
         Me.階段_tb.Name = "階段_tb"
         Me.階段_tb.TabIndex = 74
@@ -585,83 +585,83 @@ Partial Class 合約文件簽回存檔
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New Size(1280, 690)
         Me.Panel1.Controls.Add(Me.其他文件_ch)
+        Me.Panel1.Controls.Add(Me.保固簽回_ch)
+        Me.Panel1.Controls.Add(Me.驗收簽回_ch)
+        Me.Panel1.Controls.Add(Me.請款簽回_ch)
+        Me.Panel1.Controls.Add(Me.合約簽回_ch)
+        Me.Panel1.Controls.Add(Me.報價簽回_ch)
+        Me.Panel1.Controls.Add(Me.圖檔入系統_bt)
+        Me.Panel1.Controls.Add(Me.讀取資料夾路徑_bt)
         Me.Panel1.Controls.Add(Me.檔案路徑_tb)
         Me.Panel1.Controls.Add(Me.副檔名_tb)
-        Me.Panel1.Controls.Add(Me.報價簽回_ch)
-        Me.Panel1.Controls.Add(Me.合約簽回_ch)
-        Me.Panel1.Controls.Add(Me.請款簽回_ch)
-        Me.Panel1.Controls.Add(Me.驗收簽回_ch)
-        Me.Panel1.Controls.Add(Me.保固簽回_ch)
-        Me.Panel1.Controls.Add(Me.讀取資料夾路徑_bt)
-        Me.Panel1.Controls.Add(Me.本機_wb)
-        Me.Panel1.Controls.Add(Me.電腦_lb)
+        Me.Panel1.Controls.Add(Me.檔案名稱_tb)
         Me.Panel1.Controls.Add(Me.伺服器_wb)
         Me.Panel1.Controls.Add(Me.伺服器FTP文件夾_lb)
-        Me.Panel1.Controls.Add(Me.檔案名稱_tb)
-        Me.Panel1.Controls.Add(Me.圖檔入系統_bt)
+        Me.Panel1.Controls.Add(Me.本機_wb)
+        Me.Panel1.Controls.Add(Me.電腦_lb)
         Me.視窗2_pl.Controls.Add(Me.圖庫清單_dgv)
         Me.視窗2_pl.Controls.Add(Me.Panel3)
         Me.Panel3.Controls.Add(Me.CanceL2_bt)
         Me.Panel3.Controls.Add(Me.日報表編輯_lb)
-        Me.Panel2.Controls.Add(Me.階段_tb)
-        Me.Panel2.Controls.Add(Me.簽回檔圖庫_tb)
-        Me.Panel2.Controls.Add(Me.文件號_tb)
-        Me.Panel2.Controls.Add(Me.刪除圖片_bt)
-        Me.Panel2.Controls.Add(Me.導成圖片_bt)
         Me.Panel2.Controls.Add(Me.Label9)
         Me.Panel2.Controls.Add(Me.Label8)
         Me.Panel2.Controls.Add(Me.Label372)
-        Me.Panel2.Controls.Add(Me.合約編號_tb)
         Me.Panel2.Controls.Add(Me.Label6)
         Me.Panel2.Controls.Add(Me.Label378)
+        Me.Panel2.Controls.Add(Me.Label375)
+        Me.Panel2.Controls.Add(Me.刪除圖片_bt)
+        Me.Panel2.Controls.Add(Me.導成圖片_bt)
+        Me.Panel2.Controls.Add(Me.文件號_tb)
+        Me.Panel2.Controls.Add(Me.階段_tb)
+        Me.Panel2.Controls.Add(Me.簽回檔圖庫_tb)
         Me.Panel2.Controls.Add(Me.工程名稱_英_tb)
         Me.Panel2.Controls.Add(Me.工程名稱_中_tb)
-        Me.Panel2.Controls.Add(Me.Label375)
         Me.Panel2.Controls.Add(Me.客戶名稱_tb)
-        Me.TabControl1.Controls.Add(Me.TabPage2)
+        Me.Panel2.Controls.Add(Me.合約編號_tb)
         Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Controls.Add(Me.TabPage2)
         Me.TabPage1.Controls.Add(Me.垂直翻轉6_bt)
         Me.TabPage1.Controls.Add(Me.水平翻轉6_bt)
         Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉6_bt)
         Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉6_bt)
-        Me.TabPage1.Controls.Add(Me.圖片清單6_dgv)
         Me.TabPage1.Controls.Add(Me.圖片6_pb)
+        Me.TabPage1.Controls.Add(Me.圖片清單6_dgv)
         Me.TabPage1.Controls.Add(Me.Label10)
-        Me.TabPage1.Controls.Add(Me.Label5)
-        Me.TabPage1.Controls.Add(Me.Label4)
-        Me.TabPage1.Controls.Add(Me.Label3)
-        Me.TabPage1.Controls.Add(Me.Label2)
-        Me.TabPage1.Controls.Add(Me.Label1)
+        Me.TabPage1.Controls.Add(Me.垂直翻轉5_bt)
+        Me.TabPage1.Controls.Add(Me.水平翻轉5_bt)
+        Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉5_bt)
+        Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉5_bt)
         Me.TabPage1.Controls.Add(Me.圖片5_pb)
         Me.TabPage1.Controls.Add(Me.圖片清單5_dgv)
-        Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉5_bt)
-        Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉5_bt)
-        Me.TabPage1.Controls.Add(Me.水平翻轉5_bt)
-        Me.TabPage1.Controls.Add(Me.垂直翻轉5_bt)
+        Me.TabPage1.Controls.Add(Me.Label5)
+        Me.TabPage1.Controls.Add(Me.垂直翻轉4_bt)
+        Me.TabPage1.Controls.Add(Me.水平翻轉4_bt)
+        Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉4_bt)
+        Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉4_bt)
         Me.TabPage1.Controls.Add(Me.圖片4_pb)
         Me.TabPage1.Controls.Add(Me.圖片清單4_dgv)
-        Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉4_bt)
-        Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉4_bt)
-        Me.TabPage1.Controls.Add(Me.水平翻轉4_bt)
-        Me.TabPage1.Controls.Add(Me.垂直翻轉4_bt)
+        Me.TabPage1.Controls.Add(Me.Label4)
+        Me.TabPage1.Controls.Add(Me.垂直翻轉3_bt)
+        Me.TabPage1.Controls.Add(Me.水平翻轉3_bt)
+        Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉3_bt)
+        Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉3_bt)
         Me.TabPage1.Controls.Add(Me.圖片3_pb)
         Me.TabPage1.Controls.Add(Me.圖片清單3_dgv)
-        Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉3_bt)
-        Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉3_bt)
-        Me.TabPage1.Controls.Add(Me.水平翻轉3_bt)
-        Me.TabPage1.Controls.Add(Me.垂直翻轉3_bt)
+        Me.TabPage1.Controls.Add(Me.Label3)
+        Me.TabPage1.Controls.Add(Me.垂直翻轉2_bt)
+        Me.TabPage1.Controls.Add(Me.水平翻轉2_bt)
+        Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉2_bt)
+        Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉2_bt)
         Me.TabPage1.Controls.Add(Me.圖片2_pb)
         Me.TabPage1.Controls.Add(Me.圖片清單2_dgv)
-        Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉2_bt)
-        Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉2_bt)
-        Me.TabPage1.Controls.Add(Me.水平翻轉2_bt)
-        Me.TabPage1.Controls.Add(Me.垂直翻轉2_bt)
+        Me.TabPage1.Controls.Add(Me.Label2)
+        Me.TabPage1.Controls.Add(Me.垂直翻轉1_bt)
+        Me.TabPage1.Controls.Add(Me.水平翻轉1_bt)
+        Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉1_bt)
+        Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉1_bt)
         Me.TabPage1.Controls.Add(Me.圖片1_pb)
         Me.TabPage1.Controls.Add(Me.圖片清單1_dgv)
-        Me.TabPage1.Controls.Add(Me.順時鐘90度旋轉1_bt)
-        Me.TabPage1.Controls.Add(Me.逆時鐘90度旋轉1_bt)
-        Me.TabPage1.Controls.Add(Me.水平翻轉1_bt)
-        Me.TabPage1.Controls.Add(Me.垂直翻轉1_bt)
+        Me.TabPage1.Controls.Add(Me.Label1)
         Me.TabPage2.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.Panel2)

@@ -25,11 +25,11 @@ Partial Public Class 樣品採購單編輯
         myExcel.Selection.HorizontalAlignment = Excel.Constants.xlCenter
         xlSheet.Range("A10:H10").Select()
         myExcel.Selection.Font.Bold = True
-        myExcel.Selection.Interior.ColorIndex = 15
+        myExcel.Selection.Interior.Color = RGB(217, 217, 217)
         xlSheet.Range("A10:H" & Math.Max(N1, 10)).Select()
         myExcel.Selection.Borders.LineStyle = Excel.XlLineStyle.xlContinuous
         xlSheet.Range("G11:H" & (Math.Max(N1, 10) + 5)).Select()
-        myExcel.Selection.NumberFormat = "#,##0"
+        myExcel.Selection.NumberFormatLocal = "#,##0"
         Dim 欄寬() As Double = {6, 30, 40, 20, 10, 8, 16, 18}
         For c As Integer = 0 To 7
             xlSheet.Columns(Chr(65 + c) & ":" & Chr(65 + c)).Select()

@@ -45,4 +45,30 @@ Friend Module UiThread
             Thread.Sleep(10)
         Loop While DateTime.Now < 結束
     End Sub
+
+    ''' <summary>
+    ''' Runs an action that may show a message box (MsgBox), answers the box with OK and returns its text
+    ''' (Nothing when no box was shown).
+    ''' </summary>
+    Friend Function 取訊息(ByVal 動作 As Action) As String
+        Dim 訊息 As String = Nothing
+        Dim 計時 As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler 計時.Tick, Sub()
+                                For Each f As Form In Application.OpenForms
+                                    If f.GetType().Name = "MessageBoxForm" Then
+                                        Dim 欄 = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                        訊息 = If(欄 Is Nothing, f.Text, CStr(欄.GetValue(f)))
+                                        f.DialogResult = DialogResult.OK
+                                        Exit For
+                                    End If
+                                Next
+                            End Sub
+        計時.Start()
+        Try
+            動作()
+        Finally
+            計時.Stop()
+        End Try
+        Return 訊息
+    End Function
 End Module

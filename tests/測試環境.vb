@@ -46,4 +46,16 @@ Friend Module 測試環境
         If p.ExitCode <> 0 Then Throw New Exception(輸出)
         Return 輸出
     End Function
+
+    ''' <summary>Binds (or unbinds) this computer in 系統綁定電腦資訊 with the disk that the login reads.</summary>
+    Friend Sub 綁定本機(ByVal 綁定 As Boolean)
+        管理員執行("MIVETRO-GPS-ERP-SYS", "DELETE FROM 系統綁定電腦資訊")
+        If Not 綁定 Then Return
+        Using 搜尋 As New System.Management.ManagementObjectSearcher("SELECT * FROM Win32_DiskDrive")
+            For Each 硬碟 As System.Management.ManagementObject In 搜尋.Get()
+                管理員執行("MIVETRO-GPS-ERP-SYS", $"INSERT INTO 系統綁定電腦資訊 (MAC碼, 硬碟ID, 硬碟序列, 磁盘型態) VALUES (N'', N'{硬碟("DeviceID")}', N'{硬碟("SerialNumber")}', N'{硬碟("MediaType")}')")
+                Exit For
+            Next
+        End Using
+    End Sub
 End Module
