@@ -1,12 +1,17 @@
 -- Schema of catalog MIVETRO-GPS-ERP-SYS (SQL Server). The SQL Server stand-in (stubs/SqlServer) creates the catalog
 -- from this script the first time it is opened.
 
+CREATE TABLE [1] (
+    [職稱] nvarchar(100) NULL
+)
+GO
 CREATE TABLE [BOM表控制] (
     [流水號] nvarchar(100) NULL,
     [項目] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [BOM表明細] (
+    [流水號] nvarchar(100) NULL,
     [料號] nvarchar(100) NULL,
     [項次] int NULL,
     [項目] nvarchar(100) NULL,
@@ -52,8 +57,11 @@ CREATE TABLE [使用者權限管理表] (
     [部門] nvarchar(100) NULL,
     [職稱] nvarchar(100) NULL,
     [密碼] nvarchar(100) NULL,
+    [處別] nvarchar(100) NULL,
     [課別] nvarchar(100) NULL,
     [組別] nvarchar(100) NULL,
+    [NAS密碼] nvarchar(100) NULL,
+    [NAS帳號] nvarchar(100) NULL,
     [CC01] bit NOT NULL DEFAULT 0,
     [CC02] bit NOT NULL DEFAULT 0,
     [CC03] bit NOT NULL DEFAULT 0,
@@ -196,7 +204,8 @@ CREATE TABLE [供應商資料表] (
 GO
 CREATE TABLE [供應商類別管理] (
     [編碼] nvarchar(100) NULL,
-    [類別] nvarchar(100) NULL
+    [類別] nvarchar(100) NULL,
+    [語言] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [倉儲分區控制表] (
@@ -223,7 +232,20 @@ CREATE TABLE [倉儲明細表] (
     [出庫] float NULL,
     [倉名編號] nvarchar(100) NULL,
     [申請人] nvarchar(100) NULL,
-    [申請日期] nvarchar(100) NULL
+    [申請日期] nvarchar(100) NULL,
+    [狀態] nvarchar(100) NULL,
+    [倉庫作業] nvarchar(100) NULL,
+    [作業日期] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [匯率管理表] (
+    [買進匯率] nvarchar(100) NULL,
+    [賣出匯率] nvarchar(100) NULL,
+    [中心匯率] nvarchar(100) NULL,
+    [美金匯率] nvarchar(100) NULL,
+    [印尼盾匯率] nvarchar(100) NULL,
+    [年] nvarchar(100) NULL,
+    [月] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [合約報價係數] (
@@ -326,7 +348,6 @@ CREATE TABLE [合約控制表] (
     [約號排序] nvarchar(100) NULL,
     [約號尾序] nvarchar(100) NULL,
     [合約種類] nvarchar(100) NULL,
-    [合約種類_英] nvarchar(100) NULL,
     [負責人A] nvarchar(100) NULL,
     [工程地點] nvarchar(100) NULL,
     [客戶地址] nvarchar(max) NULL,
@@ -392,9 +413,10 @@ CREATE TABLE [合約試算明細表] (
     [合約編號] nvarchar(100) NULL,
     [流水號] nvarchar(100) NULL,
     [料號] nvarchar(100) NULL,
+    [表號] nvarchar(100) NULL,
     [係數] float NULL,
     [Total] float NULL,
-    [表號] nvarchar(100) NULL,
+    [Total1] nvarchar(100) NULL,
     [A1] nvarchar(100) NULL
 )
 GO
@@ -535,12 +557,6 @@ CREATE TABLE [物料群組] (
     [群組名稱_印] nvarchar(100) NULL
 )
 GO
-CREATE TABLE [物料群組轉語言] (
-    [群組碼] nvarchar(100) NULL,
-    [群組] nvarchar(100) NULL,
-    [語言] nvarchar(100) NULL
-)
-GO
 CREATE TABLE [物料規格表] (
     [群組碼] nvarchar(100) NULL,
     [料號原則] nvarchar(100) NULL,
@@ -566,11 +582,27 @@ CREATE TABLE [物料資訊控制表] (
     [規格庫抬頭指定] nvarchar(100) NULL
 )
 GO
+CREATE TABLE [當前匯率] (
+    [幣別] nvarchar(100) NULL,
+    [匯率] nvarchar(100) NULL,
+    [排序] int NULL
+)
+GO
+CREATE TABLE [系統介面圖片] (
+    [編碼] nvarchar(100) NULL,
+    [圖片] varbinary(max) NULL
+)
+GO
 CREATE TABLE [系統介面語言] (
     [編碼] nvarchar(100) NULL,
     [控件] nvarchar(100) NULL,
     [內容] nvarchar(max) NULL,
     [語言] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [系統權限預設表] (
+    [職稱] nvarchar(100) NULL,
+    [級別] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [系統綁定電腦資訊] (
