@@ -191,6 +191,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片1_pb.Size = New Size(245, 205)
         Me.圖片1_pb.Name = "圖片1_pb"
         Me.圖片1_pb.TabIndex = 12
+        Me.圖片1_pb.BorderStyle = BorderStyle.FixedSingle
         Me.圖片1_pb.SizeMode = PictureBoxSizeMode.Zoom
         Me.圖片1_pb.TabStop = False
         Me.垂直翻轉2_bt.Location = New Point(599, 232)
@@ -223,6 +224,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片2_pb.Size = New Size(245, 205)
         Me.圖片2_pb.Name = "圖片2_pb"
         Me.圖片2_pb.TabIndex = 18
+        Me.圖片2_pb.BorderStyle = BorderStyle.FixedSingle
         Me.圖片2_pb.SizeMode = PictureBoxSizeMode.Zoom
         Me.圖片2_pb.TabStop = False
         Me.垂直翻轉3_bt.Location = New Point(929, 232)
@@ -255,6 +257,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片3_pb.Size = New Size(245, 205)
         Me.圖片3_pb.Name = "圖片3_pb"
         Me.圖片3_pb.TabIndex = 24
+        Me.圖片3_pb.BorderStyle = BorderStyle.FixedSingle
         Me.圖片3_pb.SizeMode = PictureBoxSizeMode.Zoom
         Me.圖片3_pb.TabStop = False
         Me.垂直翻轉4_bt.Location = New Point(269, 494)
@@ -287,6 +290,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片4_pb.Size = New Size(245, 205)
         Me.圖片4_pb.Name = "圖片4_pb"
         Me.圖片4_pb.TabIndex = 30
+        Me.圖片4_pb.BorderStyle = BorderStyle.FixedSingle
         Me.圖片4_pb.SizeMode = PictureBoxSizeMode.Zoom
         Me.圖片4_pb.TabStop = False
         Me.垂直翻轉5_bt.Location = New Point(599, 494)
@@ -319,6 +323,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片5_pb.Size = New Size(245, 205)
         Me.圖片5_pb.Name = "圖片5_pb"
         Me.圖片5_pb.TabIndex = 36
+        Me.圖片5_pb.BorderStyle = BorderStyle.FixedSingle
         Me.圖片5_pb.SizeMode = PictureBoxSizeMode.Zoom
         Me.圖片5_pb.TabStop = False
         Me.Label1.Location = New Point(8, 4)
@@ -545,6 +550,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片6_pb.Size = New Size(245, 205)
         Me.圖片6_pb.Name = "圖片6_pb"
         Me.圖片6_pb.TabIndex = 81
+        Me.圖片6_pb.BorderStyle = BorderStyle.FixedSingle
         Me.圖片6_pb.SizeMode = PictureBoxSizeMode.Zoom
         Me.圖片6_pb.TabStop = False
         Me.圖片清單6_dgv.Location = New Point(668, 284)

@@ -256,7 +256,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 Next
             End If
 
-            g.SetClip(plot)
+            g.SetClip(Rectangle.Inflate(plot, 3, 3))
             Dim 長條 = 全部.Where(Function(s) s.ChartType = SeriesChartType.Column).ToList()
             Dim 條寬 = 格寬 * 0.8F / Math.Max(1, 長條.Count)
             Dim 零 = Yof(Math.Max(yMin, Math.Min(0, yMax)))

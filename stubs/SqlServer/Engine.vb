@@ -137,7 +137,7 @@ Class DbSession
                 Dim sql = st.Sql
                 If sql.Contains("sys_master_files") OrElse sql.Contains("sys_databases") Then 系統檢視()
                 If st.Pivot Then sql = Translator.Pivot(sql, AddressOf 欄名)
-                結果.Add(執行一句(sql, 參數, st.Command))
+                結果.Add(執行一句(sql, 參數, st.Command, st.Hints))
             Next
         Catch ex As SqlError
             錯誤 = ex
@@ -209,7 +209,7 @@ Class DbSession
         Return v
     End Function
 
-    Private Function 執行一句(sql As String, 參數 As Dictionary(Of String, Object), 指令 As UShort) As Result
+    Private Function 執行一句(sql As String, 參數 As Dictionary(Of String, Object), 指令 As UShort, 提示 As Dictionary(Of String, String)) As Result
         Using c As New SqliteCommand(sql, 連線)
             If 參數 IsNot Nothing Then
                 For Each kv In 參數
@@ -225,6 +225,7 @@ Class DbSession
                     For i = 0 To rd.FieldCount - 1
                         r.Columns.Add(New ColumnInfo With {.Name = rd.GetName(i)})
                         Try : 宣告(i) = rd.GetDataTypeName(i) : Catch : 宣告(i) = "" : End Try
+                        If String.IsNullOrEmpty(宣告(i)) AndAlso 提示 IsNot Nothing AndAlso 提示.ContainsKey(rd.GetName(i)) Then 宣告(i) = 提示(rd.GetName(i))
                     Next
                     While rd.Read()
                         Dim v(rd.FieldCount - 1) As Object

@@ -5,6 +5,7 @@ Imports System.Text.RegularExpressions
 Class Statement
     Public Sql As String, NoOp As Boolean, Pivot As Boolean, Command As UShort
     Public Catalogs As New List(Of String), Files As New List(Of String)
+    Public Hints As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 End Class
 
 Module Translator
@@ -158,6 +159,11 @@ Module Translator
         If 首 = "CREATE" AndAlso Regex.IsMatch(s, "^CREATE\s+TABLE\b", RO) Then s = 建表(s, 表)
         s = Regex.Replace(s, "\b(NON)?CLUSTERED\b", "", RegexOptions.IgnoreCase)
         s = 更新來源(s)
+        s = 巢狀聯結(s)
+        ' CAST(x AS bit) AS name: the result column keeps the SQL Server type.
+        For Each m As Match In Regex.Matches(s, "\bCAST\s*\(\s*[^()]*?\s+AS\s+(?<t>\w+)\s*(\((?<a>[^)]*)\))?\s*\)\s+AS\s+(?<n>" & 括 & "\d+" & 括 & "|\w+)", RegexOptions.IgnoreCase)
+            st.Hints(名(m.Groups("n").Value, 表)) = 型別(m.Groups("t").Value, m.Groups("a").Value)
+        Next
         ' TOP (n) -> LIMIT n at the end of that SELECT.
         Dim 頂 = Regex.Matches(s, "\bSELECT(?<d>\s+DISTINCT)?\s+TOP\s*(?:\(\s*(?<n>[^)]+?)\s*\)|(?<n>\d+))(\s+PERCENT)?", RegexOptions.IgnoreCase)
         For k = 頂.Count - 1 To 0 Step -1
@@ -183,6 +189,41 @@ Module Translator
         st.Pivot = Regex.IsMatch(s, "\bPIVOT\s*\(", RegexOptions.IgnoreCase)
         st.Sql = 還原(s, 表)
         Return st
+    End Function
+
+    ''' <summary>A JOIN b JOIN c ON x ON y (ON clauses nested like brackets) -> A JOIN (b JOIN c ON x) ON y.</summary>
+    Private Function 巢狀聯結(s As String) As String
+        Dim 層 As New Dictionary(Of Integer, List(Of Integer())), 深 = 0, 序 = 0
+        Dim 最後 As New Dictionary(Of Integer, Integer) From {{0, 0}}
+        Dim 插入 As New List(Of KeyValuePair(Of Integer, String))
+        層(0) = New List(Of Integer())
+        For Each m As Match In Regex.Matches(s, "\(|\)|\b(JOIN|ON|FROM|WHERE|GROUP|ORDER|HAVING|UNION|SELECT)\b", RegexOptions.IgnoreCase)
+            Dim k = m.Value.ToUpperInvariant()
+            If k = "(" Then
+                深 += 1 : 層(深) = New List(Of Integer()) : 最後(深) = 0
+            ElseIf k = ")" Then
+                深 -= 1
+                If Not 層.ContainsKey(深) Then 層(深) = New List(Of Integer()) : 最後(深) = 0
+            ElseIf k = "JOIN" Then
+                序 += 1 : 最後(深) = 序
+                Dim 起 = m.Index + m.Length
+                While 起 < s.Length AndAlso Char.IsWhiteSpace(s(起)) : 起 += 1 : End While
+                層(深).Add(New Integer() {序, 起})
+            ElseIf k = "ON" Then
+                Dim l = 層(深)
+                If l.Count = 0 Then Continue For
+                Dim j = l(l.Count - 1) : l.RemoveAt(l.Count - 1)
+                If 最後(深) > j(0) Then
+                    插入.Add(New KeyValuePair(Of Integer, String)(j(1), "("))
+                    插入.Add(New KeyValuePair(Of Integer, String)(m.Index, ") "))
+                End If
+            Else
+                層(深).Clear()
+            End If
+        Next
+        插入.Sort(Function(a, b) b.Key.CompareTo(a.Key))
+        For Each kv In 插入 : s = s.Insert(kv.Key, kv.Value) : Next
+        Return s
     End Function
 
     Private Function 深度(s As String, 到 As Integer) As Integer
@@ -248,7 +289,7 @@ Module Translator
         Return "CREATE TABLE " & m.Groups("n").Value & " (" & String.Join(", ", 出) & ")"
     End Function
 
-    Private Function 型別(t As String, a As String) As String
+    Function 型別(t As String, a As String) As String
         Select Case t.ToLowerInvariant()
             Case "int", "smallint", "tinyint" : Return "TSINT"
             Case "bigint" : Return "TSBIGINT"
