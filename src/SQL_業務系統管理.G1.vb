@@ -1,5 +1,10 @@
 Partial Module SQL_業務系統管理
 
+    ''' <summary>Numeric text as the grids and boxes show it ("1,234.5") to a number; empty text is 0.</summary>
+    Private Function 數值(ByVal 文字 As String) As Double
+        Return Val(If(文字, "").Replace(",", ""))
+    End Function
+
     Private Const 合約清單欄位 As String = "合約編號, 約號甲方, 約號排序, 約號尾序, 報價說明, 客戶名稱, 負責人A, 工程地點, 客戶地址, 工程名稱_中, 工程名稱_英, 負責人B, 我司地址, 工程總價,
                     第一期比例, 第二期比例, 第三期比例, 第四期比例, 第五期比例, 工期, 逾期_中, 最高扣罰_中, 逾期_英, 最高扣罰_英, 減價, 工程廠區, 頁數, 立約日期, 合約種類,
                     幣別, 折讓比例, 歸零位數, 稅前歸零, 稅後歸零, 簽回檔圖庫, 我司名稱, 工程主管, 工程期, 總報價, 報價簽回 AS 簽回, 報價放行 AS 審核通過, 合約停止 AS 停止"
@@ -68,13 +73,13 @@ Partial Module SQL_業務系統管理
         SQL參數("@我司名稱", PA30)
         SQL參數("@負責人B", PA29)
         SQL參數("@我司地址", PA28)
-        SQL參數("@工程總價", Val(PA27))
-        SQL參數("@比例1", Val(PA26))
-        SQL參數("@比例2", Val(PA25))
-        SQL參數("@比例3", Val(PA24))
-        SQL參數("@比例4", Val(PA23))
-        SQL參數("@比例5", Val(PA22))
-        SQL參數("@工期", Val(PA21))
+        SQL參數("@工程總價", 數值(PA27))
+        SQL參數("@比例1", 數值(PA26))
+        SQL參數("@比例2", 數值(PA25))
+        SQL參數("@比例3", 數值(PA24))
+        SQL參數("@比例4", 數值(PA23))
+        SQL參數("@比例5", 數值(PA22))
+        SQL參數("@工期", 數值(PA21))
         SQL參數("@逾期_中", PA20)
         SQL參數("@最高扣罰_中", PA19)
         SQL參數("@逾期_英", PA18)
@@ -88,8 +93,8 @@ Partial Module SQL_業務系統管理
         SQL參數("@尾序", PA45)
         SQL參數("@工程期", PA47)
         SQL參數("@合約停止", BL1)
-        SQL參數("@折讓比例", Val(PA10))
-        SQL參數("@歸零位數", Val(PA9))
+        SQL參數("@折讓比例", 數值(PA10))
+        SQL參數("@歸零位數", 數值(PA9))
         SQL參數("@稅前歸零", BL2)
         SQL參數("@稅後歸零", BL3)
         SQL參數("@幣別", PA11)
@@ -155,7 +160,7 @@ Partial Module SQL_業務系統管理
         Dim 金額名() As String = {"PA2", "PA3", "PA4", "PA5", "PA6", "PA7", "PA8", "PA9", "PA10", "PA15", "PA21", "PA22", "PA23", "PA24", "PA25", "PA26", "PA27", "PA28", "PA29", "PA30", "PA31"}
         Dim 金額值() As String = {PA2, PA3, PA4, PA5, PA6, PA7, PA8, PA9, PA10, PA15, PA21, PA22, PA23, PA24, PA25, PA26, PA27, PA28, PA29, PA30, PA31}
         For i As Integer = 0 To 金額名.Length - 1
-            SQL參數("@" & 金額名(i), Val(金額值(i)))
+            SQL參數("@" & 金額名(i), 數值(金額值(i)))
         Next
         Dim 文字名() As String = {"PA11", "PA12", "PA14", "PA16", "PA18", "PA19", "PA20", "PA32"}
         Dim 文字值() As String = {PA11, PA12, PA14, PA16, PA18, PA19, PA20, PA32}
@@ -270,7 +275,7 @@ Partial Module SQL_業務系統管理
         SQL參數("@流水號", PA9)
         SQL參數("@合約號碼", PA)
         SQL參數("@項目", PA2)
-        SQL參數("@係數", Val(PA3))
+        SQL參數("@係數", 數值(PA3))
         SQL參數("@單位", PA4)
         Call CmdSet_For_dr()
         conn.Close()
@@ -280,7 +285,7 @@ Partial Module SQL_業務系統管理
         Call ConnOpen()
         SQL1 = "UPDATE 合約報價係數 SET 項目 = @項目, 係數 = @係數, 單位 = @單位 WHERE 流水號 = @流水號"
         SQL參數("@項目", PA2)
-        SQL參數("@係數", Val(PA3))
+        SQL參數("@係數", 數值(PA3))
         SQL參數("@單位", PA4)
         SQL參數("@流水號", PA9)
         Call CmdSet_For_dr()
@@ -326,9 +331,9 @@ Partial Module SQL_業務系統管理
         SQL參數("@ITEM", PA2)
         SQL參數("@DESCRIPTION", PA3)
         SQL參數("@UNIT", PA4)
-        SQL參數("@QTY", Val(PA5))
-        SQL參數("@單價", Val(PA6))
-        SQL參數("@金額", Val(PA7))
+        SQL參數("@QTY", 數值(PA5))
+        SQL參數("@單價", 數值(PA6))
+        SQL參數("@金額", 數值(PA7))
         SQL參數("@REMARKS", PA8)
         SQL參數("@明細連動", PA10)
         Call CmdSet_For_dr()
@@ -343,9 +348,9 @@ Partial Module SQL_業務系統管理
         SQL參數("@ITEM", PA2)
         SQL參數("@DESCRIPTION", PA3)
         SQL參數("@UNIT", PA4)
-        SQL參數("@QTY", Val(PA5))
-        SQL參數("@單價", Val(PA6))
-        SQL參數("@金額", Val(PA7))
+        SQL參數("@QTY", 數值(PA5))
+        SQL參數("@單價", 數值(PA6))
+        SQL參數("@金額", 數值(PA7))
         SQL參數("@REMARKS", PA8)
         SQL參數("@明細連動", PA10)
         SQL參數("@流水號", PA9)
@@ -397,7 +402,7 @@ Partial Module SQL_業務系統管理
 
     Friend Sub SQL_合約報價明細表1()
         Call ConnOpen()
-        SQL1 = "SELECT CAST(0 AS bit) AS 選擇, " & 合約報價明細欄位() & " WHERE 合約報價明細表.合約編號 = @合約編號 ORDER BY 合約報價明細表.排序"
+        SQL1 = "SELECT " & 合約報價明細欄位() & " WHERE 合約報價明細表.合約編號 = @合約編號 ORDER BY 合約報價明細表.排序"
         SQL參數("@語言", 系統語言)
         SQL參數("@合約編號", PA)
         Call CmdSet_For_DGV()
@@ -421,16 +426,16 @@ Partial Module SQL_業務系統管理
         SQL參數("@ITEM", PA2)
         SQL參數("@DESCRIPTION", PA3)
         SQL參數("@UNIT", PA4)
-        SQL參數("@QTY", Val(PA5))
-        SQL參數("@單價", Val(PA6))
-        SQL參數("@金額", Val(PA7))
+        SQL參數("@QTY", 數值(PA5))
+        SQL參數("@單價", 數值(PA6))
+        SQL參數("@金額", 數值(PA7))
         SQL參數("@REMARKS", PA8)
         SQL參數("@流水號", PA9)
-        SQL參數("@實際數量", Val(PA10))
-        SQL參數("@工資成本單價", Val(PA11))
-        SQL參數("@工資報價單價", Val(PA12))
-        SQL參數("@材料成本單價", Val(PA13))
-        SQL參數("@材料報價單價", Val(PA14))
+        SQL參數("@實際數量", 數值(PA10))
+        SQL參數("@工資成本單價", 數值(PA11))
+        SQL參數("@工資報價單價", 數值(PA12))
+        SQL參數("@材料成本單價", 數值(PA13))
+        SQL參數("@材料報價單價", 數值(PA14))
         SQL參數("@料號", PA15)
         SQL參數("@材料係數", PA16)
         SQL參數("@不計", BL)
@@ -474,7 +479,7 @@ Partial Module SQL_業務系統管理
         SQL1 = "UPDATE 合約報價明細表 SET 料號 = @料號, ITEM = @ITEM, QTY = @QTY, 實際數量 = @QTY, UNIT = @UNIT, 預設 = 1 " & SQL2 & " WHERE 流水號 = @流水號"
         SQL參數("@料號", PA15)
         SQL參數("@ITEM", PA2)
-        SQL參數("@QTY", Val(PA5))
+        SQL參數("@QTY", 數值(PA5))
         SQL參數("@UNIT", PA4)
         SQL參數("@流水號", PA9)
         Call CmdSet_For_dr()
@@ -527,7 +532,7 @@ Partial Module SQL_業務系統管理
         SQL1 = "DELETE FROM 合約試算明細表 WHERE 合約編號 = @合約編號 AND 表號 = @表號 AND 流水號 = @流水號"
         SQL參數("@合約編號", PA)
         SQL參數("@表號", PA2)
-        SQL參數("@流水號", Val(PA43))
+        SQL參數("@流水號", 數值(PA43))
         Call CmdSet_For_dr()
         conn.Close()
     End Sub

@@ -315,11 +315,12 @@ Partial Module SQL_資料庫系統管理
         Call CmdSet_For_dr()
     End Sub
 
-    ''' <summary>Saves the account's data; an empty password box keeps the stored password.</summary>
+    ''' <summary>Saves the account's data; an empty password, title or level keeps the stored one.</summary>
     Friend Sub SQL_系統使用者管理_修改()
         Call ConnOpen()
         SQL1 = "UPDATE 使用者權限管理表 SET 密碼 = CASE WHEN @密碼 = '' THEN 密碼 ELSE @密碼 END, 姓名 = @姓名, 部門 = @部門, 處別 = @處別,
-                課別 = @課別, 組別 = @組別, 職稱 = @職稱, 級別 = @級別, NAS帳號 = @NAS帳號, NAS密碼 = @NAS密碼 WHERE 帳號 = @帳號"
+                課別 = @課別, 組別 = @組別, 職稱 = CASE WHEN @職稱 = '' THEN 職稱 ELSE @職稱 END,
+                級別 = CASE WHEN @級別 = '' THEN 級別 ELSE @級別 END, NAS帳號 = @NAS帳號, NAS密碼 = @NAS密碼 WHERE 帳號 = @帳號"
         使用者參數()
         Call CmdSet_For_dr()
     End Sub

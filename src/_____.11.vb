@@ -199,13 +199,13 @@ Partial Public Class 合約報價單
                 PA16 = 報價明細表2_dgv.Rows(i).Cells("材料係數").Value.ToString
                 BL = 報價明細表2_dgv.Rows(i).Cells("不計").Value
                 BL1 = 報價明細表2_dgv.Rows(i).Cells("D1").Value
-                BL2 = 報價明細表2_dgv.Rows(i).Cells("D1").Value
-                BL3 = 報價明細表2_dgv.Rows(i).Cells("D1").Value
-                BL4 = 報價明細表2_dgv.Rows(i).Cells("D1").Value
-                BL5 = 報價明細表2_dgv.Rows(i).Cells("D1").Value
-                BL6 = 報價明細表2_dgv.Rows(i).Cells("D1").Value
-                BL7 = 報價明細表2_dgv.Rows(i).Cells("D1").Value
-                BL8 = 報價明細表2_dgv.Rows(i).Cells("D1").Value
+                BL2 = 報價明細表2_dgv.Rows(i).Cells("D2").Value
+                BL3 = 報價明細表2_dgv.Rows(i).Cells("D3").Value
+                BL4 = 報價明細表2_dgv.Rows(i).Cells("D4").Value
+                BL5 = 報價明細表2_dgv.Rows(i).Cells("D5").Value
+                BL6 = 報價明細表2_dgv.Rows(i).Cells("D6").Value
+                BL7 = 報價明細表2_dgv.Rows(i).Cells("D7").Value
+                BL8 = 報價明細表2_dgv.Rows(i).Cells("D8").Value
                 BL9 = 報價明細表2_dgv.Rows(i).Cells("預設").Value
 
                 合約報價明細表_最後一筆資料()
@@ -343,10 +343,10 @@ Partial Public Class 合約報價單
         PA5 = 申請數_nud.Value
         PA4 = 單位2_tb.Text
         If 帶上歷史單價_ch.Checked = True Then
-            ' SQL2 is an extra SET fragment for the update. Single quotes are doubled so the price
-            ' text stays inside the N'...' literal. When the box is unchecked, the stored cost
-            ' price is left unchanged.
-            SQL2 = ", 材料成本單價 = N '" & 歷史單價_tb.Text.Replace("'", "''") & "' "
+            ' SQL2 is an extra SET fragment for the update. The thousands separators are dropped and
+            ' single quotes doubled so the price text stays a number inside the N'...' literal. When
+            ' the box is unchecked, the stored cost price is left unchanged.
+            SQL2 = ", 材料成本單價 = N'" & 歷史單價_tb.Text.Replace(",", "").Replace("'", "''") & "' "
         Else
             SQL2 = ""
         End If

@@ -18,7 +18,7 @@ Partial Public Class 合約報價單
         Call 合約種類下拉清單讀取()
         Call 客戶名稱下拉清單讀取()
         Call 我司負責人下拉清單讀取()
-        If Strings.Left(合約_dgv.Item("合約編號", 選取位置).Value.ToString, 2) = "MIVETRO" Then
+        If Strings.Left(合約_dgv.Item("合約編號", 選取位置).Value.ToString, 7) = "MIVETRO" Then
             合約編號_cb.Text = "MIVETRO"
         Else
             合約編號_cb.Text = "VALMELOR"

@@ -484,7 +484,7 @@ Partial Public Class 系統使用者管理
 
     ''' <summary>
     ''' Shows the row in the boxes and its permissions in the checkboxes. The password box is filled
-    ''' only while passwords are shown; left empty, a save keeps the stored password.
+    ''' only while passwords are shown; left empty (or a title with no preset), a save keeps the stored value.
     ''' </summary>
     Private Sub 清單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 清單_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
@@ -496,7 +496,7 @@ Partial Public Class 系統使用者管理
         處別_cb.Text = 列.Cells("處別").Value.ToString
         課別_cb.Text = 列.Cells("課別").Value.ToString
         組別_cb.Text = 列.Cells("組別").Value.ToString
-        職稱_cb.Text = 列.Cells("職稱").Value.ToString
+        職稱_cb.SelectedIndex = 職稱_cb.FindStringExact(列.Cells("職稱").Value.ToString)
         NAS帳號_tb.Text = 列.Cells("NAS帳號").Value.ToString
         NAS密碼_tb.Text = 列.Cells("NAS密碼").Value.ToString
         權限勾選(列)

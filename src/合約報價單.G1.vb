@@ -221,8 +221,14 @@ Partial Public Class 合約報價單
         PA = 合約編號_1_tb.Text
         SQL_業務系統管理.SQL_合約報價明細表1()
         da.Fill(ds)
-        報價明細表2_dgv.DataSource = ds.Tables(0)
         conn.Close()
+        ' 選擇 marks the lines to copy; it lives only on screen.
+        ds.Tables(0).Columns.Add("選擇", GetType(Boolean)).DefaultValue = False
+        ds.Tables(0).Columns("選擇").SetOrdinal(0)
+        For Each 行 As DataRow In ds.Tables(0).Rows
+            行("選擇") = False
+        Next
+        報價明細表2_dgv.DataSource = ds.Tables(0)
         報價明細表2_dgv_欄位顯示()
     End Sub
 
@@ -441,7 +447,7 @@ Partial Public Class 合約報價單
             Else
                 If 行.Cells("預設").Value.ToString = "True" Then
                     For n As Integer = 1 To 8
-                        行.Cells("D" & n).Value = 行.Cells("S" & n).Value
+                        行.Cells("D" & n).Value = CBool(行.Cells("S" & n).Value)
                     Next
                 End If
                 物料規格 = ""

@@ -257,7 +257,7 @@ Partial Public Class 系統使用者管理
         Me.系統權限.Controls.Add(Me.TabPage7)
         Me.系統權限.Location = New System.Drawing.Point(10, 350)
         Me.系統權限.Name = "系統權限"
-        Me.系統權限.Size = New System.Drawing.Size(960, 560)
+        Me.系統權限.Size = New System.Drawing.Size(960, 420)
         Me.系統權限.TabIndex = 34
         '
         'TabPage1
@@ -305,7 +305,7 @@ Partial Public Class 系統使用者管理
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage1.Location = New System.Drawing.Point(4, 25)
         Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage1.Size = New System.Drawing.Size(952, 391)
         Me.TabPage1.TabIndex = 35
         Me.TabPage1.Text = "系統管理"
         Me.TabPage1.UseVisualStyleBackColor = True
@@ -327,7 +327,7 @@ Partial Public Class 系統使用者管理
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage2.Location = New System.Drawing.Point(4, 25)
         Me.TabPage2.Name = "TabPage2"
-        Me.TabPage2.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage2.Size = New System.Drawing.Size(952, 391)
         Me.TabPage2.TabIndex = 36
         Me.TabPage2.Text = "採購"
         Me.TabPage2.UseVisualStyleBackColor = True
@@ -347,7 +347,7 @@ Partial Public Class 系統使用者管理
         Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage3.Location = New System.Drawing.Point(4, 25)
         Me.TabPage3.Name = "TabPage3"
-        Me.TabPage3.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage3.Size = New System.Drawing.Size(952, 391)
         Me.TabPage3.TabIndex = 37
         Me.TabPage3.Text = "樣品採購"
         Me.TabPage3.UseVisualStyleBackColor = True
@@ -373,7 +373,7 @@ Partial Public Class 系統使用者管理
         Me.TabPage4.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage4.Location = New System.Drawing.Point(4, 25)
         Me.TabPage4.Name = "TabPage4"
-        Me.TabPage4.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage4.Size = New System.Drawing.Size(952, 391)
         Me.TabPage4.TabIndex = 38
         Me.TabPage4.Text = "倉儲"
         Me.TabPage4.UseVisualStyleBackColor = True
@@ -406,7 +406,7 @@ Partial Public Class 系統使用者管理
         Me.TabPage5.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage5.Location = New System.Drawing.Point(4, 25)
         Me.TabPage5.Name = "TabPage5"
-        Me.TabPage5.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage5.Size = New System.Drawing.Size(952, 391)
         Me.TabPage5.TabIndex = 39
         Me.TabPage5.Text = "財務"
         Me.TabPage5.UseVisualStyleBackColor = True
@@ -426,7 +426,7 @@ Partial Public Class 系統使用者管理
         Me.TabPage6.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage6.Location = New System.Drawing.Point(4, 25)
         Me.TabPage6.Name = "TabPage6"
-        Me.TabPage6.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage6.Size = New System.Drawing.Size(952, 391)
         Me.TabPage6.TabIndex = 40
         Me.TabPage6.Text = "工程"
         Me.TabPage6.UseVisualStyleBackColor = True
@@ -453,7 +453,7 @@ Partial Public Class 系統使用者管理
         Me.TabPage7.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage7.Location = New System.Drawing.Point(4, 25)
         Me.TabPage7.Name = "TabPage7"
-        Me.TabPage7.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage7.Size = New System.Drawing.Size(952, 391)
         Me.TabPage7.TabIndex = 41
         Me.TabPage7.Text = "合約"
         Me.TabPage7.UseVisualStyleBackColor = True
@@ -597,7 +597,7 @@ Partial Public Class 系統使用者管理
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1340, 920)
+        Me.ClientSize = New System.Drawing.Size(1340, 780)
         Me.Controls.Add(Me.清單_dgv)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.帳號_tb)

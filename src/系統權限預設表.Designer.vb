@@ -258,7 +258,7 @@ Partial Public Class 系統權限預設表
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage1.Location = New System.Drawing.Point(4, 25)
         Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage1.Size = New System.Drawing.Size(952, 391)
         Me.TabPage1.TabIndex = 6
         Me.TabPage1.Text = "系統管理"
         Me.TabPage1.UseVisualStyleBackColor = True
@@ -281,7 +281,7 @@ Partial Public Class 系統權限預設表
         Me.TabPage2.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage2.Location = New System.Drawing.Point(4, 25)
         Me.TabPage2.Name = "TabPage2"
-        Me.TabPage2.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage2.Size = New System.Drawing.Size(952, 391)
         Me.TabPage2.TabIndex = 7
         Me.TabPage2.Text = "採購"
         Me.TabPage2.UseVisualStyleBackColor = True
@@ -302,7 +302,7 @@ Partial Public Class 系統權限預設表
         Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage3.Location = New System.Drawing.Point(4, 25)
         Me.TabPage3.Name = "TabPage3"
-        Me.TabPage3.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage3.Size = New System.Drawing.Size(952, 391)
         Me.TabPage3.TabIndex = 8
         Me.TabPage3.Text = "樣品採購"
         Me.TabPage3.UseVisualStyleBackColor = True
@@ -329,7 +329,7 @@ Partial Public Class 系統權限預設表
         Me.TabPage4.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage4.Location = New System.Drawing.Point(4, 25)
         Me.TabPage4.Name = "TabPage4"
-        Me.TabPage4.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage4.Size = New System.Drawing.Size(952, 391)
         Me.TabPage4.TabIndex = 9
         Me.TabPage4.Text = "倉儲"
         Me.TabPage4.UseVisualStyleBackColor = True
@@ -363,7 +363,7 @@ Partial Public Class 系統權限預設表
         Me.TabPage5.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage5.Location = New System.Drawing.Point(4, 25)
         Me.TabPage5.Name = "TabPage5"
-        Me.TabPage5.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage5.Size = New System.Drawing.Size(952, 391)
         Me.TabPage5.TabIndex = 10
         Me.TabPage5.Text = "財務"
         Me.TabPage5.UseVisualStyleBackColor = True
@@ -384,7 +384,7 @@ Partial Public Class 系統權限預設表
         Me.TabPage6.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage6.Location = New System.Drawing.Point(4, 25)
         Me.TabPage6.Name = "TabPage6"
-        Me.TabPage6.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage6.Size = New System.Drawing.Size(952, 391)
         Me.TabPage6.TabIndex = 11
         Me.TabPage6.Text = "工程"
         Me.TabPage6.UseVisualStyleBackColor = True
@@ -412,7 +412,7 @@ Partial Public Class 系統權限預設表
         Me.TabPage7.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPage7.Location = New System.Drawing.Point(4, 25)
         Me.TabPage7.Name = "TabPage7"
-        Me.TabPage7.Size = New System.Drawing.Size(952, 531)
+        Me.TabPage7.Size = New System.Drawing.Size(952, 391)
         Me.TabPage7.TabIndex = 12
         Me.TabPage7.Text = "合約"
         Me.TabPage7.UseVisualStyleBackColor = True

@@ -164,7 +164,7 @@ Partial Public Class 系統通用變數管理
         Me.系統通用變數_tab.Padding = New System.Windows.Forms.Padding(3)
         Me.系統通用變數_tab.Location = New System.Drawing.Point(4, 25)
         Me.系統通用變數_tab.Name = "系統通用變數_tab"
-        Me.系統通用變數_tab.Size = New System.Drawing.Size(1592, 771)
+        Me.系統通用變數_tab.Size = New System.Drawing.Size(1352, 771)
         Me.系統通用變數_tab.TabIndex = 2
         Me.系統通用變數_tab.Text = "系統通用變數管理"
         Me.系統通用變數_tab.UseVisualStyleBackColor = True
@@ -218,7 +218,7 @@ Partial Public Class 系統通用變數管理
         Me.系統預言設定_tab.Padding = New System.Windows.Forms.Padding(3)
         Me.系統預言設定_tab.Location = New System.Drawing.Point(4, 25)
         Me.系統預言設定_tab.Name = "系統預言設定_tab"
-        Me.系統預言設定_tab.Size = New System.Drawing.Size(1592, 771)
+        Me.系統預言設定_tab.Size = New System.Drawing.Size(1352, 771)
         Me.系統預言設定_tab.TabIndex = 3
         Me.系統預言設定_tab.Text = "系統語言設定"
         Me.系統預言設定_tab.UseVisualStyleBackColor = True
@@ -487,9 +487,9 @@ Partial Public Class 系統通用變數管理
         Me.語言1_tb.Location = New System.Drawing.Point(545, 530) : Me.語言1_tb.Name = "語言1_tb" : Me.語言1_tb.Size = New System.Drawing.Size(150, 25) : Me.語言1_tb.TabIndex = 83
         Me.內容設定1_lb.Location = New System.Drawing.Point(480, 560) : Me.內容設定1_lb.Name = "內容設定1_lb" : Me.內容設定1_lb.Size = New System.Drawing.Size(120, 20) : Me.內容設定1_lb.TabIndex = 84 : Me.內容設定1_lb.Text = "內容設定"
         Me.內容設定1_tb.Location = New System.Drawing.Point(480, 582) : Me.內容設定1_tb.Name = "內容設定1_tb" : Me.內容設定1_tb.Size = New System.Drawing.Size(300, 50) : Me.內容設定1_tb.TabIndex = 85 : Me.內容設定1_tb.Multiline = True : Me.內容設定1_tb.ReadOnly = True
-        Me.文字提醒1_lb.Location = New System.Drawing.Point(480, 640) : Me.文字提醒1_lb.Name = "文字提醒1_lb" : Me.文字提醒1_lb.Size = New System.Drawing.Size(300, 40) : Me.文字提醒1_lb.TabIndex = 86 : Me.文字提醒1_lb.Text = "僅供查閱"
+        Me.文字提醒1_lb.Location = New System.Drawing.Point(480, 640) : Me.文字提醒1_lb.Name = "文字提醒1_lb" : Me.文字提醒1_lb.Size = New System.Drawing.Size(300, 20) : Me.文字提醒1_lb.TabIndex = 86 : Me.文字提醒1_lb.Text = "僅供查閱"
         Me.介面_pb.Location = New System.Drawing.Point(790, 372) : Me.介面_pb.Name = "介面_pb" : Me.介面_pb.Size = New System.Drawing.Size(270, 200) : Me.介面_pb.TabIndex = 87 : Me.介面_pb.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.編碼原則_pb.Location = New System.Drawing.Point(1065, 372) : Me.編碼原則_pb.Name = "編碼原則_pb" : Me.編碼原則_pb.Size = New System.Drawing.Size(265, 200) : Me.編碼原則_pb.TabIndex = 88 : Me.編碼原則_pb.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle : Me.編碼原則_pb.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.編碼原則_pb.Location = New System.Drawing.Point(480, 665) : Me.編碼原則_pb.Name = "編碼原則_pb" : Me.編碼原則_pb.Size = New System.Drawing.Size(300, 95) : Me.編碼原則_pb.TabIndex = 88 : Me.編碼原則_pb.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle : Me.編碼原則_pb.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.檔案名稱_lb.Location = New System.Drawing.Point(790, 583) : Me.檔案名稱_lb.Name = "檔案名稱_lb" : Me.檔案名稱_lb.Size = New System.Drawing.Size(80, 20) : Me.檔案名稱_lb.TabIndex = 89 : Me.檔案名稱_lb.Text = "檔案名稱"
         Me.檔案名稱_tb.Location = New System.Drawing.Point(875, 580) : Me.檔案名稱_tb.Name = "檔案名稱_tb" : Me.檔案名稱_tb.Size = New System.Drawing.Size(250, 25) : Me.檔案名稱_tb.TabIndex = 90 : Me.檔案名稱_tb.AllowDrop = True
         Me.檔案讀取_tb.Location = New System.Drawing.Point(1130, 580) : Me.檔案讀取_tb.Name = "檔案讀取_tb" : Me.檔案讀取_tb.Size = New System.Drawing.Size(200, 25) : Me.檔案讀取_tb.TabIndex = 91
@@ -497,10 +497,10 @@ Partial Public Class 系統通用變數管理
         Me.圖檔修改_bt.Location = New System.Drawing.Point(895, 615) : Me.圖檔修改_bt.Name = "圖檔修改_bt" : Me.圖檔修改_bt.Size = New System.Drawing.Size(100, 30) : Me.圖檔修改_bt.TabIndex = 93 : Me.圖檔修改_bt.Text = "圖檔修改"
         Me.圖檔刪除_bt.Location = New System.Drawing.Point(1000, 615) : Me.圖檔刪除_bt.Name = "圖檔刪除_bt" : Me.圖檔刪除_bt.Size = New System.Drawing.Size(100, 30) : Me.圖檔刪除_bt.TabIndex = 94 : Me.圖檔刪除_bt.Text = "圖檔刪除"
         Me.讀取料夾路徑_bt.Location = New System.Drawing.Point(1105, 615) : Me.讀取料夾路徑_bt.Name = "讀取料夾路徑_bt" : Me.讀取料夾路徑_bt.Size = New System.Drawing.Size(130, 30) : Me.讀取料夾路徑_bt.TabIndex = 95 : Me.讀取料夾路徑_bt.Text = "讀取資料夾路徑"
-        Me.伺服器FTP文件夾_lb.Location = New System.Drawing.Point(1340, 8) : Me.伺服器FTP文件夾_lb.Name = "伺服器FTP文件夾_lb" : Me.伺服器FTP文件夾_lb.Size = New System.Drawing.Size(250, 20) : Me.伺服器FTP文件夾_lb.TabIndex = 96 : Me.伺服器FTP文件夾_lb.Text = "伺服器FTP文件夾"
-        Me.FTP資料夾_wb.Location = New System.Drawing.Point(1340, 30) : Me.FTP資料夾_wb.Name = "FTP資料夾_wb" : Me.FTP資料夾_wb.Size = New System.Drawing.Size(250, 310) : Me.FTP資料夾_wb.TabIndex = 97
-        Me.文字_lb.Location = New System.Drawing.Point(1340, 350) : Me.文字_lb.Name = "文字_lb" : Me.文字_lb.Size = New System.Drawing.Size(250, 20) : Me.文字_lb.TabIndex = 98 : Me.文字_lb.Text = "本機資料夾"
-        Me.本機資料夾_wb.Location = New System.Drawing.Point(1340, 372) : Me.本機資料夾_wb.Name = "本機資料夾_wb" : Me.本機資料夾_wb.Size = New System.Drawing.Size(250, 320) : Me.本機資料夾_wb.TabIndex = 99
+        Me.伺服器FTP文件夾_lb.Location = New System.Drawing.Point(950, 175) : Me.伺服器FTP文件夾_lb.Name = "伺服器FTP文件夾_lb" : Me.伺服器FTP文件夾_lb.Size = New System.Drawing.Size(380, 20) : Me.伺服器FTP文件夾_lb.TabIndex = 96 : Me.伺服器FTP文件夾_lb.Text = "伺服器FTP文件夾"
+        Me.FTP資料夾_wb.Location = New System.Drawing.Point(950, 197) : Me.FTP資料夾_wb.Name = "FTP資料夾_wb" : Me.FTP資料夾_wb.Size = New System.Drawing.Size(380, 143) : Me.FTP資料夾_wb.TabIndex = 97
+        Me.文字_lb.Location = New System.Drawing.Point(1065, 350) : Me.文字_lb.Name = "文字_lb" : Me.文字_lb.Size = New System.Drawing.Size(265, 20) : Me.文字_lb.TabIndex = 98 : Me.文字_lb.Text = "本機資料夾"
+        Me.本機資料夾_wb.Location = New System.Drawing.Point(1065, 372) : Me.本機資料夾_wb.Name = "本機資料夾_wb" : Me.本機資料夾_wb.Size = New System.Drawing.Size(265, 200) : Me.本機資料夾_wb.TabIndex = 99
         '
         'ContextMenuStrip1
         '
@@ -523,7 +523,7 @@ Partial Public Class 系統通用變數管理
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1600, 800)
+        Me.ClientSize = New System.Drawing.Size(1360, 800)
         Me.Controls.Add(Me.TabControl1)
         Me.Font = New System.Drawing.Font("微軟正黑體", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.Name = "系統通用變數管理"

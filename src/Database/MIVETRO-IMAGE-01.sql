@@ -24,13 +24,13 @@ CREATE TABLE [工程日報圖庫] (
 GO
 CREATE TABLE [會議記錄圖片] (
     [會議編號] nvarchar(100) NULL,
-    [項次] int NULL,
+    [項次] nvarchar(100) NULL,
     [圖片] varbinary(max) NULL
 )
 GO
 CREATE TABLE [聯絡函圖片] (
     [聯絡單號] nvarchar(100) NULL,
-    [項次] int NULL,
+    [項次] nvarchar(100) NULL,
     [圖片] varbinary(max) NULL
 )
 GO

@@ -3,7 +3,7 @@
 
 CREATE TABLE [會議決議執行人] (
     [會議編號] nvarchar(100) NULL,
-    [項次] int NULL,
+    [項次] nvarchar(100) NULL,
     [執行人] nvarchar(100) NULL
 )
 GO
@@ -17,8 +17,8 @@ CREATE TABLE [會議記錄控制表] (
     [執行情況] nvarchar(max) NULL,
     [預計完成] nvarchar(100) NULL,
     [備註] nvarchar(max) NULL,
-    [已完成] bit NOT NULL DEFAULT 0,
-    [長期執行] bit NOT NULL DEFAULT 0,
+    [已完成] bit NULL DEFAULT 0,
+    [長期執行] bit NULL DEFAULT 0,
     [圖片庫] nvarchar(100) NULL
 )
 GO
@@ -52,9 +52,9 @@ CREATE TABLE [部門聯絡函] (
     [核准日期] nvarchar(100) NULL,
     [接收核准] nvarchar(100) NULL,
     [接收日期] nvarchar(100) NULL,
-    [已作業] bit NOT NULL DEFAULT 0,
-    [已驗收] bit NOT NULL DEFAULT 0,
-    [長期執行] bit NOT NULL DEFAULT 0,
+    [已作業] bit NULL DEFAULT 0,
+    [已驗收] bit NULL DEFAULT 0,
+    [長期執行] bit NULL DEFAULT 0,
     [執行部門] nvarchar(100) NULL,
     [執行人] nvarchar(100) NULL
 )

@@ -14,7 +14,7 @@ CREATE TABLE [公式-安培容量表] (
     [配線] nvarchar(100) NULL,
     [絕緣物溫度] nvarchar(100) NULL,
     [導線管內導線數] nvarchar(100) NULL,
-    [排序] int NULL
+    [排序] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [公式-絕緣物周溫超標修正係數] (
@@ -56,7 +56,7 @@ CREATE TABLE [合約文檔操作紀錄] (
     [合約號] nvarchar(100) NULL,
     [文件號] nvarchar(100) NULL,
     [版次] nvarchar(100) NULL,
-    [人員] int NULL,
+    [人員] nvarchar(100) NULL,
     [動作] nvarchar(100) NULL,
     [時間] nvarchar(100) NULL
 )
@@ -82,12 +82,12 @@ CREATE TABLE [工程人員統計表] (
 GO
 CREATE TABLE [工程圖片資料庫管理] (
     [工程圖片資料庫] nvarchar(100) NULL,
-    [是否可用] bit NOT NULL DEFAULT 0
+    [是否可用] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [工程文件資料庫管理] (
     [工程文件資料庫] nvarchar(100) NULL,
-    [是否可用] bit NOT NULL DEFAULT 0
+    [是否可用] bit NULL DEFAULT 0
 )
 GO
 CREATE TABLE [工程日報控制表] (
@@ -102,9 +102,9 @@ CREATE TABLE [工程日報控制表] (
 GO
 CREATE TABLE [工程日報項目表] (
     [流水號] nvarchar(100) NULL,
-    [項次] int NULL,
+    [項次] nvarchar(100) NULL,
     [工地] nvarchar(100) NULL,
-    [排序] int NULL,
+    [排序] nvarchar(100) NULL,
     [項目] nvarchar(100) NULL,
     [開始日期] nvarchar(100) NULL,
     [結束日期] nvarchar(100) NULL,
@@ -146,22 +146,22 @@ GO
 CREATE TABLE [工程進度表] (
     [合約編號] nvarchar(100) NULL,
     [流水號] nvarchar(100) NULL,
-    [項次] int NULL,
+    [項次] nvarchar(100) NULL,
     [乙方] nvarchar(100) NULL,
     [甲方] nvarchar(100) NULL,
     [立約號] nvarchar(100) NULL,
     [序號] nvarchar(100) NULL,
-    [排序] int NULL,
+    [排序] nvarchar(100) NULL,
     [項目] nvarchar(100) NULL,
     [預計開始] nvarchar(100) NULL,
     [預計天數] int NULL,
     [預計結束] nvarchar(100) NULL,
-    [紅] bit NOT NULL DEFAULT 0,
-    [黃] bit NOT NULL DEFAULT 0,
-    [綠] bit NOT NULL DEFAULT 0,
-    [藍] bit NOT NULL DEFAULT 0,
-    [紫] bit NOT NULL DEFAULT 0,
-    [專案結束] bit NOT NULL DEFAULT 0
+    [紅] bit NULL DEFAULT 0,
+    [黃] bit NULL DEFAULT 0,
+    [綠] bit NULL DEFAULT 0,
+    [藍] bit NULL DEFAULT 0,
+    [紫] bit NULL DEFAULT 0,
+    [專案結束] bit NULL DEFAULT 0
 )
 GO
 

@@ -99,10 +99,10 @@ Class DbSession
 
     Sub New(名稱 As String, f As String)
         資料庫 = 名稱
-        連線 = New SqliteConnection("Data Source=" & f & ";Version=3;Pooling=False")
+        ' Mono.Data.Sqlite sets the journal mode on every Open: keep it WAL so that sessions do not block each other.
+        連線 = New SqliteConnection("Data Source=" & f & ";Version=3;Pooling=False;Journal Mode=WAL;Default Timeout=60")
         連線.Open()
-        非查詢("PRAGMA busy_timeout = 30000")
-        非查詢("PRAGMA journal_mode = WAL")
+        非查詢("PRAGMA busy_timeout = 60000")
     End Sub
 
     Private Sub 非查詢(sql As String)
@@ -214,7 +214,9 @@ Class DbSession
             If 參數 IsNot Nothing Then
                 For Each kv In 參數
                     Dim n = If(kv.Key.StartsWith("@"), kv.Key, "@" & kv.Key)
-                    If sql.IndexOf(n, StringComparison.OrdinalIgnoreCase) >= 0 Then c.Parameters.Add(New SqliteParameter(n, 參數值(kv.Value)))
+                    If System.Text.RegularExpressions.Regex.IsMatch(sql, System.Text.RegularExpressions.Regex.Escape(n) & "(?!\w)", System.Text.RegularExpressions.RegexOptions.IgnoreCase) Then
+                        c.Parameters.Add(New SqliteParameter(n, 參數值(kv.Value)))
+                    End If
                 Next
             End If
             Dim r As New Result With {.Command = 指令}
@@ -335,7 +337,9 @@ Class DbSession
                     Case ColType.Bit
                         If TypeOf v Is String Then
                             Dim s = CStr(v).Trim().ToLowerInvariant()
-                            If s = "true" OrElse s = "1" Then
+                            If s = "" Then
+                                新(k) = False
+                            ElseIf s = "true" OrElse s = "1" Then
                                 新(k) = True
                             ElseIf s = "false" OrElse s = "0" Then
                                 新(k) = False
@@ -346,7 +350,7 @@ Class DbSession
                             新(k) = CDbl(v) <> 0
                         End If
                     Case ColType.DateTime
-                        Dim d = TsqlFunctions.日期(v)
+                        Dim d = If(TypeOf v Is String AndAlso CStr(v).Trim() = "", New DateTime(1900, 1, 1), TsqlFunctions.日期(v))
                         If Not d.HasValue Then Return False
                         新(k) = d.Value
                     Case ColType.VarBinary
@@ -363,7 +367,9 @@ Class DbSession
 
     Private Shared Function 數值(v As Object) As Double
         If TypeOf v Is String Then
+            ' SQL Server stores '' written into a number column as 0.
             Dim s = CStr(v).Trim()
+            If s = "" Then Return 0
             If s.ToLowerInvariant() = "true" Then Return 1
             If s.ToLowerInvariant() = "false" Then Return 0
             Return Double.Parse(s, Globalization.CultureInfo.InvariantCulture)

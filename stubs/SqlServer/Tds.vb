@@ -9,7 +9,6 @@ Class TdsConnection
     Private ReadOnly 串流 As NetworkStream
     Private 封包大小 As Integer = 4096
     Private 工作階段 As DbSession
-    Private 目前型態 As Byte = 4
     Shared ReadOnly 定序 As Byte() = {&H9, &H4, &HD0, &H0, &H34}
 
     Sub New(c As TcpClient)
@@ -110,8 +109,8 @@ Class TdsConnection
         Dim w As New TokenWriter
         Try
             工作階段 = New DbSession(資料庫)
-        Catch ex As SqlError
-            w.ErrorToken(ex.號碼, ex.Message, 11)
+        Catch ex As Exception
+            w.ErrorToken(If(TypeOf ex Is SqlError, CType(ex, SqlError).號碼, 4060), ex.Message, 11)
             w.ErrorToken(18456, "Login failed for user '" & 取字串(b, 40) & "'.", 14)
             w.Done(&HFD, 2, 0, 0) : 送出(4, w.ToArray())
             Return False

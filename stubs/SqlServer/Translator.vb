@@ -117,7 +117,7 @@ Module Translator
             Case "DELETE" : st.Command = CMD_DELETE
         End Select
         ' Server administration that has no meaning for a SQLite file (the LOG truncation among them).
-        If Regex.IsMatch(s, "^(USE|DBCC|BACKUP|CHECKPOINT|PRINT|SET\s+(NOCOUNT|ANSI_\w+|QUOTED_IDENTIFIER|ARITHABORT|XACT_ABORT|DATEFORMAT|LANGUAGE|TEXTSIZE|LOCK_TIMEOUT|IMPLICIT_TRANSACTIONS|CONCAT_NULL_YIELDS_NULL|NUMERIC_ROUNDABORT|TRANSACTION\s+ISOLATION)|ALTER\s+DATABASE|(EXEC|EXECUTE)\s+(sp_dboption|sp_helpfile|sp_resetstatus))\b", RO) Then
+        If Regex.IsMatch(s, "^(USE|DBCC|BACKUP|CHECKPOINT|PRINT|SET\s+(NOCOUNT|FMTONLY|NO_BROWSETABLE|ANSI_\w+|QUOTED_IDENTIFIER|ARITHABORT|XACT_ABORT|DATEFORMAT|LANGUAGE|TEXTSIZE|LOCK_TIMEOUT|IMPLICIT_TRANSACTIONS|CONCAT_NULL_YIELDS_NULL|NUMERIC_ROUNDABORT|TRANSACTION\s+ISOLATION)|ALTER\s+DATABASE|(EXEC|EXECUTE)\s+(sp_dboption|sp_helpfile|sp_resetstatus))\b", RO) Then
             st.NoOp = True : Return st
         End If
         If Regex.IsMatch(s, "^(EXEC|EXECUTE)\b", RO) Then Throw New SqlError(2812, "Could not find stored procedure '" & Regex.Replace(s, "^(EXEC|EXECUTE)\s+", "", RO) & "'.")
