@@ -49,6 +49,7 @@ Partial Public Class 合約報價單
         PA10 = ""
         PA11 = ""
         PA12 = ""
+        PA13 = ""
         PA14 = ""
         PA15 = ""
         PA16 = ""
@@ -194,6 +195,7 @@ Partial Public Class 合約報價單
                 PA10 = 報價明細表2_dgv.Rows(i).Cells("QTY").Value.ToString
                 PA11 = ""
                 PA12 = ""
+                PA13 = ""
                 PA14 = ""
                 PA15 = 報價明細表2_dgv.Rows(i).Cells("料號").Value.ToString
                 PA16 = 報價明細表2_dgv.Rows(i).Cells("材料係數").Value.ToString
