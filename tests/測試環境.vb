@@ -58,4 +58,25 @@ Friend Module 測試環境
             Next
         End Using
     End Sub
+
+    Friend ReadOnly Property 主視窗 As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS
+        Get
+            Return Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.HX_VALMELOR_ERP_SYS
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Signs in as the seed administrator at LoginForm1 (binding this computer first), as a user does, and
+    ''' returns the main window; a main window that is already open for the administrator is reused.
+    ''' Call it on the UI thread (UiThread.Run).
+    ''' </summary>
+    Friend Function 以管理員登入() As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS
+        Dim 已開 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_HX_VALMELOR_ERP_SYS
+        If 已開 IsNot Nothing AndAlso 已開.Visible AndAlso 全域變數.登入人級別 = "00" Then Return 已開
+        綁定本機(True)
+        Dim 訊息 = LoginTests.登入為("admin", "admin123")
+        If 訊息 IsNot Nothing Then Throw New Exception("sign-in refused: " & 訊息)
+        處理訊息()
+        Return 主視窗
+    End Function
 End Module
