@@ -6,9 +6,10 @@ dotnet build -nologo -v q tests/Tests.vbproj || exit 1
 dotnet build -nologo -v q stubs/SqlServer/SqlServer.vbproj || exit 1
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export MONO_IOMAP=all
-xvfb-run -a -s "-screen 0 1600x1000x24" mono "$RUNNER" tests/bin/Debug/HX_VALMELOR_ERP_SYS.Tests.dll -parallel none -noshadow "$@" 2>&1 | tee /tmp/hx_test_output.txt
+OUT=$(mktemp)
+xvfb-run -a -s "-screen 0 1600x1000x24" mono "$RUNNER" tests/bin/Debug/HX_VALMELOR_ERP_SYS.Tests.dll -parallel none -noshadow "$@" 2>&1 | tee "$OUT"
 RC=$?
-SUMMARY=$(grep -E "^ *=== TEST EXECUTION SUMMARY|Total: [0-9]+" /tmp/hx_test_output.txt | tail -1)
+SUMMARY=$(grep -E "^ *=== TEST EXECUTION SUMMARY|Total: [0-9]+" "$OUT" | tail -1)
 TOTAL=$(echo "$SUMMARY" | sed -n 's/.*Total: \([0-9]*\).*/\1/p'); FAILED=$(echo "$SUMMARY" | sed -n 's/.*Failed: \([0-9]*\).*/\1/p'); ERRORS=$(echo "$SUMMARY" | sed -n 's/.*Errors: \([0-9]*\).*/\1/p')
 SKIPPED=$(echo "$SUMMARY" | sed -n 's/.*Skipped: \([0-9]*\).*/\1/p')
 [ -n "$TOTAL" ] && echo "tests: $((TOTAL - FAILED - SKIPPED)) passed, $((FAILED + ERRORS)) failed, $SKIPPED skipped"
