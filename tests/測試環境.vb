@@ -24,9 +24,19 @@ Friend Module 測試環境
         Dim 埠 = CType(聽.LocalEndpoint, IPEndPoint).Port
         聽.Stop()
         伺服器 = Process.Start(New ProcessStartInfo("mono", $"""{伺服器程式}"" {埠} ""{資料目錄}"" ""{結構目錄}""") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True})
-        伺服器.StandardOutput.ReadLine()
-        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() 伺服器.Kill()
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        伺服器.BeginOutputReadLine()
+        伺服器.BeginErrorReadLine()
+        For 次 As Integer = 1 To 300
+            Try
+                Using 試 As New TcpClient("127.0.0.1", 埠)
+                End Using
+                Exit For
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() 伺服器.Kill()
         伺服器位址 = "127.0.0.1," & 埠
         全域變數.登入人IP = 伺服器位址
         Global.HX_VALMELOR_ERP_SYS.My.MySettings.Default("伺服器位址") = 伺服器位址

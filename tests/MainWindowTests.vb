@@ -1,0 +1,50 @@
+Imports HX_VALMELOR_ERP_SYS
+Imports HX_VALMELOR_ERP_SYS.SQL_Module
+
+''' <summary>
+''' The main window's own jobs after sign-in: the to-do dashboard and the language switch.
+''' </summary>
+<Collection("UI")>
+Public Class MainWindowTests
+    Public Sub New()
+        測試環境.啟動()
+    End Sub
+
+    <Fact>
+    Public Sub 代辦事項顯示測試插入的筆數並開啟其清單()
+        UiThread.Run(Sub()
+                         Dim 主 = 以管理員登入()
+                         主.更新_bt.PerformClick()
+                         Dim 原筆數 = 主.聯絡函_未審_dgv.Rows.Count
+                         測試環境.管理員執行("MIVETRO-VALMELOR-MSN", "INSERT INTO 部門聯絡函 (聯絡函單號, 申請部門, 申請人, 主題, 聯絡事項, 審核人) VALUES (N'MT-" & Guid.NewGuid().ToString("N").Substring(0, 8) & "', N'管理部', N'系統管理員', N'測試', N'測試事項', N'')")
+                         主.更新_bt.PerformClick()
+                         處理訊息()
+                         Assert.Equal(原筆數 + 1, 主.聯絡函_未審_dgv.Rows.Count)
+                         Dim 節點 = 主.代辦事項_tv.Nodes(0)
+                         Assert.EndsWith(CStr(原筆數 + 1), 節點.Text)
+                         主.代辦事項_tv.SelectedNode = 節點
+                         處理訊息()
+                         Assert.True(主.視窗1_pl.Visible)
+                         Assert.True(主.聯絡函_未審_dgv.Visible)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 切換語言改變選單文字並存於本機()
+        UiThread.Run(Sub()
+                         Dim 主 = 以管理員登入()
+                         Try
+                             主.系統語言1_cb.SelectedItem = "English"
+                             處理訊息()
+                             Assert.Equal("File(&F)", 主.檔案_tsm.Text)
+                             SQL_電腦預設值查詢()
+                             Assert.True(Acdr.Read())
+                             Assert.Equal("English", Acdr("系統語言"))
+                             Access1.Close()
+                         Finally
+                             主.系統語言1_cb.SelectedItem = "繁體中文"
+                         End Try
+                         Assert.Equal("檔案(&F)", 主.檔案_tsm.Text)
+                     End Sub)
+    End Sub
+End Class
