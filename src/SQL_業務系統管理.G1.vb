@@ -138,7 +138,8 @@ Partial Module SQL_業務系統管理
                 UPDATE 合約報價總表 SET 合約編號 = @新 WHERE 合約編號 = @舊; UPDATE 合約報價明細表 SET 合約編號 = @新 WHERE 合約編號 = @舊;
                 UPDATE 合約報價係數 SET 合約號碼 = @新 WHERE 合約號碼 = @舊; UPDATE 合約明細表 SET 合約編號 = @新 WHERE 合約編號 = @舊;
                 UPDATE 合約試算分表 SET 合約編號 = @新 WHERE 合約編號 = @舊; UPDATE 合約試算控制表 SET 合約編號 = @新 WHERE 合約編號 = @舊;
-                UPDATE 合約試算明細表 SET 合約編號 = @新 WHERE 合約編號 = @舊"
+                UPDATE 合約試算明細表 SET 合約編號 = @新 WHERE 合約編號 = @舊; UPDATE 請款單 SET 合約編號 = @新 WHERE 合約編號 = @舊;
+                UPDATE 附錄合約 SET 合約編號 = @新 WHERE 合約編號 = @舊"
         SQL參數("@新", PA18)
         SQL參數("@甲方", PA19)
         SQL參數("@排序", PA20)

@@ -38,7 +38,7 @@ Partial Module SQL_請採購系統管理
 
     Friend Sub SQL_請購單審核_申請人資料()
         Call ConnOpen()
-        SQL1 = "SELECT 部門, 課別, 組別, 級別 FROM 使用者權限管理表 WHERE 姓名 = @姓名"
+        SQL1 = "SELECT ISNULL(部門, N'') AS 部門, ISNULL(課別, N'') AS 課別, ISNULL(組別, N'') AS 組別, ISNULL(級別, N'') AS 級別 FROM 使用者權限管理表 WHERE 姓名 = @姓名"
         SQL參數("@姓名", PA1)
         Call CmdSet_For_dr()
     End Sub
@@ -330,7 +330,8 @@ Partial Module SQL_請採購系統管理
 
     Friend Sub SQL_供應商類別_下拉清單()
         Call ConnOpen()
-        SQL1 = "SELECT 類別 FROM 供應商類別管理 ORDER BY 編碼"
+        SQL1 = "SELECT 類別 FROM 供應商類別管理 WHERE 語言 = @語言 ORDER BY 編碼"
+        SQL參數("@語言", 系統語言)
         Call CmdSet_For_dr()
     End Sub
 

@@ -97,8 +97,8 @@ Partial Public Class 採購單編輯
                 使用地點_tb.Text = 請購單_dgv.Rows(e.RowIndex).Cells("用途").Value.ToString & "-" & 請購單_dgv.Rows(e.RowIndex).Cells("倉名").Value
             End If
             折扣比_tb.Text = "0"
-            稅金計算_ch.Checked = True
             稅金比_tb.Text = "10"
+            稅金計算_ch.Checked = True
             採購單號_tb.Text = ""
         End If
         Set_明細清單()

@@ -159,7 +159,7 @@ Partial Public Class 合約文件簽回存檔
         PA2 = 階段(k - 1)
         PA3 = 清單.CurrentRow.Cells("Item").Value.ToString
         SQL_業務系統管理.SQL_合約清單_簽回存檔_圖片修改(圖檔.ToArray())
-        清單.CurrentRow.Cells("IMG").Value = 圖檔.ToArray()
+        CType(清單.CurrentRow.DataBoundItem, DataRowView)("IMG") = 圖檔.ToArray()
     End Sub
 
     Private Sub 導成圖片_bt_Click(sender As Object, e As EventArgs) Handles 導成圖片_bt.Click

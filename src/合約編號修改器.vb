@@ -18,14 +18,17 @@ Public Class 合約編號修改器
             Exit Sub
         End If
         Dim 新合約編號 As String = 公司_cb.Text & "-" & 甲方_tb.Text & " " & 排序_tb.Text & "-" & 尾序_tb.Text
+        ' PA is the caller's list filter (合約執行進度.Set_清單 reads it again after this dialog): kept as found.
+        Dim 原PA As String = PA
         PA = 新合約編號
         SQL_業務系統管理.SQL_合約查詢()
-        If dr.Read Then
-            conn.Close()
+        Dim 已有 As Boolean = dr.Read
+        conn.Close()
+        PA = 原PA
+        If 已有 Then
             MsgBox(If(系統語言 = "繁體中文", "系統內已有相同單號!!", "Nomor yang sama sudah ada di sistem!!"))
             Exit Sub
         End If
-        conn.Close()
         PA17 = 原合約編號_tb.Text
         PA18 = 新合約編號
         PA19 = 甲方_tb.Text

@@ -33,7 +33,8 @@ CREATE TABLE [FTP資料庫管理] (
 GO
 CREATE TABLE [HX主管簽名檔管理] (
     [簽名檔圖片] varbinary(max) NULL,
-    [圖片流水號] nvarchar(100) NULL
+    [圖片流水號] nvarchar(100) NULL,
+    [簽名檔人名] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [HX空白圖片] (
@@ -227,21 +228,21 @@ CREATE TABLE [倉儲明細表] (
     [入庫] float NULL,
     [出庫] float NULL,
     [倉名編號] nvarchar(100) NULL,
-    [申請人] nvarchar(100) NULL,
-    [申請日期] nvarchar(100) NULL,
     [狀態] nvarchar(100) NULL,
     [倉庫作業] nvarchar(100) NULL,
+    [申請人] nvarchar(100) NULL,
+    [申請日期] nvarchar(100) NULL,
     [作業日期] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [匯率管理表] (
+    [年] nvarchar(100) NULL,
+    [月] nvarchar(100) NULL,
     [買進匯率] float NULL,
     [賣出匯率] float NULL,
     [中心匯率] float NULL,
     [美金匯率] float NULL,
-    [印尼盾匯率] float NULL,
-    [年] nvarchar(100) NULL,
-    [月] nvarchar(100) NULL
+    [印尼盾匯率] float NULL
 )
 GO
 CREATE TABLE [合約報價係數] (
@@ -314,40 +315,14 @@ CREATE TABLE [合約控制表] (
     [合約簽回] bit NULL DEFAULT 0,
     [報價簽回] bit NULL DEFAULT 0,
     [利潤比1] float NULL,
-    [客戶名稱] nvarchar(100) NULL,
     [約號甲方] nvarchar(100) NULL,
-    [報價說明] nvarchar(max) NULL,
-    [驗收開始日期] nvarchar(100) NULL,
-    [驗收完成日期] nvarchar(100) NULL,
-    [驗收備註] nvarchar(max) NULL,
-    [保固地址] nvarchar(max) NULL,
-    [結案備註] nvarchar(max) NULL,
-    [工地驗收備註] nvarchar(max) NULL,
-    [簽回檔圖庫] nvarchar(100) NULL,
-    [追加減] float NULL,
-    [結算金額] float NULL,
-    [已請款] float NULL,
-    [剩餘款] float NULL,
-    [保固期限] nvarchar(100) NULL,
-    [預估工資成本] float NULL,
-    [預估工資報價] float NULL,
-    [工資利潤比] float NULL,
-    [預估材料成本] float NULL,
-    [預估材料報價] float NULL,
-    [材料利潤比] float NULL,
-    [總成本] float NULL,
-    [總報價] float NULL,
-    [利潤比2] float NULL,
-    [預估利潤] float NULL,
-    [請款簽回] bit NULL DEFAULT 0,
-    [其他文件] bit NULL DEFAULT 0,
     [約號排序] nvarchar(100) NULL,
     [約號尾序] nvarchar(100) NULL,
-    [合約種類] nvarchar(100) NULL,
+    [報價說明] nvarchar(max) NULL,
+    [客戶名稱] nvarchar(100) NULL,
     [負責人A] nvarchar(100) NULL,
     [工程地點] nvarchar(100) NULL,
     [客戶地址] nvarchar(max) NULL,
-    [我司名稱] nvarchar(100) NULL,
     [負責人B] nvarchar(100) NULL,
     [我司地址] nvarchar(max) NULL,
     [工程總價] float NULL,
@@ -365,12 +340,38 @@ CREATE TABLE [合約控制表] (
     [工程廠區] nvarchar(100) NULL,
     [頁數] int NULL,
     [立約日期] nvarchar(100) NULL,
-    [工程期] nvarchar(100) NULL,
+    [合約種類] nvarchar(100) NULL,
+    [幣別] nvarchar(100) NULL,
     [折讓比例] float NULL,
     [歸零位數] int NULL,
     [稅前歸零] bit NULL DEFAULT 0,
     [稅後歸零] bit NULL DEFAULT 0,
-    [幣別] nvarchar(100) NULL,
+    [簽回檔圖庫] nvarchar(100) NULL,
+    [我司名稱] nvarchar(100) NULL,
+    [工程期] nvarchar(100) NULL,
+    [總報價] float NULL,
+    [驗收開始日期] nvarchar(100) NULL,
+    [驗收完成日期] nvarchar(100) NULL,
+    [驗收備註] nvarchar(max) NULL,
+    [保固地址] nvarchar(max) NULL,
+    [結案備註] nvarchar(max) NULL,
+    [工地驗收備註] nvarchar(max) NULL,
+    [追加減] float NULL,
+    [結算金額] float NULL,
+    [已請款] float NULL,
+    [剩餘款] float NULL,
+    [保固期限] nvarchar(100) NULL,
+    [預估工資成本] float NULL,
+    [預估工資報價] float NULL,
+    [工資利潤比] float NULL,
+    [預估材料成本] float NULL,
+    [預估材料報價] float NULL,
+    [材料利潤比] float NULL,
+    [總成本] float NULL,
+    [利潤比2] float NULL,
+    [預估利潤] float NULL,
+    [請款簽回] bit NULL DEFAULT 0,
+    [其他文件] bit NULL DEFAULT 0,
     [執行驗收] bit NULL DEFAULT 0,
     [開始保固] bit NULL DEFAULT 0,
     [報價完成] bit NULL DEFAULT 0,
@@ -412,7 +413,6 @@ CREATE TABLE [合約試算明細表] (
     [表號] nvarchar(100) NULL,
     [係數] bit NULL DEFAULT 0,
     [Total] float NULL,
-    [Total1] nvarchar(100) NULL,
     [A01] float NULL,
     [A02] float NULL,
     [A03] float NULL,
@@ -502,16 +502,24 @@ CREATE TABLE [採購單明細表] (
     [數量] float NULL,
     [單價] float NULL,
     [採購日] nvarchar(100) NULL,
-    [品名] nvarchar(100) NULL,
-    [規格] nvarchar(100) NULL,
     [備註] nvarchar(max) NULL,
     [單位] nvarchar(100) NULL,
+    [申請人] nvarchar(100) NULL,
+    [品名] nvarchar(100) NULL,
+    [規格] nvarchar(100) NULL,
     [已收貨] bit NULL DEFAULT 0,
     [收貨人] nvarchar(100) NULL,
     [收貨日期] nvarchar(100) NULL,
     [已入庫] bit NULL DEFAULT 0,
-    [指定入庫單號] nvarchar(100) NULL,
-    [申請人] nvarchar(100) NULL
+    [指定入庫單號] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [會計科目表] (
+    [層級] nvarchar(100) NULL,
+    [主項] nvarchar(100) NULL,
+    [子項] nvarchar(100) NULL,
+    [子細項] nvarchar(100) NULL,
+    [排序] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [樣品採購單控制表] (
@@ -553,6 +561,10 @@ CREATE TABLE [樣品採購單明細表] (
 GO
 CREATE TABLE [樣品請購單控制表] (
     [請購單號] nvarchar(100) NULL,
+    [申請人] nvarchar(100) NULL,
+    [申請日期] nvarchar(100) NULL,
+    [核准人] nvarchar(100) NULL,
+    [核准日期] nvarchar(100) NULL,
     [轉採] bit NULL DEFAULT 0
 )
 GO
@@ -566,6 +578,33 @@ CREATE TABLE [樣品請購單明細表] (
     [單位] nvarchar(100) NULL,
     [用途] nvarchar(100) NULL,
     [已採購] bit NULL DEFAULT 0
+)
+GO
+CREATE TABLE [營運成本收支單控制表] (
+    [收支單號] nvarchar(100) NULL,
+    [申請人] nvarchar(100) NULL,
+    [申請日期] nvarchar(100) NULL,
+    [審核人] nvarchar(100) NULL,
+    [審核日期] nvarchar(100) NULL,
+    [圖片編碼] nvarchar(100) NULL,
+    [驗證碼] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [營運成本收支單明細表] (
+    [項次] nvarchar(100) NULL,
+    [幣別] nvarchar(100) NULL,
+    [主項] nvarchar(100) NULL,
+    [子項] nvarchar(100) NULL,
+    [子細項] nvarchar(100) NULL,
+    [零用金] float NULL,
+    [支票] float NULL,
+    [現金] float NULL,
+    [支出] float NULL,
+    [收支單號] nvarchar(100) NULL,
+    [會計科目] nvarchar(100) NULL,
+    [用途] nvarchar(100) NULL,
+    [票期] nvarchar(100) NULL,
+    [匯率] float NULL
 )
 GO
 CREATE TABLE [版本號管理] (
@@ -582,7 +621,15 @@ GO
 CREATE TABLE [物料編碼庫] (
     [群組碼] nvarchar(100) NULL,
     [料號原則] nvarchar(100) NULL,
-    [原則說明] nvarchar(max) NULL
+    [原則說明] nvarchar(max) NULL,
+    [單位] nvarchar(100) NULL
+)
+GO
+CREATE TABLE [物料編碼庫轉語言] (
+    [群組碼] nvarchar(100) NULL,
+    [料號原則] nvarchar(100) NULL,
+    [品名] nvarchar(100) NULL,
+    [語言] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [物料群組] (
@@ -828,15 +875,15 @@ GO
 CREATE TABLE [請購單控制表] (
     [請購單號] nvarchar(100) NULL,
     [合約號] nvarchar(100) NULL,
-    [需求日期] nvarchar(100) NULL,
     [申請人] nvarchar(100) NULL,
+    [申請日期] nvarchar(100) NULL,
     [核准人] nvarchar(100) NULL,
     [核准日期] nvarchar(100) NULL,
+    [需求日期] nvarchar(100) NULL,
     [乙方] nvarchar(100) NULL,
     [甲方] nvarchar(100) NULL,
     [立約日] nvarchar(100) NULL,
     [序號] nvarchar(100) NULL,
-    [申請日期] nvarchar(100) NULL,
     [備註] nvarchar(max) NULL,
     [轉採] bit NULL DEFAULT 0
 )

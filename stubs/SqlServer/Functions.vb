@@ -72,6 +72,7 @@ End Class
 Public Class F_LEN : Inherits 安全函式
     Protected Overrides Function 計算(a As Object()) As Object
         If 空(a(0)) Then Return DBNull.Value
+        If TypeOf a(0) Is Byte() Then Return CLng(CType(a(0), Byte()).Length)
         Return CLng(Convert.ToString(a(0), CultureInfo.InvariantCulture).TrimEnd(" "c).Length)
     End Function
 End Class

@@ -1,0 +1,170 @@
+Imports HX_VALMELOR_ERP_SYS
+Imports HX_VALMELOR_ERP_SYS.SQL_Module
+
+''' <summary>The warehouse screens, each opened from the main window's menu after the area picker.</summary>
+<Collection("UI")>
+Public Class 倉儲Tests
+    Private Const 庫 As String = "MIVETRO-GPS-ERP-SYS"
+
+    Public Sub New()
+        測試環境.啟動()
+    End Sub
+
+    Private ReadOnly Property 表單 As Global.HX_VALMELOR_ERP_SYS.My.MyProject.MyForms
+        Get
+            Return Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Clicks a menu item that first shows 倉儲分區選擇; picks tier 層級 (總部/區域/工地) there and confirms.</summary>
+    Private Function 經分區開啟(ByVal 選單 As ToolStripMenuItem, ByVal 層級 As String) As String
+        Dim 計時 As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler 計時.Tick, Sub()
+                                Dim 選框 = 表單.m_倉儲分區選擇
+                                If 選框 Is Nothing OrElse Not 選框.Visible Then Return
+                                計時.Stop()
+                                Try
+                                    點擊(If(層級 = "總部", 選框.總部_cb, If(層級 = "區域", 選框.區域_cb, 選框.工地_cb)))
+                                Catch ex As Exception
+                                    Console.WriteLine("P11 tick " & ex.ToString())
+                                End Try
+                                選框.確認_bt.PerformClick()
+                            End Sub
+        計時.Start()
+        Dim 訊息 = 取訊息(Sub() 選單.PerformClick())
+        處理訊息(100)
+        Return 訊息
+    End Function
+
+    ''' <summary>A user's click on a control that has no PerformClick (check boxes).</summary>
+    Private Shared Sub 點擊(ByVal 控制項 As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(控制項, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub 點格(ByVal 表 As DataGridView, ByVal 欄 As Integer, ByVal 列 As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(表, {New DataGridViewCellEventArgs(欄, 列)})
+    End Sub
+
+    ''' <summary>Warehouses 甲倉尾 (tier 層級, A尾) and 乙倉尾 (tier 目的層級, B尾), part M尾 with 10 in stock at 甲倉; returns 尾.</summary>
+    Private Function 建資料(ByVal 層級 As String, ByVal 目的層級 As String) As String
+        Dim 尾 = Guid.NewGuid().ToString("N").Substring(0, 8)
+        管理員執行(庫, $"INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'甲倉{尾}', N'{層級}', N'0', N'A{尾}')")
+        管理員執行(庫, $"INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'乙倉{尾}', N'{目的層級}', N'0', N'B{尾}')")
+        管理員執行(庫, $"INSERT INTO 物料規格表 (群組碼, 料號原則, 料號, A1) VALUES (N'G{尾}', N'P{尾}', N'M{尾}', N'規格{尾}')")
+        管理員執行(庫, $"INSERT INTO 倉儲明細表 (執行單號, 資料流水號, 料號, 入庫, 出庫, 倉級, 倉名編號, 審核人, 倉庫作業, 狀態) VALUES (N'IN{尾}', N'IN{尾}', N'M{尾}', 10, 0, N'{層級}', N'A{尾}', N'admin', N'入庫', N'入庫')")
+        Return 尾
+    End Function
+
+    ''' <summary>Signs in with 低網速模式 on: Mono's DataGridView makes no column for image (byte()) data.</summary>
+    Private Function 登入() As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS
+        Dim 主 = 以管理員登入()
+        主.低網速模式_ch.Checked = True
+        Return 主
+    End Function
+
+    Private Shared Sub 選(ByVal 清單 As ComboBox, ByVal 項 As String)
+        清單.SelectedIndex = 清單.FindStringExact(項)
+        Assert.NotEqual(-1, 清單.SelectedIndex)
+    End Sub
+
+    Private Shared Function 列(ByVal 表 As DataGridView, ByVal 欄 As String, ByVal 值 As String) As Integer
+        For i = 0 To 表.Rows.Count - 1
+            If 表.Rows(i).Cells(欄).Value.ToString = 值 Then Return i
+        Next
+        Return -1
+    End Function
+
+    Private Sub 關閉(ByVal 主 As Form)
+        For Each f As Form In 主.MdiChildren
+            f.Close()
+        Next
+        處理訊息(100)
+    End Sub
+
+    <Fact>
+    Public Sub 分區選擇_未選層級先警告_選區域設定九個倉級()
+        UiThread.Run(Sub()
+                         Dim 主 = 登入()
+                         Dim 警告 As String = Nothing
+                         Dim 仍開 As Boolean
+                         Dim 步 = 0
+                         Dim 計時 As New System.Windows.Forms.Timer With {.Interval = 50}
+                         AddHandler 計時.Tick, Sub()
+                                                 Dim 選框 = 表單.m_倉儲分區選擇
+                                                 If 選框 Is Nothing OrElse Not 選框.Visible Then Return
+                                                 Dim 框 = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                                                 If 步 = 0 Then
+                                                     步 = 1
+                                                     選框.總部_cb.Checked = False : 選框.區域_cb.Checked = False : 選框.工地_cb.Checked = False
+                                                     選框.BeginInvoke(Sub() 選框.確認_bt.PerformClick())
+                                                 ElseIf 步 = 1 AndAlso 框 IsNot Nothing Then
+                                                     步 = 2
+                                                     Dim 欄 = 框.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                                     警告 = If(欄 Is Nothing, 框.Text, CStr(欄.GetValue(框)))
+                                                     框.DialogResult = DialogResult.OK
+                                                 ElseIf 步 = 2 AndAlso 框 Is Nothing Then
+                                                     計時.Stop()
+                                                     仍開 = 選框.Visible
+                                                     點擊(選框.區域_cb)
+                                                     選框.確認_bt.PerformClick()
+                                                 End If
+                                             End Sub
+                         計時.Start()
+                         Try
+                             主.倉儲單據狀態看板_tsm.PerformClick()
+                             處理訊息()
+                             Console.WriteLine("P11 步=" & 步 & " 仍開=" & 仍開 & " 倉級=" & 全域變數.倉儲倉級1)
+                             Assert.Equal("請先選擇倉儲層級!!", 警告)
+                             Assert.True(仍開)
+                             Assert.True(表單.倉儲分區選擇.區域_cb.Checked)
+                             Assert.False(表單.倉儲分區選擇.總部_cb.Checked)
+                             Assert.Equal("2", 全域變數.倉儲倉級1)
+                             Assert.Equal("2", 全域變數.倉儲倉級9)
+                             Assert.True(表單.倉儲單據狀態看板.Visible)
+                         Finally
+                             關閉(主)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 物料轉倉申請_開單加明細完成後可查閱()
+        UiThread.Run(Sub()
+                         Dim 主 = 登入()
+                         Dim 尾 = 建資料("1", "2")
+                         Try
+                             Assert.Null(經分區開啟(主.物料轉倉申請_tsm, "總部"))
+                             Dim f = 表單.物料轉倉申請
+                             選(f.當前倉庫_cb, "甲倉" & 尾)
+                             選(f.指定倉庫_cb, "乙倉" & 尾)
+                             Assert.Equal("B" & 尾, f.倉名編號2_tb.Text)
+                             Assert.Equal(1, f.庫存_dgv.Rows.Count)
+                             f.開立指定入庫單_bt.PerformClick()
+                             Dim 單號 = f.倉儲單號_tb.Text
+                             Assert.StartsWith("WH-" & Format(Today, "yyyyMMdd") & "-", 單號)
+                             Assert.False(f.開立指定入庫單_bt.Enabled)
+                             Assert.Contains(單號, 管理員執行(庫, $"SELECT 執行單號 FROM 倉儲明細執行單號 WHERE 執行單號 = N'{單號}'"))
+                             點格(f.庫存_dgv, 4, 0)
+                             Assert.Equal("M" & 尾, f.料號_tb.Text)
+                             Assert.Equal("10", f.可申請_tb.Text)
+                             f.申請數_nud.Value = 3
+                             f.選定內容加入指定入庫申請單_bt.PerformClick()
+                             Assert.Equal(1, f.出庫明細_dgv.Rows.Count)
+                             Dim 行 = 管理員執行(庫, $"SELECT 料號, 出庫, 狀態, 備註, 倉名編號 FROM 倉儲明細表 WHERE 執行單號 = N'{單號}'")
+                             Assert.Contains("M" & 尾, 行) : Assert.Contains("指定出庫", 行) : Assert.Contains("B" & 尾, 行) : Assert.Contains("A" & 尾, 行)
+                             Assert.Equal("7", f.庫存_dgv.Rows(0).Cells(表頭(81)).Value.ToString)
+                             Assert.Equal("指定出庫申請單建立完成", 取訊息(Sub() f.指定入庫申請單建立完成_bt.PerformClick()))
+                             Assert.True(f.開立指定入庫單_bt.Enabled)
+                             Dim r = 列(f.出庫單據_dgv, 表頭(47), 單號)
+                             Assert.NotEqual(-1, r)
+                             Assert.Equal("乙倉" & 尾, f.出庫單據_dgv.Rows(r).Cells(表頭(85)).Value)
+                             f.出庫明細_dgv.DataSource = Nothing
+                             點格(f.出庫單據_dgv, 0, r)
+                             Assert.Equal(單號, f.倉儲單號_tb.Text)
+                             Assert.Equal(1, f.出庫明細_dgv.Rows.Count)
+                         Finally
+                             關閉(主)
+                         End Try
+                     End Sub)
+    End Sub
+End Class

@@ -1,0 +1,432 @@
+Imports System.IO
+Imports HX_VALMELOR_ERP_SYS
+Imports HX_VALMELOR_ERP_SYS.SQL_Module
+
+''' <summary>Contract follow-up screens: 合約報價單審核, 合約請款單, 附錄合約, 合約執行進度 (with 合約編號修改器).</summary>
+<Collection("UI")>
+Public Class 合約後續Tests
+    Private Const 庫 As String = "MIVETRO-GPS-ERP-SYS"
+
+    Public Sub New()
+        測試環境.啟動()
+    End Sub
+
+    ''' <summary>Inserts a contract with a unique number and 甲方 and returns the number.</summary>
+    Private Shared Function 新合約(ByVal 甲方 As String, Optional ByVal 其他 As String = "", Optional ByVal 值 As String = "") As String
+        Dim 編號 = "VALMELOR-" & 甲方 & " 20260101-01"
+        管理員執行(庫, $"INSERT INTO 合約控制表 (合約編號, 約號甲方, 約號排序, 約號尾序, 客戶名稱, 工程名稱_中, 工程名稱_英, 工程總價, 第一期比例, 第二期比例, 第三期比例, 第四期比例, 第五期比例, 工期, 立約日期, 合約停止, 報價簽回{其他}) VALUES (N'{編號}', N'{甲方}', N'20260101', N'01', N'客戶{甲方}', N'工程{甲方}', N'Project {甲方}', 1000000, 30, 40, 20, 5, 5, N'180', N'2026/01/01', 0, 0{值})")
+        Return 編號
+    End Function
+
+    Private Shared Function 唯一() As String
+        Return "T" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+    End Function
+
+    Private Shared Function 查詢(ByVal 指令 As String) As DataTable
+        ConnOpen()
+        SQL1 = 指令
+        CmdSet_For_DGV()
+        Dim ds As New DataSet
+        da.Fill(ds)
+        conn.Close()
+        Return ds.Tables(0)
+    End Function
+
+    Private Shared Function 列號(ByVal 表 As DataGridView, ByVal 欄 As String, ByVal 值 As String) As Integer
+        For i = 0 To 表.Rows.Count - 1
+            If 表.Rows(i).Cells(欄).Value.ToString = 值 Then Return i
+        Next
+        Return -1
+    End Function
+
+    Private Shared Sub 點列(ByVal 表 As DataGridView, ByVal 列 As Integer)
+        Dim 欄 = 0
+        Do While Not 表.Columns(欄).Visible
+            欄 += 1
+        Loop
+        表.CurrentCell = 表.Rows(列).Cells(欄)
+        Dim m = GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        m.Invoke(表, {New DataGridViewCellEventArgs(欄, 列)})
+    End Sub
+
+    ''' <summary>A user's click on a check box (it toggles itself, then raises Click).</summary>
+    Private Shared Sub 按(ByVal 框 As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(框, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs 開 (which shows a modal form of type T) and, once the form is up, 做 on it; closes it afterwards.</summary>
+    Private Shared Sub 於對話框(Of T As Form)(ByVal 開 As Action, ByVal 做 As Action(Of T))
+        Dim 錯 As Exception = Nothing
+        Dim 已做 = False
+        Dim 計時 As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler 計時.Tick, Sub()
+                                Dim 窗 As T = Nothing
+                                For Each f As Form In Application.OpenForms
+                                    If TypeOf f Is T AndAlso f.Visible Then 窗 = CType(f, T) : Exit For
+                                Next
+                                If 窗 Is Nothing Then Return
+                                計時.Stop()
+                                已做 = True
+                                Try
+                                    做(窗)
+                                Catch ex As Exception
+                                    錯 = ex
+                                Finally
+                                    If 窗.Visible Then 窗.Close()
+                                End Try
+                            End Sub
+        計時.Start()
+        Try
+            開()
+        Finally
+            計時.Stop()
+        End Try
+        If 錯 IsNot Nothing Then Throw New Exception(錯.ToString(), 錯)
+        Assert.True(已做, GetType(T).Name & " was not shown")
+    End Sub
+
+    ''' <summary>Runs a print and returns the text of the sheets that the Excel stand-in wrote meanwhile.</summary>
+    Private Shared Function 列印內容(ByVal 列印 As Action) As String
+        Dim 自 = DateTime.UtcNow.AddSeconds(-1)
+        列印()
+        Dim 目錄 = New DirectoryInfo(Path.Combine(Path.GetTempPath(), "Excel"))
+        Return String.Join(vbLf, 目錄.GetFiles("*.tsv").Where(Function(x) x.LastWriteTimeUtc >= 自).Select(Function(x) File.ReadAllText(x.FullName)))
+    End Function
+
+    ' ---------- 合約執行進度 ----------
+    Private Shared ReadOnly Property 進度 As 合約執行進度
+        Get
+            Return Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.合約執行進度
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Mono's DataGridView makes no column for byte[] data, where .NET appends a DataGridViewImageColumn; the
+    ''' list's light columns (SOP1..SOP8) are such columns, so the test appends them at the end as .NET does
+    ''' (unbound: Mono also lacks .NET's Bitmap-to-byte[] conversion when the code sets a light).
+    ''' </summary>
+    Private Shared Function 開啟進度() As 合約執行進度
+        Dim f = 進度
+        AddHandler f.合約清單_dgv.DataSourceChanged, Sub(s, e)
+                                                      Dim 表 = CType(s, DataGridView)
+                                                      For Each 舊 In 表.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) "補欄".Equals(c.Tag)).ToList()
+                                                          表.Columns.Remove(舊)
+                                                      Next
+                                                      Dim 資料 = TryCast(表.DataSource, DataTable)
+                                                      If 資料 Is Nothing Then Return
+                                                      For Each 欄 As DataColumn In 資料.Columns
+                                                          If 欄.DataType Is GetType(Byte()) AndAlso Not 表.Columns.Contains(欄.ColumnName) Then
+                                                              表.Columns.Add(New DataGridViewImageColumn With {.Name = 欄.ColumnName, .HeaderText = 欄.ColumnName, .Tag = "補欄"})
+                                                          End If
+                                                      Next
+                                                  End Sub
+        Assert.Null(取訊息(Sub() 以管理員登入().合約執行進度_tsm.PerformClick()))
+        處理訊息()
+        Return f
+    End Function
+
+    Private Shared Sub 關閉進度()
+        If Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_合約執行進度 IsNot Nothing Then 進度.Close()
+        處理訊息(50)
+    End Sub
+
+    <Fact>
+    Public Sub 合約執行進度_列出篩選並看燈號()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = 新合約(甲, ", 報價完成, 預付款", ", 1, 300000")
+                         Try
+                             Dim f = 開啟進度()
+                             Assert.True(f.Visible)
+                             Assert.True(列號(f.合約清單_dgv, 表頭(134), 編號) >= 0)
+                             f.甲方_cb.Text = 甲
+                             f.甲方_cb.SelectedIndex = f.甲方_cb.Items.IndexOf(甲)
+                             Assert.Equal(1, f.合約清單_dgv.Rows.Count)
+                             Assert.Equal("VALMELOR", f.合約清單_dgv.Rows(0).Cells("乙方").Value.ToString)
+                             點列(f.合約清單_dgv, 0)
+                             Assert.Equal(編號, f.合約號_tb.Text)
+                             Assert.NotNull(f.SOP3_P.Image)
+                         Finally
+                             關閉進度()
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 合約執行進度_修改合約編號_重號與權限()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = 新合約(甲)
+                         Dim 他 = 新合約(唯一())
+                         管理員執行(庫, $"INSERT INTO 請款單 (合約編號, 請款編號, 期數, 請款金額) VALUES (N'{編號}', N'P6{甲}', N'一', 1000)")
+                         Dim 級別 = 全域變數.登入人級別
+                         Try
+                             Dim f = 開啟進度()
+                             點列(f.合約清單_dgv, 列號(f.合約清單_dgv, 表頭(134), 編號))
+                             ' the same number as another contract is refused
+                             於對話框(Of 合約編號修改器)(Sub() f.修改合約編號_bt.PerformClick(),
+                                                  Sub(d)
+                                                      Assert.Equal(編號, d.原合約編號_tb.Text)
+                                                      Dim p = 他.Split("-"c, " "c)
+                                                      d.甲方_tb.Text = p(1)
+                                                      Assert.Contains("相同單號", 取訊息(Sub() d.確定_bt.PerformClick()))
+                                                  End Sub)
+                             點列(f.合約清單_dgv, 列號(f.合約清單_dgv, 表頭(134), 編號))
+                             於對話框(Of 合約編號修改器)(Sub() f.修改合約編號_bt.PerformClick(),
+                                                  Sub(d)
+                                                      d.尾序_tb.Text = "99"
+                                                      Assert.Contains("修改完成", 取訊息(Sub() d.確定_bt.PerformClick()))
+                                                  End Sub)
+                             Dim 新 = 編號.Replace("-01", "-99")
+                             Assert.True(列號(f.合約清單_dgv, 表頭(134), 新) >= 0)
+                             Assert.Equal(1, 查詢($"SELECT 合約編號 FROM 合約控制表 WHERE 合約編號 = N'{新}' AND 約號尾序 = N'99'").Rows.Count)
+                             Assert.Equal(新, 查詢($"SELECT 合約編號 FROM 請款單 WHERE 請款編號 = N'P6{甲}'").Rows(0)(0).ToString)
+                             ' level above 3 is refused
+                             全域變數.登入人級別 = "05"
+                             點列(f.合約清單_dgv, 0)
+                             Assert.Contains("權限不足", 取訊息(Sub() f.修改合約編號_bt.PerformClick()))
+                         Finally
+                             全域變數.登入人級別 = 級別
+                             關閉進度()
+                         End Try
+                     End Sub)
+    End Sub
+
+    ' ---------- 附錄合約 ----------
+    <Fact>
+    Public Sub 附錄合約_新增存檔刪除並列印()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = 新合約(甲)
+                         Dim 主 = 以管理員登入()
+                         於對話框(Of 附錄合約)(Sub() 主.附錄合約_tsm.PerformClick(),
+                                         Sub(f)
+                                             Assert.NotNull(取訊息(Sub() f.存檔_bt.PerformClick()))
+                                             f.關鍵字搜尋_tb.Text = 甲
+                                             f.查詢_bt.PerformClick()
+                                             Assert.Equal(1, f.合約_dgv.Rows.Count)
+                                             點列(f.合約_dgv, 0)
+                                             Assert.Equal(編號, f.合約編號_tb.Text)
+                                             Assert.Equal(1000000D, f.NUD3.Value)
+                                             f.新增資料_bt.PerformClick()
+                                             Assert.Equal(編號 & "-A01", f.附錄編號_tb.Text)
+                                             f.NUD2.Value = 50000
+                                             Assert.Equal(1050000D, f.NUD1.Value)
+                                             f.其他內容_tb.Text = "追加燈具"
+                                             取訊息(Sub() f.存檔_bt.PerformClick())
+                                             Assert.Equal(1, f.合約附錄_dgv.Rows.Count)
+                                             Dim 表 = 查詢($"SELECT 追加減金額, 結算總金額, 其他內容 FROM 附錄合約 WHERE 合約編號 = N'{編號}'")
+                                             Assert.Equal(1, 表.Rows.Count)
+                                             Assert.Equal(1050000.0, CDbl(表.Rows(0)("結算總金額")))
+                                             f.新增資料_bt.PerformClick()
+                                             Assert.Equal(編號 & "-A02", f.附錄編號_tb.Text)
+                                             點列(f.合約附錄_dgv, 0)
+                                             Assert.Equal(編號 & "-A01", f.附錄編號_tb.Text)
+                                             Assert.Equal(50000D, f.NUD2.Value)
+                                             Assert.Contains(編號 & "-A01", 列印內容(Sub() f.列印_bt.PerformClick()))
+                                             取訊息(Sub() f.刪除_bt.PerformClick())
+                                             Assert.Equal(0, f.合約附錄_dgv.Rows.Count)
+                                             Assert.Equal(0, 查詢($"SELECT 附錄編號 FROM 附錄合約 WHERE 合約編號 = N'{編號}'").Rows.Count)
+                                         End Sub)
+                     End Sub)
+    End Sub
+
+    ' ---------- 合約請款單 ----------
+    Private Shared ReadOnly Property 請款 As 合約請款單
+        Get
+            Return Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.合約請款單
+        End Get
+    End Property
+
+    Private Shared Sub 關閉請款()
+        If Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_合約請款單 IsNot Nothing Then 請款.Close()
+        處理訊息(50)
+    End Sub
+
+    <Fact>
+    Public Sub 合約請款單_請款新增修改刪除並列印()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = 新合約(甲, ", 報價放行", ", 1")
+                         管理員執行(庫, $"INSERT INTO 合約明細表 (合約編號, 期數, 細項, 內容, 比例, 金額) VALUES (N'{編號}', N'1', 1, N'訂金', 30, 300000)")
+                         管理員執行(庫, $"INSERT INTO 附錄合約 (合約編號, 附錄編號, 原合約金額, 追加減金額, 結算總金額, 停用) VALUES (N'{編號}', N'{編號}-A01', 1000000, 50000, 1050000, 0)")
+                         管理員執行(庫, $"INSERT INTO 附錄合約 (合約編號, 附錄編號, 原合約金額, 追加減金額, 結算總金額, 停用) VALUES (N'{編號}', N'{編號}-A02', 1000000, 70000, 1070000, 1)")
+                         Try
+                             Dim 主 = 以管理員登入()
+                             Assert.Null(取訊息(Sub() 主.合約請款單_tsm.PerformClick()))
+                             處理訊息()
+                             Dim f = 請款
+                             Assert.Contains("請先選擇合約", 取訊息(Sub() f.開新的請款單_bt.PerformClick()))
+                             f.關鍵字搜尋_tb.Text = 甲
+                             f.查詢_bt.PerformClick()
+                             Assert.Equal(1, f.合約_dgv.Rows.Count)
+                             點列(f.合約_dgv, 0)
+                             Assert.Equal(編號, f.合約編號_tb.Text)
+                             Assert.Equal(1, f.第1期_dgv.Rows.Count)
+                             ' a stopped appendix does not count
+                             Assert.Equal(2, f.合約附錄_dgv.Rows.Count)
+                             Assert.Equal(50000D, f.ANUD3.Value)
+                             Dim 淨額 = f.NUD1.Value + 50000D
+                             Assert.Equal(淨額, f.ANUD5.Value)
+                             f.開新的請款單_bt.PerformClick()
+                             Dim 單號 = f.請款單號_tb.Text
+                             Assert.StartsWith("HP", 單號)
+                             f.請款期數_cb.Text = "一"
+                             Assert.Equal(30D, f.比例_nud.Value)
+                             f.付款期限_cb.Text = "30"
+                             f.請款金額_nud.Value = 0
+                             Assert.Contains("請款金額不可為零", 取訊息(Sub() f.存檔_bt.PerformClick()))
+                             f.請款金額_nud.Value = 300000
+                             Assert.Contains("存檔完成", 取訊息(Sub() f.存檔_bt.PerformClick()))
+                             Assert.Equal(1, f.請款單_dgv.Rows.Count)
+                             Assert.Equal(300000D, f.BNUD1.Value)
+                             Assert.Equal(淨額 - 300000D, f.ANUD5.Value)
+                             Assert.Equal(CDbl(淨額) - 300000.0, CDbl(查詢($"SELECT 剩餘款 FROM 合約控制表 WHERE 合約編號 = N'{編號}'").Rows(0)(0)), 2)
+                             ' a new claim above the remainder is not added
+                             f.開新的請款單_bt.PerformClick()
+                             f.請款期數_cb.Text = "二"
+                             f.請款金額_nud.Value = 800000
+                             f.付款期限_cb.Text = "30"
+                             取訊息(Sub() f.存檔_bt.PerformClick())
+                             Assert.Equal(1, 查詢($"SELECT 請款編號 FROM 請款單 WHERE 合約編號 = N'{編號}'").Rows.Count)
+                             ' edit the saved claim
+                             點列(f.請款單_dgv, 0)
+                             Assert.Equal(單號, f.請款單號_tb.Text)
+                             f.請款金額_nud.Value = 250000
+                             取訊息(Sub() f.存檔_bt.PerformClick())
+                             Assert.Equal(250000.0, CDbl(查詢($"SELECT 請款金額 FROM 請款單 WHERE 請款編號 = N'{單號}'").Rows(0)(0)))
+                             f.請款單_ch.Checked = True
+                             Assert.Contains(單號, 列印內容(Sub() f.列印_bt.PerformClick()))
+                             Assert.Contains("刪除完成", 取訊息(Sub() f.刪除_bt.PerformClick()))
+                             Assert.Equal(0, f.請款單_dgv.Rows.Count)
+                             Assert.Equal(淨額, f.ANUD5.Value)
+                         Finally
+                             關閉請款()
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 合約請款單_期款細項十筆為限_存檔刪除與百分比檢查()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = 新合約(甲, ", 報價放行", ", 1")
+                         Try
+                             以管理員登入().合約請款單_tsm.PerformClick()
+                             處理訊息()
+                             Dim f = 請款
+                             f.關鍵字搜尋_tb.Text = 甲
+                             f.查詢_bt.PerformClick()
+                             點列(f.合約_dgv, 0)
+                             f.TabControl2.SelectedIndex = 0
+                             For i = 1 To 10
+                                 Assert.Contains("新增完成", 取訊息(Sub() f.新增資料_bt.PerformClick()))
+                             Next
+                             取訊息(Sub() f.新增資料_bt.PerformClick())
+                             Assert.Equal(10, f.第1期_dgv.Rows.Count)
+                             Assert.Equal(10, 查詢($"SELECT 細項 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1'").Rows.Count)
+                             Assert.Equal("2", f.第1期_dgv.Rows(1).Cells("細項").Value.ToString)
+                             Assert.Equal("10", f.第1期_dgv.Rows(9).Cells("細項").Value.ToString)
+                             f.第1期_dgv.Rows(0).Cells("內容").Value = "訂金"
+                             f.第1期_dgv.Rows(0).Cells("比例").Value = 10
+                             f.第1期_dgv.Rows(0).Cells("金額").Value = 100000
+                             取訊息(Sub() f.存檔_tb.PerformClick())
+                             Assert.Equal("訂金", 查詢($"SELECT 內容 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1' AND 細項 = 1").Rows(0)(0).ToString)
+                             點列(f.第1期_dgv, 1)
+                             Assert.Equal("2", f.明細選項_bt.Text)
+                             Assert.Contains("刪除完成", 取訊息(Sub() f.刪除資料_bt.PerformClick()))
+                             Assert.Equal(9, 查詢($"SELECT 細項 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1'").Rows.Count)
+                             Assert.Equal(9, f.第1期_dgv.Rows.Count)
+                             ' the stages must add up to 100 %
+                             f.工程款5_nud.Value = 0
+                             Assert.Contains("不等於 100%", 取訊息(Sub() f.新增資料_bt.PerformClick()))
+                             Assert.Equal(9, f.第1期_dgv.Rows.Count)
+                         Finally
+                             關閉請款()
+                         End Try
+                     End Sub)
+    End Sub
+
+    ' ---------- 合約報價單審核 ----------
+    Private Shared ReadOnly Property 審核 As 合約報價單審核
+        Get
+            Return Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.合約報價單審核
+        End Get
+    End Property
+
+    Private Shared Sub 關閉審核()
+        If Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_合約報價單審核 IsNot Nothing Then 審核.Close()
+        處理訊息(50)
+    End Sub
+
+    <Fact>
+    Public Sub 合約報價單審核_讀取放行並列印()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = 新合約(甲)
+                         管理員執行(庫, $"INSERT INTO 合約報價總表 (合約編號, 流水號, 排序, ITEM, DESCRIPTION, UNIT, QTY, [UNIT PRICE], AMOUNT, REMARKS, 明細連動) VALUES (N'{編號}', N'1', N'1', N'A', N'照明工程', N'式', 1, 1000000, 1000000, N'', 0)")
+                         管理員執行(庫, $"INSERT INTO 合約報價明細表 (合約編號, 流水號, 料號, 排序, ITEM, DESCRIPTION, UNIT, QTY, 實際數量, REMARKS, [UNIT PRICE], AMOUNT, 工資成本單價, 工資報價單價, 材料成本單價, 材料報價單價, 材料係數) VALUES (N'{編號}', N'1', N'', N'1', N'A1', N'燈具', N'PCS', 10, 10, N'', 100000, 1000000, 10000, 20000, 50000, 80000, 1)")
+                         Try
+                             Dim 主 = 以管理員登入()
+                             Assert.Null(取訊息(Sub() 主.合約報價單審核_tsm.PerformClick()))
+                             處理訊息()
+                             Dim f = 審核
+                             Assert.Contains("沒有選擇合約", 取訊息(Sub() f.放行_bt.PerformClick()))
+                             f.關鍵字搜尋_tb.Text = 甲
+                             f.查詢_bt.PerformClick()
+                             Assert.Equal(1, f.合約_dgv.Rows.Count)
+                             點列(f.合約_dgv, 0)
+                             Assert.Equal(編號, f.合約編號_tb.Text)
+                             Dim 內容 = 列印內容(Sub() f.列印成EXCEL_bt.PerformClick())
+                             Assert.Contains(編號, 內容)
+                             Assert.Contains("照明工程", 內容)
+                             Assert.Contains("放行成功", 取訊息(Sub() f.放行_bt.PerformClick()))
+                             Assert.Equal(0, f.合約_dgv.Rows.Count)
+                             Assert.True(CBool(查詢($"SELECT 報價放行 FROM 合約控制表 WHERE 合約編號 = N'{編號}'").Rows(0)(0)))
+                         Finally
+                             關閉審核()
+                         End Try
+                     End Sub)
+    End Sub
+    <Fact>
+    Public Sub 合約報價單審核_縮放清單與利潤表切換()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = 新合約(甲)
+                         管理員執行(庫, $"INSERT INTO 合約報價總表 (合約編號, 流水號, 排序, ITEM, DESCRIPTION, UNIT, QTY, [UNIT PRICE], AMOUNT, REMARKS, 明細連動) VALUES (N'{編號}', N'1', N'1', N'A', N'照明工程', N'式', 1, 1000, 1000, N'', 0)")
+                         管理員執行(庫, $"INSERT INTO 合約報價明細表 (合約編號, 流水號, 料號, 排序, ITEM, DESCRIPTION, UNIT, QTY, 實際數量, REMARKS, [UNIT PRICE], AMOUNT, 工資成本單價, 工資報價單價, 材料成本單價, 材料報價單價, 材料係數) VALUES (N'{編號}', N'1', N'', N'1', N'A1', N'燈具', N'PCS', 10, 10, N'', 100, 1000, 10, 20, 50, 80, 1)")
+                         Try
+                             以管理員登入().合約報價單審核_tsm.PerformClick()
+                             處理訊息()
+                             Dim f = 審核
+                             f.關鍵字搜尋_tb.Text = 甲
+                             f.查詢_bt.PerformClick()
+                             Dim 寬 = f.合約_dgv.Width
+                             Assert.True(f.合約_dgv.Visible)
+                             點列(f.合約_dgv, 0)
+                             ' choosing a contract toggles both zooms: the list widens and hides
+                             Assert.Equal(寬 + 400, f.合約_dgv.Width)
+                             Assert.False(f.合約_dgv.Visible)
+                             f.縮放2_bt.PerformClick()
+                             Assert.Equal(寬, f.合約_dgv.Width)
+                             f.縮放1_bt.PerformClick()
+                             Assert.True(f.合約_dgv.Visible)
+                             f.縮放1_bt.PerformClick()
+                             Assert.False(f.合約_dgv.Visible)
+                             f.合約編號清單_bt.PerformClick()
+                             Assert.True(f.合約_dgv.Visible)
+                             Assert.Equal("", f.關鍵字搜尋_tb.Text)
+                             Assert.True(列號(f.合約_dgv, "合約編號", 編號) >= 0)
+                             Assert.Equal(1, f.報價明細表_dgv.Rows.Count)
+                             按(f.利潤表_ch)
+                             Assert.True(f.利潤表_ch.Checked)
+                             Assert.True(f.報價明細表_dgv.Columns(8).Visible)
+                             按(f.利潤表_ch)
+                             Assert.False(f.報價明細表_dgv.Columns(8).Visible)
+                             按(f.詳細資料2_ch)
+                         Finally
+                             關閉審核()
+                         End Try
+                     End Sub)
+    End Sub
+End Class

@@ -1,0 +1,279 @@
+Imports HX_VALMELOR_ERP_SYS
+
+''' <summary>Purchase orders: 採購單編輯, 採購單驗收, 採購單歷史檔案, 樣品採購單編輯, 樣品採購單歷史檔案.</summary>
+<Collection("UI")>
+Public Class 採購Tests
+    Private Const 庫 = "MIVETRO-GPS-ERP-SYS"
+
+    Public Sub New()
+        測試環境.啟動()
+    End Sub
+
+    ''' <summary>Runs a user action; any unhandled exception of the UI loop fails the test; returns the message shown.</summary>
+    Private Shared Function 執行(ByVal 動作 As Action) As String
+        Dim 錯 As Exception = Nothing
+        Dim h As Threading.ThreadExceptionEventHandler = Sub(s, e) If 錯 Is Nothing AndAlso Not TypeOf e.Exception Is ObjectDisposedException Then 錯 = e.Exception
+        AddHandler Application.ThreadException, h
+        Try
+            Dim m = 取訊息(動作)
+            處理訊息(100)
+            If 錯 IsNot Nothing Then Throw New Exception("UI exception", 錯)
+            Return m
+        Finally
+            RemoveHandler Application.ThreadException, h
+        End Try
+    End Function
+
+    Private Shared Function 查(ByVal sql As String) As String
+        Return 管理員執行(庫, sql)
+    End Function
+
+    Private Shared Sub 點列(ByVal 清單 As DataGridView, ByVal 欄 As Integer, ByVal 值 As String)
+        For Each 列 As DataGridViewRow In 清單.Rows
+            If 列.Cells(欄).Value.ToString = 值 Then
+                Dim m = 清單.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                m.Invoke(清單, {New DataGridViewCellEventArgs(欄, 列.Index)})
+                Return
+            End If
+        Next
+        Throw New Exception(值 & " not listed in " & 清單.Name)
+    End Sub
+
+    Private Shared Sub 授權看職稱(ByVal 職稱 As String)
+        查("DELETE FROM 系統跨部門權限表 WHERE 姓名 = N'系統管理員' AND 職稱 = N'" & 職稱 & "'")
+        查("INSERT INTO 系統跨部門權限表 (帳號, 姓名, 職稱, 時效, 授權) VALUES (N'admin', N'系統管理員', N'" & 職稱 & "', N'', 1)")
+    End Sub
+
+    ''' <summary>Clicks 低網速模式 on the main window as a user does (the click toggles it): Mono's DataGridView makes no column for picture (byte[]) data.</summary>
+    Private Shared Sub 低網速(ByVal 主 As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS, ByVal 開 As Boolean)
+        主.低網速模式_ch.Checked = Not 開
+        主.低網速模式_ch.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(主.低網速模式_ch, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function 列出(ByVal 清單 As DataGridView) As String
+        Return String.Join(",", 清單.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString))
+    End Function
+
+    Private Shared Sub 點內容(ByVal 清單 As DataGridView, ByVal 欄 As Integer, ByVal 值 As String)
+        For Each 列 As DataGridViewRow In 清單.Rows
+            If 列.Cells(欄).Value.ToString = 值 Then
+                清單.GetType().GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(清單, {New DataGridViewCellEventArgs(欄, 列.Index)})
+                Return
+            End If
+        Next
+        Throw New Exception(值 & " not listed in " & 清單.Name)
+    End Sub
+
+    ''' <summary>An approved requisition with one line of a known material, and a supplier in category P9類.</summary>
+    Private Shared Sub 已核請購單(ByVal 單號 As String)
+        查("DELETE FROM 物料資訊控制表 WHERE 料號原則 = N'G9-R'; DELETE FROM 物料規格表 WHERE 料號 = N'P9-009'; DELETE FROM 供應商資料表 WHERE 供應商編碼 = N'P9S'; DELETE FROM 供應商類別管理 WHERE 編碼 = N'P9'")
+        查("DELETE FROM 物料圖庫 WHERE 料號原則 = N'G9-R'; DELETE FROM 物料編碼庫 WHERE 料號原則 = N'G9-R'; DELETE FROM 物料編碼庫轉語言 WHERE 料號原則 = N'G9-R'")
+        查("INSERT INTO 物料資訊控制表 (群組碼, 料號原則, 品名, 規格庫編號, 規格庫抬頭指定) VALUES (N'G9', N'G9-R', N'鋼板', N'SQLB03', N'P9H')")
+        查("INSERT INTO 物料圖庫 (群組碼, 料號原則, 圖檔, 圖片流水號) VALUES (N'G9', N'G9-R', NULL, N'')")
+        查("INSERT INTO 物料編碼庫 (群組碼, 料號原則, 原則說明, 單位) VALUES (N'G9', N'G9-R', N'鋼板', N'PCS')")
+        查("INSERT INTO 物料編碼庫轉語言 (群組碼, 料號原則, 品名, 語言) VALUES (N'G9', N'G9-R', N'鋼板', N'繁體中文')")
+        查("INSERT INTO 物料規格表 (群組碼, 料號原則, 料號, A1, A2, A3, A4, A5, A6, A7, A8, 圖檔編號, 最低庫存量, 最高庫存量) VALUES (N'G9', N'G9-R', N'P9-009', N'3mm', N'', N'', N'', N'', N'', N'', N'', N'', 0, 0)")
+        查("INSERT INTO 供應商資料表 (公司名, 供應商簡稱, 公司地址, 公司電話1, 聯繫人1郵箱, 供應商編碼, 公司傳真1) VALUES (N'P9供應商', N'P9', N'地址', N'0212', N'a@b.c', N'P9S', N'0213')")
+        查("INSERT INTO 供應商類別管理 (編碼, 類別, 語言) VALUES (N'P9', N'P9類', N'繁體中文')")
+        查("INSERT INTO 供應商類別管理 (編碼, 類別, 語言) VALUES (N'P9', N'P9 Kategori', N'Indonesian')")
+        查("INSERT INTO 請購單控制表 (請購單號, 合約號, 申請人, 申請日期, 核准人, 核准日期, 需求日期, 乙方, 甲方, 立約日, 序號, 備註, 轉採) VALUES (N'" & 單號 & "', N'CT-9', N'系統管理員', N'2026/12/01-08:00:00', N'系統管理員', N'2026/12/02-08:00:00', N'2026/12/20', N'', N'', N'', N'', N'', 0)")
+        查("INSERT INTO 請購單明細表 (請購單號, 群組碼, 料號, 項次, 備註, 數量, 單位, 用途, 群組原則, 已採購) VALUES (N'" & 單號 & "', N'G9', N'P9-009', N'01', N'', 4, N'PCS', N'', N'G9-R', 0)")
+    End Sub
+
+    <Fact>
+    Public Sub 採購單編輯_由請購單生成採購單()
+        UiThread.Run(Sub()
+                         已核請購單("PR-P9-C01")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.採購單編輯_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單編輯
+                         Try
+                             Assert.Equal(1, f.類別管理_cb.Items.Cast(Of Object).Count(Function(x) x.ToString.StartsWith("P9")))
+                             執行(Sub() 點內容(f.請購單_dgv, 0, "PR-P9-C01"))
+                             Assert.Equal(1, f.明細_dgv.Rows.Count)
+                             f.選擇公司_cb.Text = "Contoso Manufacturing Co"
+                             f.類別管理_cb.SelectedIndex = f.類別管理_cb.Items.IndexOf("P9類")
+                             f.廠商_cb.SelectedIndex = f.廠商_cb.Items.IndexOf("P9供應商")
+                             Assert.Equal("P9S", f.供應商編碼_tb.Text)
+                             f.明細_dgv.Rows(0).Cells(表頭(26)).Value = 250
+                             執行(Sub() f.全部選擇_bt.PerformClick())
+                             執行(Sub() f.生成採購單_bt.PerformClick())
+                             Dim 單號 = f.採購單號_tb.Text
+                             Assert.Matches("^HXI-C-\d{8}-\d{3}$", 單號)
+                             Assert.Contains("P9S", 查("SELECT 供應商編號 FROM 採購單控制表 WHERE 採購單號 = N'" & 單號 & "'"))
+                             Dim 明細 = 查("SELECT 料號, 數量, 單價 FROM 採購單明細表 WHERE 採購單號 = N'" & 單號 & "'")
+                             Assert.Contains("P9-009", 明細)
+                             Assert.Contains("250", 明細)
+                             Assert.DoesNotContain("PR-P9-C01", String.Join(",", f.請購單_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString)))
+                         Finally
+                             f.Close()
+                             低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+    ''' <summary>An approved order of one line of material P9-009 from supplier P9S.</summary>
+    Private Shared Sub 已核採購單(ByVal 單號 As String, ByVal 請購單號 As String)
+        已核請購單(請購單號)
+        查("INSERT INTO 採購單控制表 (請購單號, 採購單號, 核准日期, 供應商編號, 需求日期, 使用地點, 核對日期, DISC, 稅, PPN, 核對員, 核准, 一級核准, 詢價員, 尋價日期, 圖片編碼, 驗證碼, 一級核准核准日期, 採購員, 採購日期, 一級核准簽名檔編號) VALUES (N'" & 請購單號 & "', N'" & 單號 & "', N'2026/12/05-08:00:00', N'P9S', N'2026/12/20', N'工地', N'', 0, 1, 10, N'', N'系統管理員', N'系統管理員', N'', N'', N'', N'V9', N'2026/12/04-08:00:00', N'系統管理員', N'2026/12/03-08:00:00', N'')")
+        查("INSERT INTO 採購單明細表 (請購單號, 採購單號, 合約號, 群組碼, 料號原則, 料號, 項次, 數量, 單價, 備註, 單位, 申請人, 已收貨, 已入庫) VALUES (N'" & 請購單號 & "', N'" & 單號 & "', N'CT-9', N'G9', N'G9-R', N'P9-009', N'01', 4, 250, N'', N'PCS', N'系統管理員', 0, 0)")
+    End Sub
+
+    <Fact>
+    Public Sub 採購單驗收_勾選收貨()
+        UiThread.Run(Sub()
+                         已核採購單("HXI-C-P9-R01", "PR-P9-R01")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.入庫驗收單_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單驗收
+                         Try
+                             執行(Sub() 點列(f.已核准_dgv, 0, "HXI-C-P9-R01"))
+                             Assert.Equal(1, f.明細_dgv.Rows.Count)
+                             執行(Sub() f.確定收貨_bt.PerformClick())
+                             Assert.Contains("False", 查("SELECT 已收貨 FROM 採購單明細表 WHERE 採購單號 = N'HXI-C-P9-R01'").Replace("0", "False"))
+                             f.明細_dgv.Rows(0).Cells(表頭(25)).Value = True
+                             執行(Sub() f.確定收貨_bt.PerformClick())
+                             Assert.Contains("系統管理員", 查("SELECT 收貨人 FROM 採購單明細表 WHERE 採購單號 = N'HXI-C-P9-R01' AND 已收貨 = 1"))
+                             Assert.DoesNotContain("HXI-C-P9-R01", 列出(f.已核准_dgv))
+                             Assert.True(f.未入庫_dgv.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells(表頭(18)).Value.ToString = "HXI-C-P9-R01"))
+                         Finally
+                             f.Close()
+                             低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 採購單歷史檔案_看已核准採購單()
+        UiThread.Run(Sub()
+                         已核採購單("HXI-C-P9-H01", "PR-P9-H01")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.採購單一覽表_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單歷史檔案
+                         Try
+                             執行(Sub() 點內容(f.已核准_dgv, 0, "HXI-C-P9-H01"))
+                             Assert.Equal("HXI-C-P9-H01", f.採購單號_tb.Text)
+                             Assert.Equal("P9供應商", f.廠商_cb.Text)
+                             Assert.Equal(1, f.明細_dgv.Rows.Count)
+                             Assert.Equal(1000, Val(f.明細_dgv.Rows(0).Cells(9).Value.ToString))
+                         Finally
+                             f.Close()
+                             低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+    <Fact>
+    Public Sub 樣品採購單編輯_由樣品請購單生成()
+        UiThread.Run(Sub()
+                         已核請購單("PR-P9-S00")
+                         查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-G01', N'系統管理員', N'2026/12/01-08:00:00', N'系統管理員', N'2026/12/02-08:00:00', 0)")
+                         查("INSERT INTO 樣品請購單明細表 (請購單號, 項次, 品名, 規格, 備註, 數量, 單位, 用途, 已採購) VALUES (N'SR-P9-G01', N'01', N'樣品G', N'A4', N'', 3, N'PCS', N'', 0)")
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.樣品採購單生成_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.樣品採購單編輯
+                         Try
+                             執行(Sub() 點內容(f.請購單_dgv, 0, "SR-P9-G01"))
+                             Assert.Equal(1, f.明細_dgv.Rows.Count)
+                             f.選擇公司_cb.Text = "PT MIVENO INDUSTRIAL"
+                             f.類別管理_cb.SelectedIndex = f.類別管理_cb.Items.IndexOf("P9類")
+                             f.廠商_cb.SelectedIndex = f.廠商_cb.Items.IndexOf("P9供應商")
+                             Assert.Equal("P9S", f.供應商編碼_tb.Text)
+                             f.明細_dgv.Rows(0).Cells(表頭(26)).Value = 40
+                             執行(Sub() f.全部選擇_bt.PerformClick())
+                             執行(Sub() f.生成採購單_bt.PerformClick())
+                             Dim 單號 = f.採購單號_tb.Text
+                             Assert.Matches("^HXI-\d{8}-\d{3}$", 單號)
+                             Assert.Contains("P9S", 查("SELECT 供應商編號 FROM 樣品採購單控制表 WHERE 行政物料請購單號 = N'" & 單號 & "'"))
+                             Assert.Contains("樣品G", 查("SELECT 品名, 單價 FROM 樣品採購單明細表 WHERE 行政物料請購單號 = N'" & 單號 & "' AND 單價 = 40"))
+                             Assert.DoesNotContain("SR-P9-G01", 列出(f.請購單_dgv))
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 樣品採購單歷史檔案_看已核准樣品採購單()
+        UiThread.Run(Sub()
+                         已核請購單("PR-P9-S01")
+                         查("INSERT INTO 樣品採購單控制表 (請購單號, 行政物料請購單號, 驗證碼, 核准, 供應商編號, 需求日期, 使用地點, 核對日期, DISC, 稅, PPN, 核對員, 詢價員, 尋價日期, 圖片編碼, 一級核准, 一級核准核准日期, 核准日期, 採購員, 採購日期, 一級核准簽名檔編號) VALUES (N'SR-P9-H1', N'HXI-P9-H01', N'V9', N'系統管理員', N'P9S', N'2026/12/20', N'工地', N'', 0, 1, 10, N'', N'', N'', N'', N'系統管理員', N'2026/12/04-08:00:00', N'2026/12/05-08:00:00', N'系統管理員', N'2026/12/03-08:00:00', N'')")
+                         查("INSERT INTO 樣品採購單明細表 (行政物料請購單號, 項次, 品名, 規格, 備註, 單價, 數量, 單位, 申請人, 樣品請購單號) VALUES (N'HXI-P9-H01', N'01', N'樣品H', N'A4', N'', 30, 2, N'PCS', N'系統管理員', N'SR-P9-H1')")
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.樣品採購單一覽表_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.樣品採購單歷史檔案
+                         Try
+                             執行(Sub() 點內容(f.已核准_dgv, 0, "HXI-P9-H01"))
+                             Assert.Equal("P9供應商", f.廠商_cb.Text)
+                             Assert.Equal(1, f.明細_dgv.Rows.Count)
+                             Assert.Equal("樣品H", f.明細_dgv.Rows(0).Cells(表頭(12)).Value.ToString)
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+    ''' <summary>No order without a supplier; an unapproved order picked from 採購單_dgv is saved with its edited price.</summary>
+    <Fact>
+    Public Sub 採購單編輯_缺供應商不生成_修改存檔()
+        UiThread.Run(Sub()
+                         已核請購單("PR-P9-C02")
+                         查("INSERT INTO 採購單控制表 (請購單號, 採購單號, 核准日期, 供應商編號, 需求日期, 使用地點, 核對日期, DISC, 稅, PPN, 核對員, 核准, 一級核准, 詢價員, 尋價日期, 圖片編碼, 驗證碼, 一級核准核准日期, 採購員, 採購日期, 一級核准簽名檔編號) VALUES (N'PR-P9-C03', N'HXI-C-P9-E01', N'', N'P9S', N'2026/12/20', N'工地', N'', 0, 1, 10, N'', N'', N'', N'', N'', N'', N'', N'', N'系統管理員', N'2026/12/03-08:00:00', N'')")
+                         查("INSERT INTO 採購單明細表 (請購單號, 採購單號, 合約號, 群組碼, 料號原則, 料號, 項次, 數量, 單價, 備註, 單位, 申請人, 已收貨, 已入庫) VALUES (N'PR-P9-C03', N'HXI-C-P9-E01', N'CT-9', N'G9', N'G9-R', N'P9-009', N'01', 4, 100, N'', N'PCS', N'系統管理員', 0, 0)")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.採購單編輯_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單編輯
+                         Try
+                             執行(Sub() 點內容(f.請購單_dgv, 0, "PR-P9-C02"))
+                             f.選擇公司_cb.Text = "Contoso Manufacturing Co"
+                             執行(Sub() f.全部選擇_bt.PerformClick())
+                             Assert.Contains("資料不完整", 執行(Sub() f.生成採購單_bt.PerformClick()))
+                             Assert.DoesNotContain("PR-P9-C02", 查("SELECT 請購單號 FROM 採購單控制表 WHERE 請購單號 = N'PR-P9-C02'"))
+                             Assert.Contains("PR-P9-C02", 列出(f.請購單_dgv))
+                             執行(Sub() 點內容(f.採購單_dgv, 0, "HXI-C-P9-E01"))
+                             Assert.Equal("P9供應商", f.廠商_cb.Text)
+                             Assert.Equal(1, f.明細_dgv.Rows.Count)
+                             f.明細_dgv.Rows(0).Cells(表頭(26)).Value = 120
+                             Assert.Equal("已存檔", 執行(Sub() f.生成採購單_bt.PerformClick()))
+                             Assert.Contains("120", 查("SELECT 單價 FROM 採購單明細表 WHERE 採購單號 = N'HXI-C-P9-E01'"))
+                         Finally
+                             f.Close()
+                             低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+    <Fact>
+    Public Sub 採購單驗收_已收貨項目開立指定入庫申請單()
+        UiThread.Run(Sub()
+                         已核採購單("HXI-C-P9-W01", "PR-P9-W01")
+                         查("UPDATE 採購單明細表 SET 已收貨 = 1 WHERE 採購單號 = N'HXI-C-P9-W01'")
+                         查("UPDATE 請購單明細表 SET 用途 = N'P9W2' WHERE 請購單號 = N'PR-P9-W01'")
+                         查("DELETE FROM 倉儲分區控制表 WHERE 倉名編號 = N'P9W2'")
+                         查("INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'P9倉2', N'2', N'0', N'P9W2')")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.入庫驗收單_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單驗收
+                         Try
+                             Assert.False(f.選定內容加入指定入庫申請單_bt.Enabled)
+                             執行(Sub() f.開立指定入庫單_bt.PerformClick())
+                             Dim 單號 = f.指定入庫單號_tb.Text
+                             Assert.StartsWith("WH-", 單號)
+                             Dim 列 = f.未入庫_dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(表頭(18)).Value.ToString = "HXI-C-P9-W01")
+                             列.Cells(表頭(44)).Value = True
+                             執行(Sub() f.選定內容加入指定入庫申請單_bt.PerformClick())
+                             Dim 倉 = 查("SELECT 料號, 入庫, 倉名編號 FROM 倉儲明細表 WHERE 執行單號 = N'" & 單號 & "'")
+                             Assert.Contains("P9-009", 倉)
+                             Assert.Contains("P9W2", 倉)
+                             Assert.Contains(單號, 查("SELECT 指定入庫單號 FROM 採購單明細表 WHERE 採購單號 = N'HXI-C-P9-W01' AND 已入庫 = 1"))
+                             Assert.False(f.未入庫_dgv.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells(表頭(18)).Value.ToString = "HXI-C-P9-W01"))
+                             Assert.Contains(單號, 執行(Sub() f.指定入庫申請單建立完成_bt.PerformClick()))
+                             Assert.True(f.開立指定入庫單_bt.Enabled)
+                         Finally
+                             f.Close()
+                             低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+End Class

@@ -1,0 +1,382 @@
+Imports System.Drawing
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports HX_VALMELOR_ERP_SYS
+Imports HX_VALMELOR_ERP_SYS.SQL_Module
+
+''' <summary>
+''' Signed-back contract documents (合約文件簽回存檔, 合約文件簽核控制表), the image viewers (文件查閱視窗,
+''' 圖片放大視窗) and FTP資料夾管理, with a pyftpdlib FTP server whose folder the SQL stand-in reads.
+''' </summary>
+<Collection("UI")>
+Public Class 文件圖片Tests
+    Private Shared FTP伺服器 As Process
+    Private Shared FTP根目錄, FTP地址 As String
+
+    Public Sub New()
+        測試環境.啟動()
+        啟動FTP()
+    End Sub
+
+    Private Shared ReadOnly Property 簽回 As 合約文件簽回存檔
+        Get
+            Return Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.合約文件簽回存檔
+        End Get
+    End Property
+
+    Private Shared Sub 啟動FTP()
+        If FTP伺服器 IsNot Nothing Then Return
+        FTP根目錄 = Path.Combine(Path.GetTempPath(), "hx_ftp_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(FTP根目錄, "UPLOAD"))
+        Dim 聽 As New TcpListener(IPAddress.Loopback, 0)
+        聽.Start()
+        Dim 埠 = CType(聽.LocalEndpoint, IPEndPoint).Port
+        聽.Stop()
+        FTP伺服器 = Process.Start(New ProcessStartInfo("/usr/bin/python3", $"-m pyftpdlib -i 127.0.0.1 -p {埠} -d ""{FTP根目錄}"" -u hxftp -P hxftp -w") With {
+            .UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
+        FTP伺服器.BeginErrorReadLine()
+        FTP伺服器.BeginOutputReadLine()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf 停止FTP
+        AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf 停止FTP
+        For i = 1 To 100
+            Try
+                Using c As New TcpClient("127.0.0.1", 埠)
+                End Using
+                Exit For
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        FTP地址 = $"ftp://127.0.0.1:{埠}/"
+    End Sub
+
+    Private Shared Sub 停止FTP(sender As Object, e As EventArgs)
+        Try
+            FTP伺服器.Kill()
+        Catch ex As InvalidOperationException
+        End Try
+    End Sub
+
+    ''' <summary>Signs in and points the FTP address and folder (read from FTP資料庫管理 at sign-in) at this run's server.</summary>
+    Private Shared Function 登入() As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS
+        Dim 主 = 以管理員登入()
+        全域變數.Target = FTP地址
+        全域變數.FTP物理位置 = FTP根目錄 & "/"
+        Return 主
+    End Function
+
+    Private Shared Function 查表(ByVal 圖庫 As Boolean, ByVal 指令 As String) As DataTable
+        If 圖庫 Then
+            全域變數.圖片庫 = "MIVETRO-IMAGE-01"
+            SQL_連線字串_圖片資料庫()
+            ConnOpen_工程圖庫SQL()
+        Else
+            ConnOpen()
+        End If
+        SQL1 = 指令
+        CmdSet_For_DGV()
+        Dim ds As New DataSet
+        da.Fill(ds)
+        conn.Close()
+        Return ds.Tables(0)
+    End Function
+
+    Private Shared Sub 呼叫(ByVal 物件 As Object, ByVal 方法 As String, ByVal 參數 As EventArgs)
+        Dim t = 物件.GetType()
+        Dim m As Reflection.MethodInfo = Nothing
+        Do While m Is Nothing AndAlso t IsNot Nothing
+            m = t.GetMethod(方法, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly)
+            t = t.BaseType
+        Loop
+        m.Invoke(物件, {參數})
+    End Sub
+
+    ''' <summary>
+    ''' Mono's DataGridView makes no column for byte[] data, so Set_工程日報圖片N stops at Columns("IMG") after it
+    ''' has listed the rows and shown the picture; only that failure is let through.
+    ''' </summary>
+    Private Shared Sub 容許無IMG欄(ByVal 動作 As Action)
+        Try
+            動作()
+        Catch ex As Exception
+            Dim 內 = If(TypeOf ex Is Reflection.TargetInvocationException, ex.InnerException, ex)
+            If Not (TypeOf 內 Is NullReferenceException AndAlso 內.StackTrace.Contains("Set_工程日報圖片")) Then Throw
+        End Try
+    End Sub
+
+    ''' <summary>Like 取訊息, but returns every message box shown, in order.</summary>
+    Private Shared Function 取全部訊息(ByVal 動作 As Action) As List(Of String)
+        Dim 訊息 As New List(Of String), 已見 As New HashSet(Of Form)
+        Dim 計時 As New Timer With {.Interval = 50}
+        AddHandler 計時.Tick, Sub()
+                                For Each f As Form In Application.OpenForms
+                                    If f.GetType().Name = "MessageBoxForm" AndAlso 已見.Add(f) Then
+                                        Dim 欄 = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                        訊息.Add(If(欄 Is Nothing, f.Text, CStr(欄.GetValue(f))))
+                                        f.DialogResult = DialogResult.OK
+                                        Exit For
+                                    End If
+                                Next
+                            End Sub
+        計時.Start()
+        Try
+            動作()
+        Finally
+            計時.Stop()
+        End Try
+        Return 訊息
+    End Function
+
+    ''' <summary>Closes a screen and lets Mono finish with it before the next test uses the main window.</summary>
+    Private Shared Sub 關閉(ByVal 窗 As Form)
+        窗.Close()
+        處理訊息()
+    End Sub
+
+    Private Shared Sub 點列(ByVal 表 As DataGridView, ByVal 列 As Integer)
+        容許無IMG欄(Sub() 呼叫(表, "OnCellClick", New DataGridViewCellEventArgs(0, 列)))
+    End Sub
+
+    Private Shared Function 新合約(ByVal 前綴 As String, Optional ByVal 欄 As String = "", Optional ByVal 值 As String = "") As String
+        Dim 編號 = 前綴 & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
+        管理員執行("MIVETRO-GPS-ERP-SYS", $"INSERT INTO 合約控制表 (合約編號, 客戶名稱, 工程名稱_中, 工程名稱_英, 約號甲方, 報價放行{欄}) VALUES (N'{編號}', N'測試客戶', N'測試工程', N'Test project', N'TST', 1{值})")
+        Return 編號
+    End Function
+
+    Private Shared Function 新圖檔(ByVal 名稱 As String, ByVal 寬 As Integer, ByVal 高 As Integer) As String
+        Dim 檔 = Path.Combine(Path.GetTempPath(), 名稱)
+        Using b As New Bitmap(寬, 高)
+            b.SetPixel(0, 0, Color.Red)
+            b.Save(檔, Imaging.ImageFormat.Png)
+        End Using
+        Return 檔
+    End Function
+
+    ''' <summary>Opens 合約文件簽回存檔 from the menu and picks the contract as the user does (keyword, 查詢, row click).</summary>
+    Private Shared Sub 開啟並選合約(ByVal 編號 As String)
+        登入().合約文件簽回存檔_tsm.PerformClick()
+        處理訊息()
+        簽回.關鍵字搜尋_tb.Text = 編號
+        簽回.查詢_bt.PerformClick()
+        Assert.Equal(1, 簽回.合約_dgv.Rows.Count)
+        點列(簽回.合約_dgv, 0)
+        Assert.Equal(編號, 簽回.合約編號_tb.Text)
+    End Sub
+
+    ''' <summary>Drops a file on 檔案名稱_tb (upload to FTP) and presses 圖檔入系統_bt; returns the message.</summary>
+    Private Shared Function 拖入並入系統(ByVal 檔 As String) As String
+        簽回.TabControl1.SelectedTab = 簽回.TabPage2
+        Dim 資料 As New DataObject(DataFormats.FileDrop, New String() {檔})
+        呼叫(簽回.檔案名稱_tb, "OnDragDrop", New DragEventArgs(資料, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Return 取全部訊息(Sub() 簽回.圖檔入系統_bt.PerformClick())(0)
+    End Function
+
+    <Fact>
+    Public Sub 簽回存檔_拖入圖檔上傳FTP後入圖庫並注記()
+        UiThread.Run(Sub()
+                         Dim 編號 = 新合約("SB")
+                         Try
+                             開啟並選合約(編號)
+                             呼叫(簽回.合約簽回_ch, "OnClick", EventArgs.Empty)
+                             Dim 檔 = 新圖檔(編號 & "_a.png", 40, 20)
+                             Assert.Equal("上傳完畢!!", 拖入並入系統(檔))
+                             Assert.Equal("上傳完畢!!", 拖入並入系統(新圖檔(編號 & "_b.png", 30, 30)))
+                             Dim 圖 = 查表(True, $"SELECT 文件號, 圖片 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}' AND 階段 = N'合約' ORDER BY 文件號")
+                             Assert.Equal(2, 圖.Rows.Count)
+                             Assert.Equal("IM01", 圖.Rows(0)("文件號"))
+                             Assert.Equal("IM02", 圖.Rows(1)("文件號"))
+                             Assert.Equal(File.ReadAllBytes(檔), CType(圖.Rows(0)("圖片"), Byte()))
+                             Assert.Empty(Directory.GetFiles(Path.Combine(FTP根目錄, "UPLOAD"), 編號 & "*"))
+                             Dim 合約 = 查表(False, $"SELECT 合約簽回, 報價簽回, 簽回檔圖庫 FROM 合約控制表 WHERE 合約編號 = N'{編號}'")
+                             Assert.True(CBool(合約.Rows(0)("合約簽回")))
+                             Assert.False(CBool(合約.Rows(0)("報價簽回")))
+                             Assert.Equal("MIVETRO-IMAGE-01", 合約.Rows(0)("簽回檔圖庫"))
+                             Assert.Equal(2, 簽回.圖片清單2_dgv.Rows.Count)
+                             Assert.NotNull(簽回.圖片2_pb.Image)
+                             Assert.Equal("MIVETRO-IMAGE-01", 簽回.簽回檔圖庫_tb.Text)
+                             簽回.總表編輯_bt.PerformClick()
+                             Assert.True(簽回.視窗2_pl.Visible)
+                             Assert.Contains(簽回.圖庫清單_dgv.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("資料庫").Value.ToString = "MIVETRO-IMAGE-01")
+                             簽回.CanceL2_bt.PerformClick()
+                             Assert.False(簽回.視窗2_pl.Visible)
+                         Finally
+                             關閉(簽回)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 簽回存檔_未選階段_未上傳_非圖檔被拒()
+        UiThread.Run(Sub()
+                         Dim 編號 = 新合約("SX")
+                         Try
+                             開啟並選合約(編號)
+                             Assert.Equal("請選擇簽回文件是哪個階段!!", 拖入並入系統(新圖檔(編號 & ".png", 10, 10)))
+                             呼叫(簽回.報價簽回_ch, "OnClick", EventArgs.Empty)
+                             呼叫(簽回.其他文件_ch, "OnClick", EventArgs.Empty)
+                             Assert.False(簽回.報價簽回_ch.Checked)
+                             Assert.True(簽回.其他文件_ch.Checked)
+                             File.Delete(Path.Combine(FTP根目錄, "UPLOAD", 編號 & ".png"))
+                             Assert.Contains("(550)", 取訊息(Sub() 簽回.圖檔入系統_bt.PerformClick()))
+                             Dim 文字 = Path.Combine(Path.GetTempPath(), 編號 & ".txt")
+                             File.WriteAllText(文字, "not an image")
+                             Assert.StartsWith("上傳文件並非常用圖片格式", 拖入並入系統(文字))
+                             Assert.False(File.Exists(Path.Combine(FTP根目錄, "UPLOAD", 編號 & ".txt")))
+                             Assert.Equal("", 簽回.檔案名稱_tb.Text)
+                             Assert.Null(取訊息(Sub() 簽回.圖檔入系統_bt.PerformClick()))
+                             Assert.Equal(0, 查表(True, $"SELECT 文件號 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}'").Rows.Count)
+                             Assert.False(CBool(查表(False, $"SELECT 其他文件 FROM 合約控制表 WHERE 合約編號 = N'{編號}'").Rows(0)(0)))
+                         Finally
+                             關閉(簽回)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 簽回存檔_文件庫已滿不開啟()
+        UiThread.Run(Sub()
+                         管理員執行("PROJECT-SYS", "UPDATE 工程文件資料庫管理 SET 工程文件資料庫 = 工程文件資料庫 + N'#滿', 是否可用 = 1 WHERE 是否可用 = 0")
+                         Try
+                             Dim 主 = 登入()
+                             Assert.Equal("文件伺服器已滿，請聯繫系統管理員!!", 取訊息(Sub() 主.合約文件簽回存檔_tsm.PerformClick()))
+                             處理訊息()
+                             Assert.DoesNotContain(主.MdiChildren, Function(f) TypeOf f Is 合約文件簽回存檔)
+                         Finally
+                             管理員執行("PROJECT-SYS", "UPDATE 工程文件資料庫管理 SET 工程文件資料庫 = REPLACE(工程文件資料庫, N'#滿', N''), 是否可用 = 0 WHERE 工程文件資料庫 LIKE N'%#滿'")
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 簽回存檔_旋轉存回_放大_刪除圖片()
+        UiThread.Run(Sub()
+                         Dim 編號 = 新合約("SR")
+                         Try
+                             開啟並選合約(編號)
+                             呼叫(簽回.報價簽回_ch, "OnClick", EventArgs.Empty)
+                             Assert.Equal("上傳完畢!!", 拖入並入系統(新圖檔(編號 & ".png", 40, 20)))
+                             簽回.TabControl1.SelectedTab = 簽回.TabPage1
+                             點列(簽回.圖片清單1_dgv, 0)
+                             Assert.Equal("報價", 簽回.階段_tb.Text)
+                             Assert.Equal("IM01", 簽回.文件號_tb.Text)
+                             簽回.順時鐘90度旋轉1_bt.PerformClick()
+                             Dim 存回 = CType(查表(True, $"SELECT 圖片 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}'").Rows(0)(0), Byte())
+                             Using 圖 = Image.FromStream(New MemoryStream(存回))
+                                 Assert.Equal(New Size(20, 40), 圖.Size)
+                             End Using
+                             ' 圖片1_pb opens 圖片放大視窗 (modal) with the same picture, which turns there too.
+                             Dim 放大尺寸, 轉後尺寸 As Size
+                             Dim 計時 As New Timer With {.Interval = 100}
+                             AddHandler 計時.Tick, Sub()
+                                                     Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_圖片放大視窗
+                                                     If f Is Nothing OrElse Not f.Visible Then Return
+                                                     計時.Stop()
+                                                     放大尺寸 = f.PictureBox1.Image.Size
+                                                     f.逆時鐘90度旋轉_bt.PerformClick()
+                                                     轉後尺寸 = f.PictureBox1.Image.Size
+                                                     f.Close()
+                                                 End Sub
+                             計時.Start()
+                             呼叫(簽回.圖片1_pb, "OnClick", EventArgs.Empty)
+                             Assert.Equal(New Size(20, 40), 放大尺寸)
+                             Assert.Equal(New Size(40, 20), 轉後尺寸)
+                             容許無IMG欄(Sub() Assert.Equal(編號 & " 報價 IM01 ?", 取訊息(Sub() 簽回.刪除圖片_bt.PerformClick())))
+                             Assert.Equal(0, 查表(True, $"SELECT 文件號 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}'").Rows.Count)
+                             Assert.Equal(0, 簽回.圖片清單1_dgv.Rows.Count)
+                             Assert.Null(簽回.圖片1_pb.Image)
+                             Assert.Equal("請先選擇圖片!!", 取訊息(Sub() 簽回.刪除圖片_bt.PerformClick()))
+                         Finally
+                             關閉(簽回)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 簽核控制表_依狀態篩選()
+        UiThread.Run(Sub()
+                         Dim 前綴 = "SK" & Guid.NewGuid().ToString("N").Substring(0, 6).ToUpper()
+                         Dim 已簽 = 新合約(前綴, ", 報價簽回, 報價完成, 保固期限", ", 1, 1, N'2027-01-01'")
+                         Dim 未簽 = 新合約(前綴, ", 報價簽回", ", 0")
+                         Dim 停止 = 新合約(前綴, ", 合約停止", ", 1")
+                         Dim 表 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.合約文件簽核控制表
+                         Try
+                             登入().合約文件簽核控制表_tsm.PerformClick()
+                             處理訊息()
+                             表.關鍵字搜尋_tb.Text = 前綴
+                             表.查詢_bt.PerformClick()
+                             Assert.Equal("2", 表.資料數_tb.Text)
+                             Dim 列 = 表.合約_dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("合約編號").Value.ToString = 已簽)
+                             Assert.Equal(True, 列.Cells("開始保固").Value)
+                             Assert.Equal(False, 列.Cells("報價完成").Value)
+                             呼叫(表.報價簽回_ch, "OnClick", EventArgs.Empty)
+                             Assert.Equal(已簽, 表.合約_dgv.Rows(0).Cells("合約編號").Value)
+                             Assert.Equal("1", 表.資料數_tb.Text)
+                             呼叫(表.報價未簽回_ch, "OnClick", EventArgs.Empty)
+                             Assert.Equal(未簽, 表.合約_dgv.Rows(0).Cells("合約編號").Value)
+                             Assert.False(表.報價簽回_ch.Checked)
+                             呼叫(表.報價未完成_ch, "OnClick", EventArgs.Empty)
+                             Assert.Equal(停止, 表.合約_dgv.Rows(0).Cells("合約編號").Value)
+                             呼叫(表.全部資料_ch, "OnClick", EventArgs.Empty)
+                             Assert.Equal("3", 表.資料數_tb.Text)
+                         Finally
+                             關閉(表)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 文件查閱視窗_列出並旋轉()
+        UiThread.Run(Sub()
+                         Dim 編號 = 新合約("SV")
+                         管理員執行("MIVETRO-IMAGE-01", $"INSERT INTO 合約簽回文件 (合約編號, 階段, 文件號) VALUES (N'{編號}', N'請款', N'IM01')")
+                         Dim 窗 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.文件查閱視窗
+                         Try
+                             登入()
+                             ' The caller of 文件查閱視窗 names the image catalog, contract and stage first.
+                             全域變數.圖片庫 = "MIVETRO-IMAGE-01"
+                             SQL_連線字串_圖片資料庫()
+                             PA1 = 編號 : PA2 = "請款" : PA3 = "IM01"
+                             SQL_業務系統管理.SQL_合約清單_簽回存檔_圖片修改(File.ReadAllBytes(新圖檔(編號 & ".png", 40, 20)))
+                             容許無IMG欄(Sub() 窗.Show())
+                             處理訊息()
+                             Assert.Equal(1, 窗.圖片清單1_dgv.Rows.Count)
+                             Assert.Equal(New Size(40, 20), 窗.圖片1_pb.Image.Size)
+                             窗.順時鐘90度旋轉_bt.PerformClick()
+                             Assert.Equal(New Size(20, 40), 窗.圖片1_pb.Image.Size)
+                             窗.逆時鐘90度旋轉_bt.PerformClick()
+                             Assert.Equal(New Size(40, 20), 窗.圖片1_pb.Image.Size)
+                         Finally
+                             關閉(窗)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FTP資料夾管理_新增修改刪除()
+        UiThread.Run(Sub()
+                         Dim 名稱 = "F" & Guid.NewGuid().ToString("N").Substring(0, 8)
+                         Dim 窗 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.FTP資料夾管理
+                         Try
+                             登入().FTP資料夾管理_tsm.PerformClick()
+                             處理訊息()
+                             Assert.Contains(窗.資料夾清單_dgv.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(0).Value.ToString = "UPLOAD")
+                             窗.資料夾名稱_tb.Text = 名稱 : 窗.指定頁面_tb.Text = "測試頁" : 窗.備註_tb.Text = "備註" : 窗.指定_tb.Text = "90"
+                             窗.新增_bt.PerformClick()
+                             Assert.Equal(90, 查表(False, $"SELECT 指定 FROM FTP資料夾管理 WHERE 資料夾名稱 = N'{名稱}'").Rows(0)(0))
+                             Dim 列 = 窗.資料夾清單_dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = 名稱).Index
+                             窗.資料夾名稱_tb.Text = "" : 窗.指定頁面_tb.Text = ""
+                             點列(窗.資料夾清單_dgv, 列)
+                             Assert.Equal("測試頁", 窗.指定頁面_tb.Text)
+                             窗.備註_tb.Text = "改過"
+                             窗.修改_bt.PerformClick()
+                             Assert.Equal("改過", 查表(False, $"SELECT 備註 FROM FTP資料夾管理 WHERE 資料夾名稱 = N'{名稱}'").Rows(0)(0))
+                             Assert.Equal("確定要刪除該筆資料!!", 取訊息(Sub() 窗.刪除_bt.PerformClick()))
+                             Assert.Equal(0, 查表(False, $"SELECT 指定 FROM FTP資料夾管理 WHERE 資料夾名稱 = N'{名稱}'").Rows.Count)
+                             Assert.DoesNotContain(窗.資料夾清單_dgv.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(0).Value.ToString = 名稱)
+                         Finally
+                             關閉(窗)
+                         End Try
+                     End Sub)
+    End Sub
+End Class

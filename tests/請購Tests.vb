@@ -1,0 +1,224 @@
+Imports HX_VALMELOR_ERP_SYS
+
+''' <summary>Purchase requisitions: apply (請購單申請), approve (請購單核准), sample requisition history (樣品請購單歷史檔案).</summary>
+<Collection("UI")>
+Public Class 請購Tests
+    Private Const 庫 = "MIVETRO-GPS-ERP-SYS"
+
+    Public Sub New()
+        測試環境.啟動()
+    End Sub
+
+    ''' <summary>Runs a user action; any unhandled exception of the UI loop fails the test; returns the message shown.</summary>
+    Private Shared Function 執行(ByVal 動作 As Action) As String
+        Dim 錯 As Exception = Nothing
+        Dim h As Threading.ThreadExceptionEventHandler = Sub(s, e) If 錯 Is Nothing AndAlso Not TypeOf e.Exception Is ObjectDisposedException Then 錯 = e.Exception
+        AddHandler Application.ThreadException, h
+        Try
+            Dim m = 取訊息(動作)
+            處理訊息(100)
+            If 錯 IsNot Nothing Then Throw New Exception("UI exception", 錯)
+            Return m
+        Finally
+            RemoveHandler Application.ThreadException, h
+        End Try
+    End Function
+
+    Private Shared Function 查(ByVal sql As String) As String
+        Return 管理員執行(庫, sql)
+    End Function
+
+    Private Shared Sub 點列(ByVal 清單 As DataGridView, ByVal 欄 As Integer, ByVal 值 As String)
+        For Each 列 As DataGridViewRow In 清單.Rows
+            If 列.Cells(欄).Value.ToString = 值 Then
+                Dim m = 清單.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                m.Invoke(清單, {New DataGridViewCellEventArgs(欄, 列.Index)})
+                Return
+            End If
+        Next
+        Throw New Exception(值 & " not listed in " & 清單.Name)
+    End Sub
+
+    Private Shared Sub 授權看職稱(ByVal 職稱 As String)
+        查("DELETE FROM 系統跨部門權限表 WHERE 姓名 = N'系統管理員' AND 職稱 = N'" & 職稱 & "'")
+        查("INSERT INTO 系統跨部門權限表 (帳號, 姓名, 職稱, 時效, 授權) VALUES (N'admin', N'系統管理員', N'" & 職稱 & "', N'', 1)")
+    End Sub
+
+    <Fact>
+    Public Sub 請購單申請_開立加明細申請完成()
+        UiThread.Run(Sub()
+                         授權看職稱("系統管理員")
+                         查("DELETE FROM 倉儲分區控制表 WHERE 倉名 = N'P9倉'")
+                         查("INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'P9倉', N'1', N'0', N'P9W')")
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.請購單申請_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單申請
+                         Try
+                             Assert.True(f.Visible)
+                             需求日期(f.需求日期_dtp)
+                             f.指定倉庫_cb.Text = "P9倉"
+                             f.指定倉庫_cb.SelectedIndex = f.指定倉庫_cb.Items.IndexOf("P9倉")
+                             Assert.Equal("P9W", f.倉庫編號_tb.Text)
+                             f.備註_tb.Text = "P9備註"
+                             執行(Sub() f.開立建築物料請購單_bt.PerformClick())
+                             Dim 單號 = f.請購單號_tb.Text
+                             Assert.StartsWith("PR-", 單號)
+                             Assert.Contains(單號, 查("SELECT 請購單號, 申請人 FROM 請購單控制表 WHERE 請購單號 = N'" & 單號 & "'"))
+                             f.料號_tb.Text = "P9-001"
+                             f.申請數_nud.Value = 3
+                             執行(Sub() f.新增_bt.PerformClick())
+                             Assert.Equal(1, f.請購明細_dgv.Rows.Count)
+                             Dim 明細 = 查("SELECT 料號, 數量, 用途 FROM 請購單明細表 WHERE 請購單號 = N'" & 單號 & "'")
+                             Assert.Contains("P9-001", 明細)
+                             Assert.Contains("P9W", 明細)
+                             執行(Sub() f.申請完成_bt.PerformClick())
+                             Assert.Equal("", f.請購單號_tb.Text)
+                             Assert.Contains(單號, String.Join(",", f.未核准_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString)))
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    ''' <summary>Clicks 低網速模式 on the main window as a user does (the click toggles it): Mono's DataGridView makes no column for picture (byte[]) data.</summary>
+    Private Shared Sub 低網速(ByVal 主 As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS, ByVal 開 As Boolean)
+        主.低網速模式_ch.Checked = Not 開
+        主.低網速模式_ch.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(主.低網速模式_ch, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function 列出(ByVal 清單 As DataGridView) As String
+        Return String.Join(",", 清單.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString))
+    End Function
+
+    Private Shared Sub 待核請購單(ByVal 單號 As String)
+        查("DELETE FROM 物料資訊控制表 WHERE 料號原則 = N'G1-R'; DELETE FROM 物料規格表 WHERE 料號 = N'P9-002'; DELETE FROM 規格庫抬頭 WHERE 規格庫抬頭指定 = N'P9H'")
+        查("INSERT INTO 物料資訊控制表 (群組碼, 料號原則, 品名, 規格庫編號, 規格庫抬頭指定) VALUES (N'G1', N'G1-R', N'鋼管', N'SQLB03', N'P9H')")
+        查("INSERT INTO 物料規格表 (群組碼, 料號原則, 料號, A1, A2, A3, A4, A5, A6, A7, A8, 圖檔編號, 最低庫存量, 最高庫存量) VALUES (N'G1', N'G1-R', N'P9-002', N'20mm', N'白', N'', N'', N'', N'', N'', N'', N'', 0, 0)")
+        查("INSERT INTO 規格庫抬頭 (規格庫抬頭指定, A1, A2, A3, A4, A5, A6, A7, A8, 語言) VALUES (N'P9H', N'尺寸', N'顏色', N'', N'', N'', N'', N'', N'', N'繁體中文')")
+        查("INSERT INTO 請購單控制表 (請購單號, 合約號, 申請人, 申請日期, 核准人, 核准日期, 需求日期, 乙方, 甲方, 立約日, 序號, 備註, 轉採) VALUES (N'" & 單號 & "', N'', N'系統管理員', N'2026/12/01-08:00:00', N'', N'', N'2026/12/20', N'', N'', N'', N'', N'', 0)")
+        查("INSERT INTO 請購單明細表 (請購單號, 群組碼, 料號, 項次, 備註, 數量, 單位, 用途, 群組原則, 已採購) VALUES (N'" & 單號 & "', N'G1', N'P9-002', N'01', N'', 5, N'PCS', N'', N'G1-R', 0)")
+    End Sub
+
+    <Fact>
+    Public Sub 請購單核准_核准()
+        UiThread.Run(Sub()
+                         授權看職稱("系統管理員")
+                         待核請購單("PR-P9-A01")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.請購單核準_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單核准
+                         Try
+                             執行(Sub() 點列(f.未核准_dgv, 0, "PR-P9-A01"))
+                             Assert.Equal("PR-P9-A01", f.請購單號_tb.Text)
+                             Assert.Equal(1, f.請購明細_dgv.Rows.Count)
+                             Dim m = 執行(Sub() f.請購單核准_bt.PerformClick())
+                             Assert.Contains("PR-P9-A01", m)
+                             Assert.Contains("系統管理員", 查("SELECT 核准人 FROM 請購單控制表 WHERE 請購單號 = N'PR-P9-A01'"))
+                             Assert.DoesNotContain("PR-P9-A01", 列出(f.未核准_dgv))
+                             Assert.Contains("PR-P9-A01", 列出(f.已核准_dgv))
+                         Finally
+                             f.Close()
+                             低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+
+    ''' <summary>Void, the empty-number warning, rank above 7 cannot approve, and a supervisor sees only the titles granted to him.</summary>
+    <Fact>
+    Public Sub 請購單核准_作廢_未選單_級別與授權()
+        UiThread.Run(Sub()
+                         授權看職稱("系統管理員")
+                         待核請購單("PR-P9-V01")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.請購單核準_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單核准
+                         Try
+                             Assert.Equal("請先選擇請購單", 執行(Sub() f.請購單核准_bt.PerformClick()))
+                             全域變數.登入人級別 = "08"
+                             執行(Sub() 點列(f.未核准_dgv, 0, "PR-P9-V01"))
+                             Assert.False(f.請購單核准_bt.Enabled)
+                             全域變數.登入人級別 = "00"
+                             執行(Sub() 點列(f.未核准_dgv, 0, "PR-P9-V01"))
+                             Assert.True(f.請購單作廢_bt.Enabled)
+                             Assert.Contains("PR-P9-V01", 執行(Sub() f.請購單作廢_bt.PerformClick()))
+                             Assert.Contains("作廢", 查("SELECT 核准人 FROM 請購單控制表 WHERE 請購單號 = N'PR-P9-V01'"))
+                             Assert.Contains("PR-P9-V01", 列出(f.作廢清單_dgv))
+                             查("DELETE FROM 系統跨部門權限表 WHERE 姓名 = N'系統管理員'")
+                             待核請購單("PR-P9-V02")
+                             執行(Sub() f.重新整理_tsm.PerformClick())
+                             Assert.DoesNotContain("PR-P9-V02", 列出(f.未核准_dgv))
+                         Finally
+                             全域變數.登入人級別 = "00"
+                             f.Close()
+                             低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 樣品請購單歷史檔案_列出已核准並看明細()
+        UiThread.Run(Sub()
+                         授權看職稱("系統管理員")
+                         查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-01', N'系統管理員', N'2026/12/01-08:00:00', N'系統管理員', N'2026/12/02-08:00:00', 0)")
+                         查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-02', N'系統管理員', N'2026/12/01-08:00:00', N'', N'', 0)")
+                         查("INSERT INTO 樣品請購單明細表 (請購單號, 項次, 品名, 規格, 備註, 數量, 單位, 用途, 已採購) VALUES (N'SR-P9-01', N'01', N'樣品P9', N'10x10', N'', 2, N'PCS', N'', 0)")
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.樣品請購單一覽表_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.樣品請購單歷史檔案
+                         Try
+                             Assert.Contains("SR-P9-01", 列出(f.已核准_dgv))
+                             Assert.DoesNotContain("SR-P9-02", 列出(f.已核准_dgv))
+                             執行(Sub() 點列(f.已核准_dgv, 0, "SR-P9-01"))
+                             Assert.Equal(1, f.請購明細_dgv.Rows.Count)
+                             Assert.Equal("樣品P9", f.請購明細_dgv.Rows(0).Cells(2).Value.ToString)
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    ''' <summary>A requisition needs a date and a warehouse, a line needs a part; a copy gets a new number with the lines; delete removes it.</summary>
+    <Fact>
+    Public Sub 請購單申請_必填_複製與刪除()
+        UiThread.Run(Sub()
+                         授權看職稱("系統管理員")
+                         查("DELETE FROM 倉儲分區控制表 WHERE 倉名 = N'P9倉'")
+                         查("INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'P9倉', N'1', N'0', N'P9W')")
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.請購單申請_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單申請
+                         Try
+                             Dim 前 = 查("SELECT COUNT(*) FROM 請購單控制表")
+                             Assert.Equal("請先選擇需求日期與指定倉庫", 執行(Sub() f.開立建築物料請購單_bt.PerformClick()))
+                             Assert.Equal(前, 查("SELECT COUNT(*) FROM 請購單控制表"))
+                             需求日期(f.需求日期_dtp)
+                             f.指定倉庫_cb.SelectedIndex = f.指定倉庫_cb.Items.IndexOf("P9倉")
+                             執行(Sub() f.開立建築物料請購單_bt.PerformClick())
+                             Dim 原單 = f.請購單號_tb.Text
+                             Assert.Equal("請先選擇物料與申請數", 執行(Sub() f.新增_bt.PerformClick()))
+                             f.料號_tb.Text = "P9-003"
+                             f.申請數_nud.Value = 2
+                             執行(Sub() f.新增_bt.PerformClick())
+                             Dim m = 執行(Sub() f.複製_bt.PerformClick())
+                             Dim 新單 = f.請購單號_tb.Text
+                             Assert.NotEqual(原單, 新單)
+                             Assert.Contains(新單, m)
+                             Assert.Contains("P9-003", 查("SELECT 料號 FROM 請購單明細表 WHERE 請購單號 = N'" & 新單 & "'"))
+                             執行(Sub() f.刪除_bt.PerformClick())
+                             Assert.DoesNotContain(新單, 查("SELECT 請購單號 FROM 請購單控制表 WHERE 請購單號 = N'" & 新單 & "'"))
+                             Assert.DoesNotContain("P9-003", 查("SELECT 料號 FROM 請購單明細表 WHERE 請購單號 = N'" & 新單 & "'"))
+                             Assert.Contains(原單, 查("SELECT 請購單號 FROM 請購單控制表 WHERE 請購單號 = N'" & 原單 & "'"))
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    Private Shared Sub 需求日期(ByVal p As DateTimePicker)
+        p.Format = DateTimePickerFormat.Short
+        p.CustomFormat = Nothing
+        p.Value = Today.AddDays(7)
+    End Sub
+End Class
