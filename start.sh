@@ -4,7 +4,7 @@
 cd "$(dirname "$0")"
 dotnet build -nologo -v q src/HXVALMELORERPSYS.vbproj && dotnet build -nologo -v q stubs/SqlServer/SqlServer.vbproj || exit 1
 DATA=${HX_DATA:-$HOME/.hx_valmelor_data}
-mkdir -p "$DATA" /tmp/hx_ftp
+mkdir -p "$DATA" /tmp/hx_ftp/UPLOAD /tmp/hx_ftp/SYSTEM
 mono stubs/SqlServer/bin/Debug/net48/SqlServer.exe 14330 "$DATA" src/Database & SQL=$!
 /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -d /tmp/hx_ftp -u hxftp -P hxftp -w >/dev/null 2>&1 & FTP=$!
 trap 'kill $SQL $FTP' EXIT
