@@ -134,6 +134,7 @@ Public Class 工程Tests
                              Assert.Contains(表, Function(t) t.Contains("合約編號 : " & 甲方 & "-01") AndAlso t.Contains("電纜 8mm2"))
                          Finally
                              f.Close()
+                             處理訊息()
                          End Try
                      End Sub)
     End Sub
@@ -170,6 +171,7 @@ Public Class 工程Tests
                              Assert.Contains("(0 rows", 管理員執行("MIVETRO-GPS-ERP-SYS", $"SELECT 項目 FROM BOM表明細 WHERE 控制流水號 = N'{流水}'"))
                          Finally
                              f.Close()
+                             處理訊息()
                          End Try
                      End Sub)
     End Sub
@@ -182,11 +184,9 @@ Public Class 工程Tests
         UiThread.Run(Sub()
                          Dim 主 = 以管理員登入()
                          主.工程日報表編輯_tsm.PerformClick()
-                         處理訊息(500)
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.工程日報表
                          Try
                              Dim ff = GetType(工程日報表).GetField("_存檔_bt", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                             Console.WriteLine("DBG same=" & (ff IsNot Nothing AndAlso ff.GetValue(f) Is f.存檔_bt) & " cnt=" & f.Controls.Find("存檔_bt", True).Length & " sameFind=" & (f.Controls.Find("存檔_bt", True)(0) Is f.存檔_bt) & " vis=" & f.Visible & f.IsHandleCreated & " active=" & (Form.ActiveForm IsNot Nothing) & " main=" & 主.Visible & 主.IsDisposed & " parent=" & (f.MdiParent Is 主) & " kids=" & 主.MdiChildren.Length & " disp=" & f.IsDisposed)
                              Assert.Equal("請先選擇工程執行主管!!", 取訊息(Sub() f.存檔_bt.PerformClick()))
                              選(f.工程執行主管_cb, 主管)
                              f.上一天_bt.PerformClick()
@@ -217,6 +217,7 @@ Public Class 工程Tests
                              Assert.Equal(0, f.清單_dgv.Rows.Count)
                          Finally
                              f.Close()
+                             處理訊息()
                          End Try
                      End Sub)
     End Sub
@@ -286,6 +287,7 @@ Public Class 工程Tests
                              Assert.Contains("(0 rows", 管理員執行("MIVETRO-GPS-ERP-SYS", $"SELECT 群組碼 FROM 物料群組 WHERE 群組碼 = N'{碼}'"))
                          Finally
                              f.Close()
+                             處理訊息()
                          End Try
                      End Sub)
     End Sub

@@ -50,6 +50,13 @@ Public Class 採購Tests
         主.低網速模式_ch.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(主.低網速模式_ch, {EventArgs.Empty})
     End Sub
 
+    Private Shared Function 列印內容(ByVal 列印 As Action) As String
+        Dim 自 = DateTime.UtcNow.AddSeconds(-1)
+        執行(列印)
+        Dim 目錄 = New IO.DirectoryInfo(IO.Path.Combine(IO.Path.GetTempPath(), "Excel"))
+        Return String.Join(vbLf, 目錄.GetFiles("*.tsv").Where(Function(x) x.LastWriteTimeUtc >= 自).Select(Function(x) IO.File.ReadAllText(x.FullName)))
+    End Function
+
     Private Shared Function 列出(ByVal 清單 As DataGridView) As String
         Return String.Join(",", 清單.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString))
     End Function
@@ -158,6 +165,9 @@ Public Class 採購Tests
                              Assert.Equal("P9供應商", f.廠商_cb.Text)
                              Assert.Equal(1, f.明細_dgv.Rows.Count)
                              Assert.Equal(1000, Val(f.明細_dgv.Rows(0).Cells(9).Value.ToString))
+                             Dim 表 = 列印內容(Sub() f.確認列印_bt.PerformClick())
+                             Assert.Contains("HXI-C-P9-H01", 表)
+                             Assert.Contains("P9供應商", 表)
                          Finally
                              f.Close()
                              低網速(主, False)
@@ -234,6 +244,7 @@ Public Class 採購Tests
                              執行(Sub() 點內容(f.採購單_dgv, 0, "HXI-C-P9-E01"))
                              Assert.Equal("P9供應商", f.廠商_cb.Text)
                              Assert.Equal(1, f.明細_dgv.Rows.Count)
+                             Assert.Contains("HXI-C-P9-E01", 列印內容(Sub() f.列印成詢價單_bt.PerformClick()))
                              f.明細_dgv.Rows(0).Cells(表頭(26)).Value = 120
                              Assert.Equal("已存檔", 執行(Sub() f.生成採購單_bt.PerformClick()))
                              Assert.Contains("120", 查("SELECT 單價 FROM 採購單明細表 WHERE 採購單號 = N'HXI-C-P9-E01'"))
@@ -273,6 +284,34 @@ Public Class 採購Tests
                          Finally
                              f.Close()
                              低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+    ''' <summary>Unticked lines of an unapproved sample order go back to their requisition; with none left the order is removed.</summary>
+    <Fact>
+    Public Sub 樣品採購單編輯_退回請購單()
+        UiThread.Run(Sub()
+                         已核請購單("PR-P9-S02")
+                         查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-B1', N'系統管理員', N'2026/12/01-08:00:00', N'系統管理員', N'2026/12/02-08:00:00', 1)")
+                         查("INSERT INTO 樣品請購單明細表 (請購單號, 項次, 品名, 規格, 備註, 數量, 單位, 用途, 已採購) VALUES (N'SR-P9-B1', N'01', N'樣品B', N'A5', N'', 3, N'PCS', N'', 1)")
+                         查("INSERT INTO 樣品採購單控制表 (請購單號, 行政物料請購單號, 驗證碼, 核准, 供應商編號, 需求日期, 使用地點, 核對日期, DISC, 稅, PPN, 核對員, 詢價員, 尋價日期, 圖片編碼, 一級核准, 一級核准核准日期, 核准日期, 採購員, 採購日期, 一級核准簽名檔編號) VALUES (N'SR-P9-B1', N'HXI-P9-B01', N'', N'', N'P9S', N'2026/12/20', N'工地', N'', 0, 1, 10, N'', N'', N'', N'', N'', N'', N'', N'系統管理員', N'2026/12/03-08:00:00', N'')")
+                         查("INSERT INTO 樣品採購單明細表 (行政物料請購單號, 項次, 品名, 規格, 備註, 單價, 數量, 單位, 申請人, 樣品請購單號) VALUES (N'HXI-P9-B01', N'01', N'樣品B', N'A5', N'', 30, 3, N'PCS', N'系統管理員', N'SR-P9-B1')")
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.樣品採購單生成_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.樣品採購單編輯
+                         Try
+                             Assert.DoesNotContain("SR-P9-B1", 列出(f.請購單_dgv))
+                             執行(Sub() 點內容(f.採購單_dgv, 0, "HXI-P9-B01"))
+                             Assert.Equal(1, f.明細_dgv.Rows.Count)
+                             執行(Sub() f.全部取消_bt.PerformClick())
+                             執行(Sub() f.退回請購訂單_bt.PerformClick())
+                             Assert.DoesNotContain("HXI-P9-B01", 查("SELECT 行政物料請購單號 FROM 樣品採購單控制表 WHERE 行政物料請購單號 = N'HXI-P9-B01'"))
+                             Assert.DoesNotContain("樣品B", 查("SELECT 品名 FROM 樣品採購單明細表 WHERE 行政物料請購單號 = N'HXI-P9-B01'"))
+                             Assert.Contains("樣品B", 查("SELECT 品名 FROM 樣品請購單明細表 WHERE 請購單號 = N'SR-P9-B1' AND 已採購 = 0"))
+                             Assert.Contains("SR-P9-B1", 列出(f.請購單_dgv))
+                             Assert.DoesNotContain("HXI-P9-B01", 列出(f.採購單_dgv))
+                         Finally
+                             f.Close()
                          End Try
                      End Sub)
     End Sub

@@ -189,6 +189,10 @@ Public Class 系統管理Tests
                              Dim 表 = 查表("SELECT 內容 FROM 系統介面語言 WHERE 編碼 = N'T131' AND 控件 = N'測試_bt'")
                              Assert.Equal(3, 表.Rows.Count)
                              Assert.All(表.Rows.Cast(Of DataRow), Sub(r) Assert.Equal("新內容", r(0)))
+                             ' rename the control key in every language
+                             f.控件2_tb.Text = "測試2_bt"
+                             f.Update_bt.PerformClick()
+                             Assert.Equal(3, 查表("SELECT 內容 FROM 系統介面語言 WHERE 編碼 = N'T131' AND 控件 = N'測試2_bt'").Rows.Count)
                          Finally
                              f.Close() : 處理訊息(100)
                              For Each 檔 In 譯檔
@@ -277,22 +281,6 @@ Public Class 系統管理Tests
                              If f IsNot Nothing Then f.Close() : 處理訊息(100)
                              LoginTests.登出()
                          End Try
-                     End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub 截圖()
-        UiThread.Run(Sub()
-                         Dim 主 = 以管理員登入()
-                         主.WindowState = FormWindowState.Maximized
-                         For Each 項 In {主.系統使用者管理_tsm, 主.系統通用變數管理_tsm, 主.系統權限預設表_tsm, 主.公司組織結構_tsm}
-                             項.PerformClick()
-                             處理訊息(1500)
-                             Process.Start("import", "-window root /tmp/p13/" & 項.Name & ".png").WaitForExit()
-                         Next
-                         For Each f In 主.MdiChildren
-                             f.Close()
-                         Next
                      End Sub)
     End Sub
 
@@ -398,6 +386,11 @@ Public Class 系統管理Tests
                              Assert.True(CBool(列(8)))
                              Assert.False(CBool(列(9)))
                              Assert.Contains("t134", f.清單_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("帳號").Value.ToString))
+                             ' search by the unit chosen
+                             f.部門_cb.SelectedIndex = f.部門_cb.FindStringExact("7.測試部")
+                             f.處別_cb.Text = "" : f.課別_cb.Text = "" : f.組別_cb.Text = ""
+                             f.查詢_bt.PerformClick()
+                             Assert.Equal({"t134", "t134dept"}, f.清單_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("帳號").Value.ToString).OrderBy(Function(x) x))
                              ' export of the visible columns to Excel (the stand-in writes the shown sheet as text)
                              Dim 起 = DateTime.Now.AddSeconds(-1)
                              f.導出_bt.PerformClick()

@@ -86,6 +86,13 @@ Public Class 請購Tests
         主.低網速模式_ch.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(主.低網速模式_ch, {EventArgs.Empty})
     End Sub
 
+    Private Shared Function 列印內容(ByVal 列印 As Action) As String
+        Dim 自 = DateTime.UtcNow.AddSeconds(-1)
+        執行(列印)
+        Dim 目錄 = New IO.DirectoryInfo(IO.Path.Combine(IO.Path.GetTempPath(), "Excel"))
+        Return String.Join(vbLf, 目錄.GetFiles("*.tsv").Where(Function(x) x.LastWriteTimeUtc >= 自).Select(Function(x) IO.File.ReadAllText(x.FullName)))
+    End Function
+
     Private Shared Function 列出(ByVal 清單 As DataGridView) As String
         Return String.Join(",", 清單.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString))
     End Function
@@ -112,11 +119,17 @@ Public Class 請購Tests
                              執行(Sub() 點列(f.未核准_dgv, 0, "PR-P9-A01"))
                              Assert.Equal("PR-P9-A01", f.請購單號_tb.Text)
                              Assert.Equal(1, f.請購明細_dgv.Rows.Count)
+                             Assert.False(f.確認列印_bt.Enabled)
                              Dim m = 執行(Sub() f.請購單核准_bt.PerformClick())
                              Assert.Contains("PR-P9-A01", m)
                              Assert.Contains("系統管理員", 查("SELECT 核准人 FROM 請購單控制表 WHERE 請購單號 = N'PR-P9-A01'"))
                              Assert.DoesNotContain("PR-P9-A01", 列出(f.未核准_dgv))
                              Assert.Contains("PR-P9-A01", 列出(f.已核准_dgv))
+                             f.已審核_rb.Checked = True
+                             執行(Sub() 點列(f.已核准_dgv, 0, "PR-P9-A01"))
+                             Dim 表 = 列印內容(Sub() f.確認列印_bt.PerformClick())
+                             Assert.Contains("PR-P9-A01", 表)
+                             Assert.Contains("20mm", 表)
                          Finally
                              f.Close()
                              低網速(主, False)
