@@ -76,7 +76,7 @@ Partial Public Class 工程日報表
 
     ''' <summary>
     ''' Texts of this screen in the current language (系統介面語言, 編碼 = 工程日報表): a 控件 row names a
-    ''' control, or 對話框N one of the messages.
+    ''' control, 對話框N one of the messages, or 清單_dgv_X a list header (表頭).
     ''' </summary>
     Private Sub 語言轉換讀取()
         語言_dgv.DataSource = Nothing
@@ -91,6 +91,9 @@ Partial Public Class 工程日報表
                 Me.Text = r("內容").ToString
             ElseIf 控件.StartsWith("對話框") AndAlso IsNumeric(控件.Substring(3)) AndAlso CInt(控件.Substring(3)) <= 對話框.GetUpperBound(0) Then
                 對話框(CInt(控件.Substring(3))) = r("內容").ToString
+            ElseIf 控件.StartsWith("清單_dgv_") Then
+                Dim 位 As Integer = Array.IndexOf({"工地", "項次", "項目", "建檔"}, 控件.Substring(7))
+                If 位 >= 0 Then 表頭({75, 11, 155, 28}(位)) = r("內容").ToString
             Else
                 For Each c As Control In Me.Controls.Find(控件, True)
                     c.Text = r("內容").ToString

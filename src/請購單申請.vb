@@ -349,7 +349,7 @@ Partial Public Class 請購單申請
     Private Sub 顯示物料圖()
         SQL_跨介面共用.SQL_物料圖庫_圖檔讀取()
         While dr.Read
-            物料圖_pb.Image = Image.FromStream(New MemoryStream(CType(dr.Item("圖檔"), Byte())))
+            If Not IsDBNull(dr.Item("圖檔")) Then 物料圖_pb.Image = Image.FromStream(New MemoryStream(CType(dr.Item("圖檔"), Byte())))
         End While
         conn.Close()
         物料圖_pb.SizeMode = PictureBoxSizeMode.Zoom

@@ -135,15 +135,22 @@ Public Class 合約後續Tests
         UiThread.Run(Sub()
                          Dim 甲 = 唯一()
                          Dim 編號 = 新合約(甲, ", 報價完成, 預付款", ", 1, 300000")
+                         Dim 編號2 = "MIVETRO-" & 甲 & " 20250101-02"
+                         管理員執行(庫, $"INSERT INTO 合約控制表 (合約編號, 約號甲方, 約號排序, 約號尾序, 工程名稱_中, 驗收完成日期, 保固期限) VALUES (N'{編號2}', N'{甲}', N'20250101', N'02', N'工程二', N'2026/01/31', N'1')")
                          Try
                              Dim f = 開啟進度()
                              Assert.True(f.Visible)
                              Assert.True(列號(f.合約清單_dgv, 表頭(134), 編號) >= 0)
                              f.甲方_cb.Text = 甲
                              f.甲方_cb.SelectedIndex = f.甲方_cb.Items.IndexOf(甲)
-                             Assert.Equal(1, f.合約清單_dgv.Rows.Count)
-                             Assert.Equal("VALMELOR", f.合約清單_dgv.Rows(0).Cells("乙方").Value.ToString)
-                             點列(f.合約清單_dgv, 0)
+                             Assert.Equal(2, f.合約清單_dgv.Rows.Count)
+                             Dim 列1 = 列號(f.合約清單_dgv, 表頭(134), 編號), 列2 = 列號(f.合約清單_dgv, 表頭(134), 編號2)
+                             Assert.Equal("VALMELOR", f.合約清單_dgv.Rows(列1).Cells("乙方").Value.ToString)
+                             Assert.Equal("MIVETRO", f.合約清單_dgv.Rows(列2).Cells("乙方").Value.ToString)
+                             ' warranty expiry: acceptance date plus the warranty months, else the "not accepted" text
+                             Assert.Equal("未驗收", f.合約清單_dgv.Rows(列1).Cells(表頭(116)).Value.ToString)
+                             Assert.Equal("2026/02/28", f.合約清單_dgv.Rows(列2).Cells(表頭(116)).Value.ToString)
+                             點列(f.合約清單_dgv, 列1)
                              Assert.Equal(編號, f.合約號_tb.Text)
                              Assert.NotNull(f.SOP3_P.Image)
                          Finally

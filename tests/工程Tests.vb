@@ -196,6 +196,7 @@ Public Class 工程Tests
                              f.項目_tb.Text = "配管"
                              f.新增項目_bt.PerformClick()
                              Assert.Equal(1, f.清單_dgv.Rows.Count)
+                             Assert.Equal("項目", f.清單_dgv.Columns(4).HeaderText)
                              選(f.上午_cb, "08:00")
                              選(f.下午_cb, "13:00")
                              選(f.天氣_cb, "雨")
@@ -289,6 +290,57 @@ Public Class 工程Tests
                              f.Close()
                              處理訊息()
                          End Try
+                     End Sub)
+    End Sub
+    <Fact>
+    Public Sub 工程項目BOM表由報價明細讀入()
+        Dim 甲方 = "Q8" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        管理員執行("MIVETRO-GPS-ERP-SYS", $"INSERT INTO 合約控制表 (合約編號, 約號甲方, 工程名稱_中) VALUES (N'{甲方}-01', N'{甲方}', N'工程乙')")
+        管理員執行("MIVETRO-GPS-ERP-SYS", $"INSERT INTO 合約報價明細表 (合約編號, 流水號, 料號, 排序, ITEM, DESCRIPTION, UNIT, QTY) VALUES (N'{甲方}-01', N'{甲方}A', N'', N'1', N'A', N'{甲方}照明工程', N'式', 1), (N'{甲方}-01', N'{甲方}B', N'L001', N'2', N'1', N'燈具', N'組', 12), (N'{甲方}-01', N'{甲方}C', N'C001', N'3', N'2', N'電線', N'M', 300)")
+        UiThread.Run(Sub()
+                         Dim 主 = 以管理員登入()
+                         主.工程項目BOM表_tsm.PerformClick()
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.工程項目BOM表
+                         Try
+                             f.TabControl1.SelectedTab = f.報價單資料轉BOM表_tp
+                             選(f.合約編號1_cb, 甲方)
+                             Assert.Equal(1, f.合約_dgv.Rows.Count)
+                             格(f.合約_dgv, "OnCellClick", 0, 0)
+                             Assert.Equal(3, f.報價明細表_dgv.Rows.Count)
+                             Assert.Equal("請先選擇主項目!!", 取訊息(Sub() f.準備讀取_bt.PerformClick()))
+                             格(f.報價明細表_dgv, "OnCellClick", 1, 0)
+                             Assert.Equal(甲方 & "照明工程", f.選取主項_tb.Text)
+                             Assert.Equal("沒有選擇資料!!", 取訊息(Sub() f.準備讀取_bt.PerformClick()))
+                             f.開始選擇_ch.Checked = True
+                             格(f.報價明細表_dgv, "OnCellClick", 1, 1)
+                             格(f.報價明細表_dgv, "OnCellClick", 1, 2)
+                             f.準備讀取_bt.PerformClick()
+                             Assert.Same(f.工程項目BOM表_tp, f.TabControl1.SelectedTab)
+                             Assert.Equal(甲方 & "照明工程", f.主項目_tb.Text)
+                             Assert.Equal(New String() {"燈具", "電線"}, f.BOM表明細_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("項目").Value)).ToArray())
+                             Assert.False(f.開始選擇_ch.Checked)
+                             Assert.Contains("電線" & vbTab & "300" & vbTab & "C001", 管理員執行("MIVETRO-GPS-ERP-SYS", $"SELECT 項目, 數量, 料號 FROM BOM表明細 WHERE 控制流水號 = N'{f.項目流水_tb.Text}' ORDER BY 項次"))
+                         Finally
+                             f.Close()
+                             處理訊息()
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 工程客變單開啟為空畫面()
+        UiThread.Run(Sub()
+                         Dim 主 = 以管理員登入()
+                         主.工程客變單_tsm.PerformClick()
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.工程客變單
+                         Try
+                             Assert.Same(主, f.MdiParent)
+                             Assert.Equal(FormWindowState.Maximized, f.WindowState)
+                         Finally
+                             f.Close()
+                             處理訊息()
+                         End Try
+                         Assert.True(主.虛擬桌_pl.Visible)
                      End Sub)
     End Sub
 End Class

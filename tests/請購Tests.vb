@@ -229,6 +229,41 @@ Public Class 請購Tests
                      End Sub)
     End Sub
 
+    ''' <summary>Material search, spec list, stock and the amount still allowed; more than that is refused.</summary>
+    <Fact>
+    Public Sub 請購單申請_物料瀏覽_庫存與可申請數()
+        UiThread.Run(Sub()
+                         查("DELETE FROM 物料編碼庫 WHERE 料號原則 = N'G7-R'; DELETE FROM 物料圖庫 WHERE 料號原則 = N'G7-R'; DELETE FROM 物料資訊控制表 WHERE 料號原則 = N'G7-R'; DELETE FROM 物料規格表 WHERE 料號 = N'P9-007'; DELETE FROM 規格庫抬頭 WHERE 規格庫抬頭指定 = N'P9H7'; DELETE FROM 倉儲明細表 WHERE 料號 = N'P9-007'")
+                         查("INSERT INTO 物料編碼庫 (群組碼, 料號原則, 原則說明, 單位) VALUES (N'G7', N'G7-R', N'P9螺絲', N'PCS')")
+                         查("INSERT INTO 物料圖庫 (群組碼, 料號原則, 圖檔, 圖片流水號) VALUES (N'G7', N'G7-R', NULL, N'')")
+                         查("INSERT INTO 物料資訊控制表 (群組碼, 料號原則, 品名, 規格庫編號, 規格庫抬頭指定) VALUES (N'G7', N'G7-R', N'P9螺絲', N'SQLB03', N'P9H7')")
+                         查("INSERT INTO 規格庫抬頭 (規格庫抬頭指定, A1, A2, A3, A4, A5, A6, A7, A8, 語言) VALUES (N'P9H7', N'尺寸', N'顏色', N'材質', N'', N'', N'', N'', N'', N'繁體中文')")
+                         查("INSERT INTO 物料規格表 (群組碼, 料號原則, 料號, A1, A2, A3, A4, A5, A6, A7, A8, 圖檔編號, 最低庫存量, 最高庫存量) VALUES (N'G7', N'G7-R', N'P9-007', N'M8', N'黑', N'鐵', N'', N'', N'', N'', N'', N'', 0, 10)")
+                         查("INSERT INTO 倉儲明細表 (執行單號, 料號, 入庫, 出庫) VALUES (N'WH-P9', N'P9-007', 6, 0)")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.請購單申請_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單申請
+                         Try
+                             f.料號_tb.Text = "G7-R"
+                             執行(Sub() f.搜尋_bt.PerformClick())
+                             執行(Sub() 點列(f.物料清單_dgv, 4, "G7-R"))
+                             Assert.Equal(1, f.物料規格_dgv.Rows.Count)
+                             執行(Sub() 點列(f.物料規格_dgv, f.物料規格_dgv.Columns("Nomor_Bagian").Index, "P9-007"))
+                             Assert.Equal("P9-007", f.料號_tb.Text)
+                             Assert.Equal("6", f.庫存量_tb.Text)
+                             Assert.Equal("10", f.最大庫存量_tb.Text)
+                             Assert.Equal("4", f.可申請_tb.Text)
+                             Assert.Contains("4", 執行(Sub() f.申請數_nud.Value = 5))
+                             Assert.Equal(0D, f.申請數_nud.Value)
+                             Assert.Null(執行(Sub() f.申請數_nud.Value = 4))
+                         Finally
+                             f.Close()
+                             低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+
     Private Shared Sub 需求日期(ByVal p As DateTimePicker)
         p.Format = DateTimePickerFormat.Short
         p.CustomFormat = Nothing

@@ -42,7 +42,7 @@ CREATE TABLE [HX空白圖片] (
 )
 GO
 CREATE TABLE [HX選擇按鈕] (
-    [選擇] varbinary(max) NULL,
+    [選擇] bit NULL DEFAULT 0,
     [對應] nvarchar(100) NULL
 )
 GO
@@ -270,7 +270,7 @@ CREATE TABLE [合約報價明細表] (
     [工資報價單價] float NULL,
     [材料成本單價] float NULL,
     [材料報價單價] float NULL,
-    [材料係數] float NULL,
+    [材料係數] nvarchar(100) NULL,
     [不計] bit NULL DEFAULT 0,
     [D1] bit NULL DEFAULT 0,
     [D2] bit NULL DEFAULT 0,
@@ -294,7 +294,7 @@ CREATE TABLE [合約報價總表] (
     [UNIT PRICE] float NULL,
     [AMOUNT] float NULL,
     [REMARKS] nvarchar(max) NULL,
-    [明細連動] bit NULL DEFAULT 0
+    [明細連動] nvarchar(100) NULL
 )
 GO
 CREATE TABLE [合約控制表] (
@@ -336,9 +336,9 @@ CREATE TABLE [合約控制表] (
     [最高扣罰_中] nvarchar(100) NULL,
     [逾期_英] nvarchar(100) NULL,
     [最高扣罰_英] nvarchar(100) NULL,
-    [減價] float NULL,
+    [減價] nvarchar(100) NULL,
     [工程廠區] nvarchar(100) NULL,
-    [頁數] int NULL,
+    [頁數] nvarchar(100) NULL,
     [立約日期] nvarchar(100) NULL,
     [合約種類] nvarchar(100) NULL,
     [幣別] nvarchar(100) NULL,
@@ -1132,4 +1132,9 @@ INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H101',
 INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H101', N'繁體中文', N'對話框1', N'未立約')
 INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'H101', N'繁體中文', N'對話框2', N'未驗收')
 INSERT INTO 合約種類表 (中, 英) VALUES (N'工程合約', N'Construction Contract')
+GO
+INSERT INTO 系統介面語言 (編碼, 語言, 控件, 內容) VALUES (N'工程日報表', N'繁體中文', N'清單_dgv_工地', N'工地'), (N'工程日報表', N'繁體中文', N'清單_dgv_項次', N'項次'), (N'工程日報表', N'繁體中文', N'清單_dgv_項目', N'項目'), (N'工程日報表', N'繁體中文', N'清單_dgv_建檔', N'建檔'),
+(N'工程日報表', N'Indonesian', N'清單_dgv_工地', N'Lokasi'), (N'工程日報表', N'Indonesian', N'清單_dgv_項次', N'No'), (N'工程日報表', N'Indonesian', N'清單_dgv_項目', N'Item'), (N'工程日報表', N'Indonesian', N'清單_dgv_建檔', N'Arsip')
+GO
+INSERT INTO 物料群組 (群組碼, 群組名稱_中, 群組名稱_英, 群組名稱_印) VALUES (N'A01', N'一般材料', N'General material', N'Bahan umum')
 GO
