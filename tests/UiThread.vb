@@ -47,10 +47,10 @@ Friend Module UiThread
     End Sub
 
     ''' <summary>
-    ''' Runs an action that may show a message box (MsgBox), answers the box with OK and returns its text
+    ''' Runs an action that may show message boxes (MsgBox), answers each with 回答 (OK unless given) and returns the text
     ''' (Nothing when no box was shown).
     ''' </summary>
-    Friend Function 取訊息(ByVal 動作 As Action) As String
+    Friend Function 取訊息(ByVal 動作 As Action, Optional ByVal 回答 As DialogResult = DialogResult.OK) As String
         Dim 訊息 As String = Nothing
         Dim 計時 As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler 計時.Tick, Sub()
@@ -58,7 +58,7 @@ Friend Module UiThread
                                     If f.GetType().Name = "MessageBoxForm" Then
                                         Dim 欄 = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                         訊息 = If(欄 Is Nothing, f.Text, CStr(欄.GetValue(f)))
-                                        f.DialogResult = DialogResult.OK
+                                        f.DialogResult = 回答
                                         Exit For
                                     End If
                                 Next

@@ -45,20 +45,21 @@ Public Class 倉儲Tests
         GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(表, {New DataGridViewCellEventArgs(欄, 列)})
     End Sub
 
-    ''' <summary>Warehouses 甲倉尾 (tier 層級, A尾) and 乙倉尾 (tier 目的層級, B尾), part M尾 with 10 in stock at 甲倉; returns 尾.</summary>
+    ''' <summary>Warehouses 甲倉尾 (tier 層級, A尾) and 乙倉尾 (tier 目的層級, B尾), part M尾 with 10 in stock at 甲倉 (serial WH + 9 digits, as the screens number lines); returns 尾.</summary>
     Private Function 建資料(ByVal 層級 As String, ByVal 目的層級 As String) As String
         Dim 尾 = Guid.NewGuid().ToString("N").Substring(0, 8)
         管理員執行(庫, $"INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'甲倉{尾}', N'{層級}', N'0', N'A{尾}')")
         管理員執行(庫, $"INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'乙倉{尾}', N'{目的層級}', N'0', N'B{尾}')")
         管理員執行(庫, $"INSERT INTO 物料規格表 (群組碼, 料號原則, 料號, A1) VALUES (N'G{尾}', N'P{尾}', N'M{尾}', N'規格{尾}')")
-        管理員執行(庫, $"INSERT INTO 倉儲明細表 (執行單號, 資料流水號, 料號, 入庫, 出庫, 倉級, 倉名編號, 審核人, 倉庫作業, 狀態) VALUES (N'IN{尾}', N'IN{尾}', N'M{尾}', 10, 0, N'{層級}', N'A{尾}', N'admin', N'入庫', N'入庫')")
+        管理員執行(庫, $"INSERT INTO 倉儲明細表 (執行單號, 資料流水號, 料號, 入庫, 出庫, 倉級, 倉名編號, 審核人, 倉庫作業, 狀態) VALUES (N'IN{尾}', N'WH{New Random().Next(100000000, 200000000)}', N'M{尾}', 10, 0, N'{層級}', N'A{尾}', N'admin', N'入庫', N'入庫')")
         Return 尾
     End Function
 
     ''' <summary>Signs in with 低網速模式 on: Mono's DataGridView makes no column for image (byte()) data.</summary>
     Private Function 登入() As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS
         Dim 主 = 以管理員登入()
-        主.低網速模式_ch.Checked = True
+        If Not 全域變數.低網速模式 Then 點擊(主.低網速模式_ch)
+        Assert.True(全域變數.低網速模式)
         Return 主
     End Function
 
@@ -111,16 +112,15 @@ Public Class 倉儲Tests
                                              End Sub
                          計時.Start()
                          Try
-                             主.倉儲單據狀態看板_tsm.PerformClick()
+                             主.物料轉倉申請_tsm.PerformClick()
                              處理訊息()
-                             Console.WriteLine("P11 步=" & 步 & " 仍開=" & 仍開 & " 倉級=" & 全域變數.倉儲倉級1)
                              Assert.Equal("請先選擇倉儲層級!!", 警告)
                              Assert.True(仍開)
                              Assert.True(表單.倉儲分區選擇.區域_cb.Checked)
                              Assert.False(表單.倉儲分區選擇.總部_cb.Checked)
                              Assert.Equal("2", 全域變數.倉儲倉級1)
                              Assert.Equal("2", 全域變數.倉儲倉級9)
-                             Assert.True(表單.倉儲單據狀態看板.Visible)
+                             Assert.True(表單.物料轉倉申請.Visible)
                          Finally
                              關閉(主)
                          End Try

@@ -177,7 +177,7 @@ Public Class 工程Tests
     End Sub
 
     <Fact>
-    Public Sub 工程日報表表頭與項目()
+    Public Sub 工程日報表表頭項目與語言切換()
         Dim 主管 = "主管" & Guid.NewGuid().ToString("N").Substring(0, 6)
         管理員執行("MIVETRO-GPS-ERP-SYS", $"INSERT INTO 使用者權限管理表 (帳號, 姓名, 級別, 職稱) VALUES (N'{主管}', N'{主管}', N'03', N'301')")
         管理員執行("MIVETRO-GPS-ERP-SYS", $"INSERT INTO 系統跨部門權限表 (帳號, 姓名, 職稱, 授權) VALUES (N'{主管}', N'{主管}', N'301', 1)")
@@ -216,7 +216,12 @@ Public Class 工程Tests
                              Assert.Equal(1, f.清單_dgv.Rows.Count)
                              f.下一天_bt.PerformClick()
                              Assert.Equal(0, f.清單_dgv.Rows.Count)
+                             全域變數.系統語言 = "Indonesian"
+                             f.語轉扭_bt.PerformClick()
+                             Assert.Equal("Item", f.清單_dgv.Columns(4).HeaderText)
+                             Assert.Equal(New Object() {"Berawan", "Cerah", "Hujan"}, f.天氣_cb.Items.Cast(Of Object).ToArray())
                          Finally
+                             全域變數.系統語言 = "繁體中文"
                              f.Close()
                              處理訊息()
                          End Try
