@@ -310,7 +310,7 @@ Partial Public Class 採購單歷史檔案
         簽名檔1_pb.Image = Nothing
         供應商編碼_tb.Text = 已作廢_dgv.Item(1, e.RowIndex).Value.ToString
         conn.Close()
-        PA = 供應商編碼_tb.Text
+        PA1 = 供應商編碼_tb.Text
 
         SQL_建築物料採購單生成_供應商資料一()
         If dr.Read Then

@@ -76,10 +76,11 @@ Public Class 倉儲Tests
     End Function
 
     Private Sub 關閉(ByVal 主 As Form)
+        處理訊息(200)
         For Each f As Form In 主.MdiChildren
             f.Close()
         Next
-        處理訊息(100)
+        處理訊息(200)
     End Sub
 
     <Fact>
@@ -162,6 +163,121 @@ Public Class 倉儲Tests
                              點格(f.出庫單據_dgv, 0, r)
                              Assert.Equal(單號, f.倉儲單號_tb.Text)
                              Assert.Equal(1, f.出庫明細_dgv.Rows.Count)
+                         Finally
+                             關閉(主)
+                         End Try
+                     End Sub)
+    End Sub
+    <Fact>
+    Public Sub 物料轉倉申請_規則_同倉拒開_未開單拒加_超量歸零_關閉刪未完成單()
+        UiThread.Run(Sub()
+                         Dim 主 = 登入()
+                         Dim 尾 = 建資料("1", "1")
+                         Try
+                             經分區開啟(主.物料轉倉申請_tsm, "總部")
+                             Dim f = 表單.物料轉倉申請
+                             選(f.當前倉庫_cb, "甲倉" & 尾)
+                             選(f.指定倉庫_cb, "甲倉" & 尾)
+                             Assert.Equal("請選擇兩個不同的當前倉庫與指定倉庫", 取訊息(Sub() f.開立指定入庫單_bt.PerformClick()))
+                             Assert.True(f.開立指定入庫單_bt.Enabled)
+                             Assert.Equal("請先開立指定出庫單", 取訊息(Sub() f.選定內容加入指定入庫申請單_bt.PerformClick()))
+                             點格(f.庫存_dgv, 4, 0)
+                             Assert.Contains("10", 取訊息(Sub() f.申請數_nud.Value = 11))
+                             Assert.Equal(0D, f.申請數_nud.Value)
+                             選(f.指定倉庫_cb, "乙倉" & 尾)
+                             f.開立指定入庫單_bt.PerformClick()
+                             Dim 單號 = f.倉儲單號_tb.Text
+                             點格(f.庫存_dgv, 4, 0)
+                             f.申請數_nud.Value = 2
+                             f.選定內容加入指定入庫申請單_bt.PerformClick()
+                             f.選定內容加入指定入庫申請單_bt.PerformClick()
+                             Assert.Equal(1, f.出庫明細_dgv.Rows.Count)
+                             f.Close()
+                             處理訊息(100)
+                             Assert.DoesNotContain(單號, 管理員執行(庫, $"SELECT 執行單號 FROM 倉儲明細表 WHERE 執行單號 = N'{單號}'"))
+                             Assert.DoesNotContain(單號, 管理員執行(庫, $"SELECT 執行單號 FROM 倉儲明細執行單號 WHERE 執行單號 = N'{單號}'"))
+                         Finally
+                             關閉(主)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 倉儲領料申請_開單加明細存使用位置完成()
+        UiThread.Run(Sub()
+                         Dim 主 = 登入()
+                         Dim 尾 = 建資料("1", "3")
+                         Try
+                             Assert.Null(經分區開啟(主.倉儲領料申請_tsm, "總部"))
+                             Dim f = 表單.倉儲領料申請
+                             選(f.當前倉庫_cb, "甲倉" & 尾)
+                             選(f.使用工地_cb, "乙倉" & 尾)
+                             Assert.Equal(1, f.庫存_dgv.Rows.Count)
+                             f.開立領料單_bt.PerformClick()
+                             Dim 單號 = f.領料單號_tb.Text
+                             Assert.StartsWith("WL-" & Format(Today, "yyyyMMdd") & "-", 單號)
+                             點格(f.庫存_dgv, 4, 0)
+                             Assert.Equal("10", f.可申請_tb.Text)
+                             f.申請數_nud.Value = 4
+                             f.選定內容加入領料單_bt.PerformClick()
+                             Assert.Equal(1, f.出庫明細_dgv.Rows.Count)
+                             f.出庫明細_dgv.Rows(0).Cells("使用位置").Value = "三樓"
+                             f.備註修改存檔_bt.PerformClick()
+                             Dim 行 = 管理員執行(庫, $"SELECT 出庫, 狀態, 備註, 使用位置 FROM 倉儲明細表 WHERE 執行單號 = N'{單號}'")
+                             Assert.Contains("領料出庫", 行) : Assert.Contains("B" & 尾, 行) : Assert.Contains("三樓", 行) : Assert.Contains("4", 行)
+                             Assert.Equal("領料單建立完成", 取訊息(Sub() f.領料單建立完成_bt.PerformClick()))
+                             Dim r = 列(f.出庫單據_dgv, 表頭(47), 單號)
+                             Assert.NotEqual(-1, r)
+                             Assert.Equal("乙倉" & 尾, f.出庫單據_dgv.Rows(r).Cells(表頭(75)).Value)
+                         Finally
+                             關閉(主)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 倉儲單據狀態看板_依狀態篩選()
+        UiThread.Run(Sub()
+                         Dim 主 = 登入()
+                         Dim 尾 = Guid.NewGuid().ToString("N").Substring(0, 8)
+                         管理員執行(庫, $"INSERT INTO 倉儲明細表 (執行單號, 資料流水號, 料號, 入庫, 出庫, 倉名編號, 備註, 審核人, 倉庫作業, 狀態, 申請人) VALUES (N'WH-K{尾}', N'K{尾}', N'M{尾}', 0, 2, N'W001', N'', N'', N'', N'指定出庫', N'甲')")
+                         管理員執行(庫, $"INSERT INTO 倉儲明細表 (執行單號, 資料流水號, 料號, 入庫, 出庫, 倉名編號, 備註, 審核人, 倉庫作業, 狀態, 申請人) VALUES (N'WL-K{尾}', N'L{尾}', N'M{尾}', 0, 2, N'W001', N'', N'作廢-甲', N'', N'領料出庫', N'甲')")
+                         Try
+                             Assert.Null(取訊息(Sub() 主.倉儲單據狀態看板_tsm.PerformClick()))
+                             處理訊息()
+                             Dim f = 表單.倉儲單據狀態看板
+                             f.指定出庫未審核_bt.PerformClick()
+                             Assert.False(f.指定出庫未審核_bt.Enabled)
+                             Assert.NotEqual(-1, 列(f.清單_dgv, 表頭(47), "WH-K" & 尾))
+                             Assert.Equal(-1, 列(f.清單_dgv, 表頭(47), "WL-K" & 尾))
+                             f.領料出庫已作廢_bt.PerformClick()
+                             Assert.NotEqual(-1, 列(f.清單_dgv, 表頭(47), "WL-K" & 尾))
+                             Assert.Equal(-1, 列(f.清單_dgv, 表頭(47), "WH-K" & 尾))
+                         Finally
+                             關閉(主)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 盤盈盤損審核_未勾選警告_勾選後核准()
+        UiThread.Run(Sub()
+                         Dim 主 = 登入()
+                         Dim 尾 = 建資料("1", "1")
+                         管理員執行(庫, $"INSERT INTO 倉儲明細表 (執行單號, 資料流水號, 料號, 入庫, 出庫, 倉級, 倉名編號, 審核人, 倉庫作業, 狀態) VALUES (N'PD-{尾}', N'P{尾}', N'M{尾}', 0, 1, N'1', N'A{尾}', N'', N'', N'盤盈盤損')")
+                         Try
+                             經分區開啟(主.物料轉倉申請_tsm, "總部")
+                             Assert.Null(取訊息(Sub() 主.盤盈盤損審核_tsm.PerformClick()))
+                             Dim f = 表單.盤盈盤損審核
+                             選(f.指定倉庫_cb, "甲倉" & 尾)
+                             Assert.Equal(1, f.清單_dgv.Rows.Count)
+                             Assert.Equal("並沒有勾選資料!!", 取訊息(Sub() f.確認收料入庫_bt.PerformClick()))
+                             點格(f.清單_dgv, 1, 0)
+                             Assert.Equal("PD-" & 尾, f.入庫單號_tb.Text)
+                             f.清單_dgv.Rows(0).Cells(表頭(44)).Value = True
+                             Assert.Equal("審核完成", 取訊息(Sub() f.確認收料入庫_bt.PerformClick()))
+                             Assert.Equal(0, f.清單_dgv.Rows.Count)
+                             Assert.Contains("系統管理員", 管理員執行(庫, $"SELECT 審核人 FROM 倉儲明細表 WHERE 資料流水號 = N'P{尾}'"))
                          Finally
                              關閉(主)
                          End Try

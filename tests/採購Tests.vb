@@ -1,4 +1,5 @@
 Imports HX_VALMELOR_ERP_SYS
+Imports HX_VALMELOR_ERP_SYS.SQL_Module
 
 ''' <summary>Purchase orders: 採購單編輯, 採購單驗收, 採購單歷史檔案, 樣品採購單編輯, 樣品採購單歷史檔案.</summary>
 <Collection("UI")>
@@ -39,11 +40,6 @@ Public Class 採購Tests
         Throw New Exception(值 & " not listed in " & 清單.Name)
     End Sub
 
-    Private Shared Sub 授權看職稱(ByVal 職稱 As String)
-        查("DELETE FROM 系統跨部門權限表 WHERE 姓名 = N'系統管理員' AND 職稱 = N'" & 職稱 & "'")
-        查("INSERT INTO 系統跨部門權限表 (帳號, 姓名, 職稱, 時效, 授權) VALUES (N'admin', N'系統管理員', N'" & 職稱 & "', N'', 1)")
-    End Sub
-
     ''' <summary>Clicks 低網速模式 on the main window as a user does (the click toggles it): Mono's DataGridView makes no column for picture (byte[]) data.</summary>
     Private Shared Sub 低網速(ByVal 主 As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS, ByVal 開 As Boolean)
         主.低網速模式_ch.Checked = Not 開
@@ -77,6 +73,14 @@ Public Class 採購Tests
         查("DELETE FROM 物料圖庫 WHERE 料號原則 = N'G9-R'; DELETE FROM 物料編碼庫 WHERE 料號原則 = N'G9-R'; DELETE FROM 物料編碼庫轉語言 WHERE 料號原則 = N'G9-R'")
         查("INSERT INTO 物料資訊控制表 (群組碼, 料號原則, 品名, 規格庫編號, 規格庫抬頭指定) VALUES (N'G9', N'G9-R', N'鋼板', N'SQLB03', N'P9H')")
         查("INSERT INTO 物料圖庫 (群組碼, 料號原則, 圖檔, 圖片流水號) VALUES (N'G9', N'G9-R', NULL, N'')")
+        Using 圖 As New System.Drawing.Bitmap(4, 4), ms As New IO.MemoryStream
+            圖.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+            ConnOpen()
+            SQL1 = "UPDATE 物料圖庫 SET 圖檔 = @圖 WHERE 料號原則 = N'G9-R'"
+            SQL參數("@圖", ms.ToArray())
+            CmdSet_For_dr()
+            conn.Close()
+        End Using
         查("INSERT INTO 物料編碼庫 (群組碼, 料號原則, 原則說明, 單位) VALUES (N'G9', N'G9-R', N'鋼板', N'PCS')")
         查("INSERT INTO 物料編碼庫轉語言 (群組碼, 料號原則, 品名, 語言) VALUES (N'G9', N'G9-R', N'鋼板', N'繁體中文')")
         查("INSERT INTO 物料規格表 (群組碼, 料號原則, 料號, A1, A2, A3, A4, A5, A6, A7, A8, 圖檔編號, 最低庫存量, 最高庫存量) VALUES (N'G9', N'G9-R', N'P9-009', N'3mm', N'', N'', N'', N'', N'', N'', N'', N'', 0, 0)")
@@ -218,6 +222,7 @@ Public Class 採購Tests
                              Assert.Equal("P9供應商", f.廠商_cb.Text)
                              Assert.Equal(1, f.明細_dgv.Rows.Count)
                              Assert.Equal("樣品H", f.明細_dgv.Rows(0).Cells(表頭(12)).Value.ToString)
+                             Assert.Contains("HXI-P9-H01", 列印內容(Sub() f.確認列印_bt.PerformClick()))
                          Finally
                              f.Close()
                          End Try
@@ -245,6 +250,11 @@ Public Class 採購Tests
                              Assert.Equal("P9供應商", f.廠商_cb.Text)
                              Assert.Equal(1, f.明細_dgv.Rows.Count)
                              Assert.Contains("HXI-C-P9-E01", 列印內容(Sub() f.列印成詢價單_bt.PerformClick()))
+                             執行(Sub() 點列(f.明細_dgv, f.明細_dgv.Columns("料號").Index, "P9-009"))
+                             Assert.NotNull(f.物料圖1_pb.Image)
+                             執行(Sub() f.料號_bt.PerformClick())
+                             Assert.True(f.歷史單價_P.Visible)
+                             Assert.True(f.Chart1.Series(0).Points.Count >= 1)
                              f.明細_dgv.Rows(0).Cells(表頭(26)).Value = 120
                              Assert.Equal("已存檔", 執行(Sub() f.生成採購單_bt.PerformClick()))
                              Assert.Contains("120", 查("SELECT 單價 FROM 採購單明細表 WHERE 採購單號 = N'HXI-C-P9-E01'"))
@@ -287,9 +297,9 @@ Public Class 採購Tests
                          End Try
                      End Sub)
     End Sub
-    ''' <summary>Unticked lines of an unapproved sample order go back to their requisition; with none left the order is removed.</summary>
+    ''' <summary>An unapproved sample order is saved with its edited price and sent out for quotation; unticked lines go back to their requisition; with none left the order is removed.</summary>
     <Fact>
-    Public Sub 樣品採購單編輯_退回請購單()
+    Public Sub 樣品採購單編輯_修改存檔_詢價單與退回請購單()
         UiThread.Run(Sub()
                          已核請購單("PR-P9-S02")
                          查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-B1', N'系統管理員', N'2026/12/01-08:00:00', N'系統管理員', N'2026/12/02-08:00:00', 1)")
@@ -303,6 +313,10 @@ Public Class 採購Tests
                              Assert.DoesNotContain("SR-P9-B1", 列出(f.請購單_dgv))
                              執行(Sub() 點內容(f.採購單_dgv, 0, "HXI-P9-B01"))
                              Assert.Equal(1, f.明細_dgv.Rows.Count)
+                             f.明細_dgv.Rows(0).Cells(表頭(26)).Value = 45
+                             執行(Sub() f.修改的採購單存檔_bt.PerformClick())
+                             Assert.Contains("45", 查("SELECT 單價 FROM 樣品採購單明細表 WHERE 行政物料請購單號 = N'HXI-P9-B01'"))
+                             Assert.Contains("HXI-P9-B01", 列印內容(Sub() f.列印成詢價單_bt.PerformClick()))
                              執行(Sub() f.全部取消_bt.PerformClick())
                              執行(Sub() f.退回請購訂單_bt.PerformClick())
                              Assert.DoesNotContain("HXI-P9-B01", 查("SELECT 行政物料請購單號 FROM 樣品採購單控制表 WHERE 行政物料請購單號 = N'HXI-P9-B01'"))
@@ -312,6 +326,58 @@ Public Class 採購Tests
                              Assert.DoesNotContain("HXI-P9-B01", 列出(f.採購單_dgv))
                          Finally
                              f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+    ''' <summary>A voided order is listed apart from the approved ones and shows its own supplier, not the one of the order opened before.</summary>
+    <Fact>
+    Public Sub 採購單歷史檔案_作廢單另列且顯示其供應商()
+        UiThread.Run(Sub()
+                         已核採購單("HXI-C-P9-X01", "PR-P9-X01")
+                         查("UPDATE 採購單控制表 SET 核准 = N'作廢-系統管理員' WHERE 採購單號 = N'HXI-C-P9-X01'")
+                         查("INSERT INTO 供應商資料表 (公司名, 供應商簡稱, 公司地址, 公司電話1, 聯繫人1郵箱, 供應商編碼, 公司傳真1) VALUES (N'P9另一家', N'P9B', N'', N'', N'', N'P9S2', N'')")
+                         查("INSERT INTO 採購單控制表 (請購單號, 採購單號, 核准日期, 供應商編號, 需求日期, 使用地點, 核對日期, DISC, 稅, PPN, 核對員, 核准, 一級核准, 詢價員, 尋價日期, 圖片編碼, 驗證碼, 一級核准核准日期, 採購員, 採購日期, 一級核准簽名檔編號) VALUES (N'PR-P9-X02', N'HXI-C-P9-X02', N'2026/12/05-08:00:00', N'P9S2', N'2026/12/20', N'工地', N'', 0, 1, 10, N'', N'系統管理員', N'系統管理員', N'', N'', N'', N'V8', N'2026/12/04-08:00:00', N'系統管理員', N'2026/12/03-08:00:00', N'')")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.採購單一覽表_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單歷史檔案
+                         Try
+                             Assert.DoesNotContain("HXI-C-P9-X01", 列出(f.已核准_dgv))
+                             執行(Sub() 點內容(f.已核准_dgv, 0, "HXI-C-P9-X02"))
+                             Assert.Equal("P9另一家", f.廠商_cb.Text)
+                             執行(Sub() 點內容(f.已作廢_dgv, 0, "HXI-C-P9-X01"))
+                             Assert.Equal("HXI-C-P9-X01", f.採購單號_tb.Text)
+                             Assert.Equal("P9供應商", f.廠商_cb.Text)
+                             Assert.Equal(1, f.明細_dgv.Rows.Count)
+                         Finally
+                             f.Close()
+                             低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+    ''' <summary>Browsing a material group shows the picture and specs; a part lists its ordered lines not yet arrived, which open for receiving.</summary>
+    <Fact>
+    Public Sub 採購單驗收_物料瀏覽_未到貨明細()
+        UiThread.Run(Sub()
+                         已核採購單("HXI-C-P9-M01", "PR-P9-M01")
+                         查("DELETE FROM 物料群組 WHERE 群組碼 = N'G9'")
+                         查("INSERT INTO 物料群組 (群組碼, 群組名稱_中, 群組名稱_英, 群組名稱_印) VALUES (N'G9', N'板材', N'Plate', N'Pelat')")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.入庫驗收單_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單驗收
+                         Try
+                             執行(Sub() f.群組編碼_cb.SelectedIndex = f.群組編碼_cb.Items.IndexOf("G9"))
+                             執行(Sub() 點列(f.物料清單_dgv, 4, "G9-R"))
+                             Assert.NotNull(f.物料圖檔_pb.Image)
+                             執行(Sub() 點列(f.物料規格_dgv, f.物料規格_dgv.Columns("Nomor_Bagian").Index, "P9-009"))
+                             Assert.Contains("HXI-C-P9-M01", 列出(f.無料明細_dgv))
+                             執行(Sub() 點列(f.無料明細_dgv, 0, "HXI-C-P9-M01"))
+                             Assert.Equal("HXI-C-P9-M01", f.採購單號1_tb.Text)
+                             Assert.Equal(1, f.明細_dgv.Rows.Count)
+                         Finally
+                             f.Close()
+                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub

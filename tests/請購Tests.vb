@@ -158,12 +158,13 @@ Public Class 請購Tests
                              Assert.Contains("PR-P9-V01", 執行(Sub() f.請購單作廢_bt.PerformClick()))
                              Assert.Contains("作廢", 查("SELECT 核准人 FROM 請購單控制表 WHERE 請購單號 = N'PR-P9-V01'"))
                              Assert.Contains("PR-P9-V01", 列出(f.作廢清單_dgv))
-                             查("DELETE FROM 系統跨部門權限表 WHERE 姓名 = N'系統管理員'")
+                             查("DELETE FROM 系統跨部門權限表 WHERE 姓名 = N'系統管理員' AND 職稱 = N'系統管理員'")
                              待核請購單("PR-P9-V02")
                              執行(Sub() f.重新整理_tsm.PerformClick())
                              Assert.DoesNotContain("PR-P9-V02", 列出(f.未核准_dgv))
                          Finally
                              全域變數.登入人級別 = "00"
+                             授權看職稱("系統管理員")
                              f.Close()
                              低網速(主, False)
                          End Try
@@ -257,6 +258,42 @@ Public Class 請購Tests
                              Assert.Contains("4", 執行(Sub() f.申請數_nud.Value = 5))
                              Assert.Equal(0D, f.申請數_nud.Value)
                              Assert.Null(執行(Sub() f.申請數_nud.Value = 4))
+                         Finally
+                             f.Close()
+                             低網速(主, False)
+                         End Try
+                     End Sub)
+    End Sub
+
+    ''' <summary>The approver saves edited quantities and deletes a line; the lines after it are renumbered.</summary>
+    <Fact>
+    Public Sub 請購單核准_修改存檔與刪除項次()
+        UiThread.Run(Sub()
+                         授權看職稱("系統管理員")
+                         查("DELETE FROM 倉儲分區控制表 WHERE 倉名 = N'P9倉'")
+                         查("INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'P9倉', N'1', N'0', N'P9W')")
+                         待核請購單("PR-P9-E01")
+                         查("INSERT INTO 請購單明細表 (請購單號, 群組碼, 料號, 項次, 備註, 數量, 單位, 用途, 群組原則, 已採購) VALUES (N'PR-P9-E01', N'G1', N'P9-002', N'02', N'', 7, N'PCS', N'P9W', N'G1-R', 0)")
+                         查("UPDATE 請購單明細表 SET 用途 = N'P9W' WHERE 請購單號 = N'PR-P9-E01'")
+                         Dim 主 = 以管理員登入()
+                         低網速(主, True)
+                         執行(Sub() 主.請購單核準_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單核准
+                         Try
+                             執行(Sub() 點列(f.未核准_dgv, 0, "PR-P9-E01"))
+                             Assert.Equal(2, f.請購明細_dgv.Rows.Count)
+                             Assert.Equal("P9倉", f.指定倉庫_cb.Text)
+                             f.請購明細_dgv.Rows(1).Cells(表頭(15)).Value = 9
+                             Assert.Equal("已存檔", 執行(Sub() f.存檔_bt.PerformClick()))
+                             Assert.Contains("9", 查("SELECT 數量 FROM 請購單明細表 WHERE 請購單號 = N'PR-P9-E01' AND 項次 = N'02'"))
+                             執行(Sub() 點列(f.請購明細_dgv, 1, "01"))
+                             Assert.Equal("01", f.項次_tb.Text)
+                             Assert.Equal("已刪除", 執行(Sub() f.刪除請購單上點選資料_bt.PerformClick()))
+                             Assert.Equal(1, f.請購明細_dgv.Rows.Count)
+                             Dim 餘 = 查("SELECT 項次, 數量 FROM 請購單明細表 WHERE 請購單號 = N'PR-P9-E01'")
+                             Assert.Contains("01", 餘)
+                             Assert.DoesNotContain("02", 餘)
+                             Assert.Contains("9", 餘)
                          Finally
                              f.Close()
                              低網速(主, False)
