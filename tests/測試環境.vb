@@ -82,7 +82,7 @@ Friend Module 測試環境
     ''' </summary>
     Friend Function 以管理員登入() As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS
         Dim 已開 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_HX_VALMELOR_ERP_SYS
-        If 已開 IsNot Nothing AndAlso 已開.Visible AndAlso 全域變數.登入人級別 = "00" Then Return 已開
+        If 已開 IsNot Nothing AndAlso Not 已開.IsDisposed AndAlso 已開.Visible AndAlso 全域變數.登入人級別 = "00" Then Return 已開
         綁定本機(True)
         Dim 訊息 = LoginTests.登入為("admin", "admin123")
         If 訊息 IsNot Nothing Then Throw New Exception("sign-in refused: " & 訊息)
