@@ -23,11 +23,7 @@ Public Class 倉儲Tests
                                 Dim 選框 = 表單.m_倉儲分區選擇
                                 If 選框 Is Nothing OrElse Not 選框.Visible Then Return
                                 計時.Stop()
-                                Try
-                                    點擊(If(層級 = "總部", 選框.總部_cb, If(層級 = "區域", 選框.區域_cb, 選框.工地_cb)))
-                                Catch ex As Exception
-                                    Console.WriteLine("P11 tick " & ex.ToString())
-                                End Try
+                                點擊(If(層級 = "總部", 選框.總部_cb, If(層級 = "區域", 選框.區域_cb, 選框.工地_cb)))
                                 選框.確認_bt.PerformClick()
                             End Sub
         計時.Start()
@@ -222,7 +218,7 @@ Public Class 倉儲Tests
                              f.選定內容加入領料單_bt.PerformClick()
                              Assert.Equal(1, f.出庫明細_dgv.Rows.Count)
                              f.出庫明細_dgv.Rows(0).Cells("使用位置").Value = "三樓"
-                             f.備註修改存檔_bt.PerformClick()
+                             Assert.Equal("存檔完成", 取訊息(Sub() f.備註修改存檔_bt.PerformClick()))
                              Dim 行 = 管理員執行(庫, $"SELECT 出庫, 狀態, 備註, 使用位置 FROM 倉儲明細表 WHERE 執行單號 = N'{單號}'")
                              Assert.Contains("領料出庫", 行) : Assert.Contains("B" & 尾, 行) : Assert.Contains("三樓", 行) : Assert.Contains("4", 行)
                              Assert.Equal("領料單建立完成", 取訊息(Sub() f.領料單建立完成_bt.PerformClick()))
@@ -278,6 +274,30 @@ Public Class 倉儲Tests
                              Assert.Equal("審核完成", 取訊息(Sub() f.確認收料入庫_bt.PerformClick()))
                              Assert.Equal(0, f.清單_dgv.Rows.Count)
                              Assert.Contains("系統管理員", 管理員執行(庫, $"SELECT 審核人 FROM 倉儲明細表 WHERE 資料流水號 = N'P{尾}'"))
+                         Finally
+                             關閉(主)
+                         End Try
+                     End Sub)
+    End Sub
+    <Fact>
+    Public Sub 物料轉倉申請_刪除整張指定出庫單()
+        UiThread.Run(Sub()
+                         Dim 主 = 登入()
+                         Dim 尾 = 建資料("1", "2")
+                         Try
+                             經分區開啟(主.物料轉倉申請_tsm, "總部")
+                             Dim f = 表單.物料轉倉申請
+                             選(f.當前倉庫_cb, "甲倉" & 尾)
+                             選(f.指定倉庫_cb, "乙倉" & 尾)
+                             f.開立指定入庫單_bt.PerformClick()
+                             Dim 單號 = f.倉儲單號_tb.Text
+                             點格(f.庫存_dgv, 4, 0)
+                             f.申請數_nud.Value = 1
+                             f.選定內容加入指定入庫申請單_bt.PerformClick()
+                             Assert.Equal("請先選擇要刪除的明細", 取訊息(Sub() f.刪除選中的明細_bt.PerformClick()))
+                             Assert.Equal("刪除完成", 取訊息(Sub() f.刪除指定出庫單_bt.PerformClick()))
+                             Assert.True(f.開立指定入庫單_bt.Enabled)
+                             Assert.DoesNotContain(單號, 管理員執行(庫, $"SELECT 執行單號 FROM 倉儲明細表 WHERE 執行單號 = N'{單號}'"))
                          Finally
                              關閉(主)
                          End Try
