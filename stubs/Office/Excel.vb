@@ -14,7 +14,18 @@ Namespace Microsoft.Office.Interop.Excel
         Public Property DisplayAlerts As Boolean = True
         Public Property WindowState As XlWindowState = XlWindowState.xlNormal
         Public Property ActiveWorkbook As Workbook
+        Private _selection As Object
+
+        ''' <summary>The range last selected; before any Select, the active sheet's cell A1, as in Excel.</summary>
         Public Property Selection As Object
+            Get
+                If _selection Is Nothing AndAlso ActiveWorkbook?.ActiveSheet IsNot Nothing Then Return ActiveWorkbook.ActiveSheet.Cells(1, 1)
+                Return _selection
+            End Get
+            Set(value As Object)
+                _selection = value
+            End Set
+        End Property
 
         Public ReadOnly Property Application As Application
             Get
