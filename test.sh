@@ -13,5 +13,7 @@ RC=$?
 SUMMARY=$(grep -E "^ *=== TEST EXECUTION SUMMARY|Total: [0-9]+" "$OUT" | tail -1)
 TOTAL=$(echo "$SUMMARY" | sed -n 's/.*Total: \([0-9]*\).*/\1/p'); FAILED=$(echo "$SUMMARY" | sed -n 's/.*Failed: \([0-9]*\).*/\1/p'); ERRORS=$(echo "$SUMMARY" | sed -n 's/.*Errors: \([0-9]*\).*/\1/p')
 SKIPPED=$(echo "$SUMMARY" | sed -n 's/.*Skipped: \([0-9]*\).*/\1/p')
-[ -n "$TOTAL" ] && echo "tests: $((TOTAL - FAILED - SKIPPED)) passed, $((FAILED + ERRORS)) failed, $SKIPPED skipped"
-exit $RC
+[ -n "$TOTAL" ] || { echo "the test run ended before its summary (exit $RC)"; exit 1; }
+echo "tests: $((TOTAL - FAILED - SKIPPED)) passed, $((FAILED + ERRORS)) failed, $SKIPPED skipped"
+# Mono's finalizers of WinForms controls may throw while the process exits, after the summary: the summary decides.
+[ "$TOTAL" -gt 0 ] && [ $((FAILED + ERRORS)) -eq 0 ]
