@@ -8,7 +8,7 @@ dotnet build -nologo -v q stubs/SqlServer/SqlServer.vbproj || exit 1
 cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.* tests/bin/Debug/ || exit 1
 export MONO_IOMAP=all
 OUT=$(mktemp)
-xvfb-run -a -s "-screen 0 1600x1000x24" mono tests/bin/Debug/xunit.console.exe tests/bin/Debug/HX_VALMELOR_ERP_SYS.Tests.dll -parallel none -noshadow -appdomains denied "$@" 2>&1 | tee "$OUT"
+timeout 2400 xvfb-run -a -s "-screen 0 1600x1000x24" mono tests/bin/Debug/xunit.console.exe tests/bin/Debug/HX_VALMELOR_ERP_SYS.Tests.dll -parallel none -noshadow -appdomains denied "$@" 2>&1 | tee "$OUT"
 RC=$?
 SUMMARY=$(grep -E "^ *=== TEST EXECUTION SUMMARY|Total: [0-9]+" "$OUT" | tail -1)
 TOTAL=$(echo "$SUMMARY" | sed -n 's/.*Total: \([0-9]*\).*/\1/p'); FAILED=$(echo "$SUMMARY" | sed -n 's/.*Failed: \([0-9]*\).*/\1/p'); ERRORS=$(echo "$SUMMARY" | sed -n 's/.*Errors: \([0-9]*\).*/\1/p')
