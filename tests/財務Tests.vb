@@ -122,4 +122,28 @@ Public Class 財務Tests
                          End Try
                      End Sub)
     End Sub
+
+    <Fact>
+    Public Sub 營運成本收支單一覽表_支付單列印成EXCEL()
+        UiThread.Run(Sub()
+                         Dim 主 = 以管理員登入()
+                         Dim 主項 = "匯出" & Guid.NewGuid().ToString("N").Substring(0, 6)
+                         Dim 單號 = 建收支單(主項)
+                         Try
+                             Assert.Null(取訊息(Sub() 主.營運收支單一覽表_tsm.PerformClick()))
+                             Dim f = 表單.營運成本收支單一覽表
+                             f.當日_bt.PerformClick()
+                             點格(f.單據彙總_dgv, 0, 列(f.單據彙總_dgv, 表頭(107), 單號))
+                             Dim 自 = DateTime.UtcNow.AddSeconds(-1)
+                             Assert.NotNull(取訊息(Sub() f.支付單列印成EXCEL_bt.PerformClick()))
+                             Dim 表 = New IO.DirectoryInfo(IO.Path.Combine(IO.Path.GetTempPath(), "Excel")).GetFiles("*.tsv").Where(Function(x) x.LastWriteTimeUtc >= 自).Select(Function(x) IO.File.ReadAllText(x.FullName)).First(Function(x) x.Contains(主項))
+                             Assert.Contains("示範公司-營運費用收支明細表", 表)
+                             Assert.Contains(主項 & vbTab & "文具" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbTab & "100", 表)
+                             Assert.Contains("=D3+F3-G3", 表)
+                             Assert.Contains("製表 : 甲", 表)
+                         Finally
+                             關閉(主)
+                         End Try
+                     End Sub)
+    End Sub
 End Class
