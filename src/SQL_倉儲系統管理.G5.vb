@@ -82,9 +82,7 @@ Partial Module SQL_倉儲系統管理
     End Sub
 
     Friend Sub SQL_倉儲指定出庫申請_指定倉庫_指定倉名()
-        Call ConnOpen()
-        SQL1 = "SELECT 倉名 FROM 倉儲分區控制表 WHERE CXL = '0' ORDER BY 倉級, 倉名編號"
-        Call CmdSet_For_dr()
+        Call SQL_倉名_下拉清單()
     End Sub
 
     Friend Sub SQL_倉儲指定出庫申請_庫存清單(ByVal 倉名編號 As String)

@@ -178,9 +178,7 @@ Partial Module SQL_資料庫系統管理
 
 #Region "FTP資料夾管理"
     Friend Sub SQL_FTP資料夾管理表()
-        Call ConnOpen()
-        SQL1 = "SELECT 資料夾名稱, 指定頁面, 備註, 指定 FROM FTP資料夾管理 ORDER BY 指定"
-        Call CmdSet_For_DGV()
+        Call SQL_FTP資料夾路徑分配()
     End Sub
 
     Private Sub FTP資料夾參數()
@@ -256,9 +254,7 @@ Partial Module SQL_資料庫系統管理
     End Sub
 
     Friend Sub SQL_系統使用者管理_下拉清單_部門()
-        Call ConnOpen()
-        SQL1 = "SELECT 部門 FROM 使用者權限管理表 WHERE 部門 <> '' GROUP BY 部門 ORDER BY 部門"
-        Call CmdSet_For_dr()
+        Call SQL_人事系統管理.SQL_系統組織結構圖_部門()
     End Sub
 
     ''' <summary>Divisions whose code starts with PA20 (the department's first character).</summary>
