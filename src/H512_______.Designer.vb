@@ -189,6 +189,7 @@ Partial Class 盤盈盤損審核
         Me.清單_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.清單_dgv.Location = New System.Drawing.Point(4, 87)
         Me.清單_dgv.Name = "清單_dgv"
+        AddHandler Me.清單_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.清單_dgv.RowHeadersWidth = 5
         DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.清單_dgv.RowsDefaultCellStyle = DataGridViewCellStyle4

@@ -189,6 +189,44 @@ Namespace SQL_Module
             End If
             Access1.Close()
         End Sub
+        ''' <summary>
+        ''' DataBindingComplete handler of the lists that show pictures: Mono's DataGridView makes no column
+        ''' for Byte() (picture) data, where .NET makes a DataGridViewImageColumn. The missing column is
+        ''' added at its place in the table, so the screens' Columns(name) and Columns(index) find it.
+        ''' </summary>
+        Public Sub 補圖片欄(sender As Object, e As EventArgs)
+            Dim dgv As DataGridView = CType(sender, DataGridView)
+            Dim 表 As DataTable = TryCast(dgv.DataSource, DataTable)
+            If 表 Is Nothing Then Exit Sub
+            For Each 欄 As DataColumn In 表.Columns
+                If 欄.DataType IsNot GetType(Byte()) Then Continue For
+                If dgv.Columns.Contains(欄.ColumnName) Then
+                    If TypeOf dgv.Columns(欄.ColumnName).CellTemplate IsNot 資料圖片格 Then Continue For
+                    dgv.Columns.Remove(欄.ColumnName)
+                End If
+                Dim 位置 As Integer = 0
+                If 欄.Ordinal > 0 AndAlso dgv.Columns.Contains(表.Columns(欄.Ordinal - 1).ColumnName) Then 位置 = dgv.Columns(表.Columns(欄.Ordinal - 1).ColumnName).Index + 1
+                dgv.Columns.Insert(位置, New DataGridViewImageColumn With {.Name = 欄.ColumnName, .HeaderText = 欄.ColumnName, .DataPropertyName = 欄.ColumnName, .CellTemplate = New 資料圖片格})
+            Next
+        End Sub
     End Module
+
+    ''' <summary>
+    ''' Cell of the picture columns that 補圖片欄 adds: an empty (DBNull) picture is drawn as none and a
+    ''' picture written into the cell is stored as Byte(), as .NET's binding does.
+    ''' </summary>
+    Public Class 資料圖片格
+        Inherits DataGridViewImageCell
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As ComponentModel.TypeConverter, formattedValueTypeConverter As ComponentModel.TypeConverter, context As DataGridViewDataErrorContexts) As Object
+            If value Is DBNull.Value Then Return Nothing
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+
+        Protected Overrides Function SetValue(rowIndex As Integer, value As Object) As Boolean
+            If TypeOf value Is Image Then value = New ImageConverter().ConvertTo(value, GetType(Byte()))
+            Return MyBase.SetValue(rowIndex, value)
+        End Function
+    End Class
 
 End Namespace

@@ -44,6 +44,7 @@ Partial Class 文件查閱視窗
         Me.圖片清單1_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.圖片清單1_dgv.Location = New System.Drawing.Point(3, 41)
         Me.圖片清單1_dgv.Name = "圖片清單1_dgv"
+        AddHandler Me.圖片清單1_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單1_dgv.RowHeadersWidth = 5
         Me.圖片清單1_dgv.RowTemplate.Height = 24
         Me.圖片清單1_dgv.Size = New System.Drawing.Size(147, 532)

@@ -90,6 +90,7 @@ Partial Class 合約執行進度
         Me.合約清單_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.合約清單_dgv.Location = New System.Drawing.Point(6, 62)
         Me.合約清單_dgv.Name = "合約清單_dgv"
+        AddHandler Me.合約清單_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.合約清單_dgv.RowHeadersWidth = 5
         DataGridViewCellStyle8.Font = New System.Drawing.Font("微軟正黑體", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         DataGridViewCellStyle8.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]

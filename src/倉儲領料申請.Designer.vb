@@ -408,6 +408,7 @@ Partial Class 倉儲領料申請
         Me.出庫單據_dgv.RowTemplate.Height = 24
         Me.出庫明細_dgv.Location = New System.Drawing.Point(400, 435)
         Me.出庫明細_dgv.Name = "出庫明細_dgv"
+        AddHandler Me.出庫明細_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.出庫明細_dgv.Size = New System.Drawing.Size(950, 230)
         Me.出庫明細_dgv.TabIndex = 60
         Me.出庫明細_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill

@@ -908,6 +908,7 @@ Partial Class 合約報價單
         Me.物料清單_dgv.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.物料清單_dgv.Location = New System.Drawing.Point(3, 58)
         Me.物料清單_dgv.Name = "物料清單_dgv"
+        AddHandler Me.物料清單_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.物料清單_dgv.Size = New System.Drawing.Size(470, 480)
         Me.物料清單_dgv.TabIndex = 2049
         Me.物料清單_dgv.AllowUserToAddRows = False

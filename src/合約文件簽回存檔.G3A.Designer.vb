@@ -184,6 +184,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片清單1_dgv.Location = New Point(8, 22)
         Me.圖片清單1_dgv.Size = New Size(70, 205)
         Me.圖片清單1_dgv.Name = "圖片清單1_dgv"
+        AddHandler Me.圖片清單1_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單1_dgv.TabIndex = 11
         Me.圖片清單1_dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         Me.圖片清單1_dgv.RowHeadersVisible = False
@@ -217,6 +218,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片清單2_dgv.Location = New Point(338, 22)
         Me.圖片清單2_dgv.Size = New Size(70, 205)
         Me.圖片清單2_dgv.Name = "圖片清單2_dgv"
+        AddHandler Me.圖片清單2_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單2_dgv.TabIndex = 17
         Me.圖片清單2_dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         Me.圖片清單2_dgv.RowHeadersVisible = False
@@ -250,6 +252,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片清單3_dgv.Location = New Point(668, 22)
         Me.圖片清單3_dgv.Size = New Size(70, 205)
         Me.圖片清單3_dgv.Name = "圖片清單3_dgv"
+        AddHandler Me.圖片清單3_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單3_dgv.TabIndex = 23
         Me.圖片清單3_dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         Me.圖片清單3_dgv.RowHeadersVisible = False
@@ -283,6 +286,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片清單4_dgv.Location = New Point(8, 284)
         Me.圖片清單4_dgv.Size = New Size(70, 205)
         Me.圖片清單4_dgv.Name = "圖片清單4_dgv"
+        AddHandler Me.圖片清單4_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單4_dgv.TabIndex = 29
         Me.圖片清單4_dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         Me.圖片清單4_dgv.RowHeadersVisible = False
@@ -316,6 +320,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片清單5_dgv.Location = New Point(338, 284)
         Me.圖片清單5_dgv.Size = New Size(70, 205)
         Me.圖片清單5_dgv.Name = "圖片清單5_dgv"
+        AddHandler Me.圖片清單5_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單5_dgv.TabIndex = 35
         Me.圖片清單5_dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         Me.圖片清單5_dgv.RowHeadersVisible = False
@@ -556,6 +561,7 @@ Partial Class 合約文件簽回存檔
         Me.圖片清單6_dgv.Location = New Point(668, 284)
         Me.圖片清單6_dgv.Size = New Size(70, 205)
         Me.圖片清單6_dgv.Name = "圖片清單6_dgv"
+        AddHandler Me.圖片清單6_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單6_dgv.TabIndex = 82
         Me.圖片清單6_dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         Me.圖片清單6_dgv.RowHeadersVisible = False

@@ -605,6 +605,7 @@ Partial Class 工程日報表
         '圖片清單1_dgv
         Me.圖片清單1_dgv.Location = New System.Drawing.Point(3, 40)
         Me.圖片清單1_dgv.Name = "圖片清單1_dgv"
+        AddHandler Me.圖片清單1_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單1_dgv.Size = New System.Drawing.Size(90, 172)
         Me.圖片清單1_dgv.TabIndex = 51
         Me.圖片清單1_dgv.AllowUserToAddRows = False
@@ -683,6 +684,7 @@ Partial Class 工程日報表
         '圖片清單2_dgv
         Me.圖片清單2_dgv.Location = New System.Drawing.Point(3, 40)
         Me.圖片清單2_dgv.Name = "圖片清單2_dgv"
+        AddHandler Me.圖片清單2_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單2_dgv.Size = New System.Drawing.Size(90, 172)
         Me.圖片清單2_dgv.TabIndex = 61
         Me.圖片清單2_dgv.AllowUserToAddRows = False
@@ -761,6 +763,7 @@ Partial Class 工程日報表
         '圖片清單3_dgv
         Me.圖片清單3_dgv.Location = New System.Drawing.Point(3, 40)
         Me.圖片清單3_dgv.Name = "圖片清單3_dgv"
+        AddHandler Me.圖片清單3_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單3_dgv.Size = New System.Drawing.Size(90, 172)
         Me.圖片清單3_dgv.TabIndex = 71
         Me.圖片清單3_dgv.AllowUserToAddRows = False
@@ -839,6 +842,7 @@ Partial Class 工程日報表
         '圖片清單4_dgv
         Me.圖片清單4_dgv.Location = New System.Drawing.Point(3, 40)
         Me.圖片清單4_dgv.Name = "圖片清單4_dgv"
+        AddHandler Me.圖片清單4_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單4_dgv.Size = New System.Drawing.Size(90, 172)
         Me.圖片清單4_dgv.TabIndex = 81
         Me.圖片清單4_dgv.AllowUserToAddRows = False
@@ -1078,6 +1082,7 @@ Partial Class 工程日報表
         '圖片清單_dgv
         Me.圖片清單_dgv.Location = New System.Drawing.Point(5, 322)
         Me.圖片清單_dgv.Name = "圖片清單_dgv"
+        AddHandler Me.圖片清單_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.圖片清單_dgv.Size = New System.Drawing.Size(150, 190)
         Me.圖片清單_dgv.TabIndex = 111
         Me.圖片清單_dgv.AllowUserToAddRows = False

@@ -360,6 +360,7 @@ Partial Class 工程項目BOM表
         '物料清單_dgv
         Me.物料清單_dgv.Location = New System.Drawing.Point(3, 56)
         Me.物料清單_dgv.Name = "物料清單_dgv"
+        AddHandler Me.物料清單_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.物料清單_dgv.Size = New System.Drawing.Size(352, 230)
         Me.物料清單_dgv.TabIndex = 28
         Me.物料清單_dgv.AllowUserToAddRows = False

@@ -204,6 +204,7 @@ Partial Class 採購單歷史檔案
         Me.明細_dgv.Location = New System.Drawing.Point(320, 140)
         Me.明細_dgv.Size = New System.Drawing.Size(950, 430)
         Me.明細_dgv.Name = "明細_dgv"
+        AddHandler Me.明細_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.明細_dgv.TabIndex = 24
         Me.明細_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.明細_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -358,6 +359,7 @@ Partial Class 採購單歷史檔案
         Me.明細1_dgv.Location = New System.Drawing.Point(1280, 360)
         Me.明細1_dgv.Size = New System.Drawing.Size(210, 120)
         Me.明細1_dgv.Name = "明細1_dgv"
+        AddHandler Me.明細1_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.明細1_dgv.TabIndex = 52
         Me.明細1_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.明細1_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

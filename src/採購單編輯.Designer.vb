@@ -215,6 +215,7 @@ Partial Class 採購單編輯
         Me.明細_dgv.Location = New System.Drawing.Point(350, 210)
         Me.明細_dgv.Size = New System.Drawing.Size(960, 480)
         Me.明細_dgv.Name = "明細_dgv"
+        AddHandler Me.明細_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.明細_dgv.TabIndex = 14
         Me.明細_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.明細_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

@@ -120,6 +120,7 @@ Partial Class 採購單驗收
         Me.未入庫_dgv.Location = New System.Drawing.Point(270, 375)
         Me.未入庫_dgv.Size = New System.Drawing.Size(1000, 300)
         Me.未入庫_dgv.Name = "未入庫_dgv"
+        AddHandler Me.未入庫_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.未入庫_dgv.TabIndex = 0
         Me.未入庫_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.未入庫_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -284,6 +285,7 @@ Partial Class 採購單驗收
         Me.物料清單_dgv.Location = New System.Drawing.Point(980, 80)
         Me.物料清單_dgv.Size = New System.Drawing.Size(250, 250)
         Me.物料清單_dgv.Name = "物料清單_dgv"
+        AddHandler Me.物料清單_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.物料清單_dgv.TabIndex = 27
         Me.物料清單_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.物料清單_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

@@ -140,6 +140,7 @@ Partial Class 請購單核准
         Me.請購明細_dgv.Location = New System.Drawing.Point(440, 205)
         Me.請購明細_dgv.Size = New System.Drawing.Size(880, 500)
         Me.請購明細_dgv.Name = "請購明細_dgv"
+        AddHandler Me.請購明細_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.請購明細_dgv.TabIndex = 0
         Me.請購明細_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.請購明細_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -148,6 +149,7 @@ Partial Class 請購單核准
         Me.請購明細1_dgv.Location = New System.Drawing.Point(440, 715)
         Me.請購明細1_dgv.Size = New System.Drawing.Size(880, 135)
         Me.請購明細1_dgv.Name = "請購明細1_dgv"
+        AddHandler Me.請購明細1_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.請購明細1_dgv.TabIndex = 1
         Me.請購明細1_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.請購明細1_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

@@ -343,6 +343,7 @@ Partial Class 請購單申請
         Me.物料清單_dgv.Location = New System.Drawing.Point(380, 600)
         Me.物料清單_dgv.Size = New System.Drawing.Size(400, 275)
         Me.物料清單_dgv.Name = "物料清單_dgv"
+        AddHandler Me.物料清單_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.物料清單_dgv.TabIndex = 39
         Me.物料清單_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.物料清單_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -356,6 +357,7 @@ Partial Class 請購單申請
         Me.請購明細_dgv.Location = New System.Drawing.Point(380, 210)
         Me.請購明細_dgv.Size = New System.Drawing.Size(900, 290)
         Me.請購明細_dgv.Name = "請購明細_dgv"
+        AddHandler Me.請購明細_dgv.DataBindingComplete, AddressOf 補圖片欄
         Me.請購明細_dgv.TabIndex = 41
         Me.請購明細_dgv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.請購明細_dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

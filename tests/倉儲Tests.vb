@@ -51,12 +51,8 @@ Public Class 倉儲Tests
         Return 尾
     End Function
 
-    ''' <summary>Signs in with 低網速模式 on: Mono's DataGridView makes no column for image (byte()) data.</summary>
     Private Function 登入() As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS
-        Dim 主 = 以管理員登入()
-        If Not 全域變數.低網速模式 Then 點擊(主.低網速模式_ch)
-        Assert.True(全域變數.低網速模式)
-        Return 主
+        Return 以管理員登入()
     End Function
 
     Private Shared Sub 選(ByVal 清單 As ComboBox, ByVal 項 As String)

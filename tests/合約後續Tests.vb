@@ -100,26 +100,8 @@ Public Class 合約後續Tests
         End Get
     End Property
 
-    ''' <summary>
-    ''' Mono's DataGridView makes no column for byte[] data, where .NET appends a DataGridViewImageColumn; the
-    ''' list's light columns (SOP1..SOP8) are such columns, so the test appends them at the end as .NET does
-    ''' (unbound: Mono also lacks .NET's Bitmap-to-byte[] conversion when the code sets a light).
-    ''' </summary>
     Private Shared Function 開啟進度() As 合約執行進度
         Dim f = 進度
-        AddHandler f.合約清單_dgv.DataSourceChanged, Sub(s, e)
-                                                      Dim 表 = CType(s, DataGridView)
-                                                      For Each 舊 In 表.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) "補欄".Equals(c.Tag)).ToList()
-                                                          表.Columns.Remove(舊)
-                                                      Next
-                                                      Dim 資料 = TryCast(表.DataSource, DataTable)
-                                                      If 資料 Is Nothing Then Return
-                                                      For Each 欄 As DataColumn In 資料.Columns
-                                                          If 欄.DataType Is GetType(Byte()) AndAlso Not 表.Columns.Contains(欄.ColumnName) Then
-                                                              表.Columns.Add(New DataGridViewImageColumn With {.Name = 欄.ColumnName, .HeaderText = 欄.ColumnName, .Tag = "補欄"})
-                                                          End If
-                                                      Next
-                                                  End Sub
         Assert.Null(取訊息(Sub() 以管理員登入().合約執行進度_tsm.PerformClick()))
         處理訊息()
         Return f
@@ -150,6 +132,7 @@ Public Class 合約後續Tests
                              ' warranty expiry: acceptance date plus the warranty months, else the "not accepted" text
                              Assert.Equal("未驗收", f.合約清單_dgv.Rows(列1).Cells(表頭(116)).Value.ToString)
                              Assert.Equal("2026/02/28", f.合約清單_dgv.Rows(列2).Cells(表頭(116)).Value.ToString)
+                             Assert.IsAssignableFrom(Of Drawing.Image)(f.合約清單_dgv.Rows(列1).Cells("SOP3/收訂").FormattedValue)
                              點列(f.合約清單_dgv, 列1)
                              Assert.Equal(編號, f.合約號_tb.Text)
                              Assert.NotNull(f.SOP3_P.Image)

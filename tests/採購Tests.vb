@@ -40,11 +40,6 @@ Public Class 採購Tests
         Throw New Exception(值 & " not listed in " & 清單.Name)
     End Sub
 
-    ''' <summary>Clicks 低網速模式 on the main window as a user does (the click toggles it): Mono's DataGridView makes no column for picture (byte[]) data.</summary>
-    Private Shared Sub 低網速(ByVal 主 As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS, ByVal 開 As Boolean)
-        主.低網速模式_ch.Checked = Not 開
-        主.低網速模式_ch.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(主.低網速模式_ch, {EventArgs.Empty})
-    End Sub
 
     Private Shared Function 列印內容(ByVal 列印 As Action) As String
         Dim 自 = DateTime.UtcNow.AddSeconds(-1)
@@ -96,7 +91,6 @@ Public Class 採購Tests
         UiThread.Run(Sub()
                          已核請購單("PR-P9-C01")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.採購單編輯_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單編輯
                          Try
@@ -119,7 +113,6 @@ Public Class 採購Tests
                              Assert.DoesNotContain("PR-P9-C01", String.Join(",", f.請購單_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString)))
                          Finally
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub
@@ -135,7 +128,6 @@ Public Class 採購Tests
         UiThread.Run(Sub()
                          已核採購單("HXI-C-P9-R01", "PR-P9-R01")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.入庫驗收單_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單驗收
                          Try
@@ -150,7 +142,6 @@ Public Class 採購Tests
                              Assert.True(f.未入庫_dgv.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells(表頭(18)).Value.ToString = "HXI-C-P9-R01"))
                          Finally
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub
@@ -160,7 +151,6 @@ Public Class 採購Tests
         UiThread.Run(Sub()
                          已核採購單("HXI-C-P9-H01", "PR-P9-H01")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.採購單一覽表_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單歷史檔案
                          Try
@@ -174,7 +164,6 @@ Public Class 採購Tests
                              Assert.Contains("P9供應商", 表)
                          Finally
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub
@@ -236,7 +225,6 @@ Public Class 採購Tests
                          查("INSERT INTO 採購單控制表 (請購單號, 採購單號, 核准日期, 供應商編號, 需求日期, 使用地點, 核對日期, DISC, 稅, PPN, 核對員, 核准, 一級核准, 詢價員, 尋價日期, 圖片編碼, 驗證碼, 一級核准核准日期, 採購員, 採購日期, 一級核准簽名檔編號) VALUES (N'PR-P9-C03', N'HXI-C-P9-E01', N'', N'P9S', N'2026/12/20', N'工地', N'', 0, 1, 10, N'', N'', N'', N'', N'', N'', N'', N'', N'系統管理員', N'2026/12/03-08:00:00', N'')")
                          查("INSERT INTO 採購單明細表 (請購單號, 採購單號, 合約號, 群組碼, 料號原則, 料號, 項次, 數量, 單價, 備註, 單位, 申請人, 已收貨, 已入庫) VALUES (N'PR-P9-C03', N'HXI-C-P9-E01', N'CT-9', N'G9', N'G9-R', N'P9-009', N'01', 4, 100, N'', N'PCS', N'系統管理員', 0, 0)")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.採購單編輯_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單編輯
                          Try
@@ -260,7 +248,6 @@ Public Class 採購Tests
                              Assert.Contains("120", 查("SELECT 單價 FROM 採購單明細表 WHERE 採購單號 = N'HXI-C-P9-E01'"))
                          Finally
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub
@@ -273,7 +260,6 @@ Public Class 採購Tests
                          查("DELETE FROM 倉儲分區控制表 WHERE 倉名編號 = N'P9W2'")
                          查("INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'P9倉2', N'2', N'0', N'P9W2')")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.入庫驗收單_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單驗收
                          Try
@@ -293,7 +279,6 @@ Public Class 採購Tests
                              Assert.True(f.開立指定入庫單_bt.Enabled)
                          Finally
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub
@@ -338,7 +323,6 @@ Public Class 採購Tests
                          查("INSERT INTO 供應商資料表 (公司名, 供應商簡稱, 公司地址, 公司電話1, 聯繫人1郵箱, 供應商編碼, 公司傳真1) VALUES (N'P9另一家', N'P9B', N'', N'', N'', N'P9S2', N'')")
                          查("INSERT INTO 採購單控制表 (請購單號, 採購單號, 核准日期, 供應商編號, 需求日期, 使用地點, 核對日期, DISC, 稅, PPN, 核對員, 核准, 一級核准, 詢價員, 尋價日期, 圖片編碼, 驗證碼, 一級核准核准日期, 採購員, 採購日期, 一級核准簽名檔編號) VALUES (N'PR-P9-X02', N'HXI-C-P9-X02', N'2026/12/05-08:00:00', N'P9S2', N'2026/12/20', N'工地', N'', 0, 1, 10, N'', N'系統管理員', N'系統管理員', N'', N'', N'', N'V8', N'2026/12/04-08:00:00', N'系統管理員', N'2026/12/03-08:00:00', N'')")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.採購單一覽表_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單歷史檔案
                          Try
@@ -351,7 +335,6 @@ Public Class 採購Tests
                              Assert.Equal(1, f.明細_dgv.Rows.Count)
                          Finally
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub
@@ -363,7 +346,6 @@ Public Class 採購Tests
                          查("DELETE FROM 物料群組 WHERE 群組碼 = N'G9'")
                          查("INSERT INTO 物料群組 (群組碼, 群組名稱_中, 群組名稱_英, 群組名稱_印) VALUES (N'G9', N'板材', N'Plate', N'Pelat')")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.入庫驗收單_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單驗收
                          Try
@@ -377,7 +359,6 @@ Public Class 採購Tests
                              Assert.Equal(1, f.明細_dgv.Rows.Count)
                          Finally
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub

@@ -80,11 +80,6 @@ Public Class 請購Tests
                      End Sub)
     End Sub
 
-    ''' <summary>Clicks 低網速模式 on the main window as a user does (the click toggles it): Mono's DataGridView makes no column for picture (byte[]) data.</summary>
-    Private Shared Sub 低網速(ByVal 主 As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS, ByVal 開 As Boolean)
-        主.低網速模式_ch.Checked = Not 開
-        主.低網速模式_ch.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(主.低網速模式_ch, {EventArgs.Empty})
-    End Sub
 
     Private Shared Function 列印內容(ByVal 列印 As Action) As String
         Dim 自 = DateTime.UtcNow.AddSeconds(-1)
@@ -112,7 +107,6 @@ Public Class 請購Tests
                          授權看職稱("系統管理員")
                          待核請購單("PR-P9-A01")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.請購單核準_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單核准
                          Try
@@ -132,7 +126,6 @@ Public Class 請購Tests
                              Assert.Contains("20mm", 表)
                          Finally
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub
@@ -144,7 +137,6 @@ Public Class 請購Tests
                          授權看職稱("系統管理員")
                          待核請購單("PR-P9-V01")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.請購單核準_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單核准
                          Try
@@ -166,7 +158,6 @@ Public Class 請購Tests
                              全域變數.登入人級別 = "00"
                              授權看職稱("系統管理員")
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub
@@ -242,7 +233,6 @@ Public Class 請購Tests
                          查("INSERT INTO 物料規格表 (群組碼, 料號原則, 料號, A1, A2, A3, A4, A5, A6, A7, A8, 圖檔編號, 最低庫存量, 最高庫存量) VALUES (N'G7', N'G7-R', N'P9-007', N'M8', N'黑', N'鐵', N'', N'', N'', N'', N'', N'', 0, 10)")
                          查("INSERT INTO 倉儲明細表 (執行單號, 料號, 入庫, 出庫) VALUES (N'WH-P9', N'P9-007', 6, 0)")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.請購單申請_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單申請
                          Try
@@ -260,7 +250,6 @@ Public Class 請購Tests
                              Assert.Null(執行(Sub() f.申請數_nud.Value = 4))
                          Finally
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub
@@ -276,7 +265,6 @@ Public Class 請購Tests
                          查("INSERT INTO 請購單明細表 (請購單號, 群組碼, 料號, 項次, 備註, 數量, 單位, 用途, 群組原則, 已採購) VALUES (N'PR-P9-E01', N'G1', N'P9-002', N'02', N'', 7, N'PCS', N'P9W', N'G1-R', 0)")
                          查("UPDATE 請購單明細表 SET 用途 = N'P9W' WHERE 請購單號 = N'PR-P9-E01'")
                          Dim 主 = 以管理員登入()
-                         低網速(主, True)
                          執行(Sub() 主.請購單核準_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單核准
                          Try
@@ -296,7 +284,6 @@ Public Class 請購Tests
                              Assert.Contains("9", 餘)
                          Finally
                              f.Close()
-                             低網速(主, False)
                          End Try
                      End Sub)
     End Sub
