@@ -783,11 +783,13 @@ Partial Public Class 合約報價單
         If 合約_dgv.Visible = False Then 縮放1_bt.PerformClick()
     End Sub
 
+    ''' <summary>The quotation's signed-back documents, from the image catalog (圖片庫) read when the contract was opened.</summary>
     Private Sub 查閱文件_bt_Click(sender As Object, e As EventArgs) Handles 查閱文件_bt.Click
-        合約文件簽回存檔.Show()
-        合約文件簽回存檔.BringToFront()
-        合約文件簽回存檔.關鍵字搜尋_tb.Text = 合約編號_tb.Text
-        合約文件簽回存檔.查詢_bt.PerformClick()
+        PA1 = 合約編號_tb.Text
+        PA2 = "報價"
+        Using 窗 As New 文件查閱視窗
+            窗.ShowDialog()
+        End Using
     End Sub
 
     ''' <summary>Saves the terms, the summary and the details together.</summary>

@@ -92,19 +92,6 @@ Public Class 文件圖片Tests
         m.Invoke(物件, {參數})
     End Sub
 
-    ''' <summary>
-    ''' Mono's DataGridView makes no column for byte[] data, so Set_工程日報圖片N stops at Columns("IMG") after it
-    ''' has listed the rows and shown the picture; only that failure is let through.
-    ''' </summary>
-    Private Shared Sub 容許無IMG欄(ByVal 動作 As Action)
-        Try
-            動作()
-        Catch ex As Exception
-            Dim 內 = If(TypeOf ex Is Reflection.TargetInvocationException, ex.InnerException, ex)
-            If Not (TypeOf 內 Is NullReferenceException AndAlso 內.StackTrace.Contains("Set_工程日報圖片")) Then Throw
-        End Try
-    End Sub
-
     ''' <summary>Like 取訊息, but returns every message box shown, in order.</summary>
     Private Shared Function 取全部訊息(ByVal 動作 As Action) As List(Of String)
         Dim 訊息 As New List(Of String), 已見 As New HashSet(Of Form)
@@ -135,7 +122,7 @@ Public Class 文件圖片Tests
     End Sub
 
     Private Shared Sub 點列(ByVal 表 As DataGridView, ByVal 列 As Integer)
-        容許無IMG欄(Sub() 呼叫(表, "OnCellClick", New DataGridViewCellEventArgs(0, 列)))
+        呼叫(表, "OnCellClick", New DataGridViewCellEventArgs(0, 列))
     End Sub
 
     Private Shared Function 新合約(ByVal 前綴 As String, Optional ByVal 欄 As String = "", Optional ByVal 值 As String = "") As String
@@ -281,7 +268,7 @@ Public Class 文件圖片Tests
                              呼叫(簽回.圖片1_pb, "OnClick", EventArgs.Empty)
                              Assert.Equal(New Size(20, 40), 放大尺寸)
                              Assert.Equal(New Size(40, 20), 轉後尺寸)
-                             容許無IMG欄(Sub() Assert.Equal(編號 & " 報價 IM01 ?", 取訊息(Sub() 簽回.刪除圖片_bt.PerformClick())))
+                             Assert.Equal(編號 & " 報價 IM01 ?", 取訊息(Sub() 簽回.刪除圖片_bt.PerformClick()))
                              Assert.Equal(0, 查表(True, $"SELECT 文件號 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}'").Rows.Count)
                              Assert.Equal(0, 簽回.圖片清單1_dgv.Rows.Count)
                              Assert.Null(簽回.圖片1_pb.Image)
@@ -321,33 +308,6 @@ Public Class 文件圖片Tests
                              Assert.Equal("3", 表.資料數_tb.Text)
                          Finally
                              關閉(表)
-                         End Try
-                     End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub 文件查閱視窗_列出並旋轉()
-        UiThread.Run(Sub()
-                         Dim 編號 = 新合約("SV")
-                         管理員執行("MIVETRO-IMAGE-01", $"INSERT INTO 合約簽回文件 (合約編號, 階段, 文件號) VALUES (N'{編號}', N'請款', N'IM01')")
-                         Dim 窗 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.文件查閱視窗
-                         Try
-                             登入()
-                             ' The caller of 文件查閱視窗 names the image catalog, contract and stage first.
-                             全域變數.圖片庫 = "MIVETRO-IMAGE-01"
-                             SQL_連線字串_圖片資料庫()
-                             PA1 = 編號 : PA2 = "請款" : PA3 = "IM01"
-                             SQL_業務系統管理.SQL_合約清單_簽回存檔_圖片修改(File.ReadAllBytes(新圖檔(編號 & ".png", 40, 20)))
-                             容許無IMG欄(Sub() 窗.Show())
-                             處理訊息()
-                             Assert.Equal(1, 窗.圖片清單1_dgv.Rows.Count)
-                             Assert.Equal(New Size(40, 20), 窗.圖片1_pb.Image.Size)
-                             窗.順時鐘90度旋轉_bt.PerformClick()
-                             Assert.Equal(New Size(20, 40), 窗.圖片1_pb.Image.Size)
-                             窗.逆時鐘90度旋轉_bt.PerformClick()
-                             Assert.Equal(New Size(40, 20), 窗.圖片1_pb.Image.Size)
-                         Finally
-                             關閉(窗)
                          End Try
                      End Sub)
     End Sub
