@@ -218,7 +218,7 @@ Partial Public Class 合約報價單
             Else
                 MsgBox("yang kamu masukkan bukan angka!!")
             End If
-
+            SQL_Module.MyModule1.計算顯示3()
             Exit Sub
         End If
 

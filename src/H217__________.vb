@@ -382,7 +382,7 @@ Partial Public Class 樣品採購單歷史檔案
         ' The order number's prefix picks the company name shown.
         If Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "HXI" Then
             選擇公司_cb.Text = "SAMPLE COMPANY ONE"
-        ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "VALMELOR" Then
+        ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 8) = "VALMELOR" Then
             選擇公司_cb.Text = "SAMPLE COMPANY TWO"
         End If
         供應商編碼_tb.Text = 已核准_dgv(1, e.RowIndex).Value.ToString
@@ -463,7 +463,7 @@ Partial Public Class 樣品採購單歷史檔案
 
         If Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "HXI" Then
             選擇公司_cb.Text = "SAMPLE COMPANY ONE"
-        ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "VALMELOR" Then
+        ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 8) = "VALMELOR" Then
             選擇公司_cb.Text = "SAMPLE COMPANY TWO"
         End If
         簽名檔1_pb.Image = Nothing

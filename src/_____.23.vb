@@ -115,8 +115,8 @@ Partial Public Class 採購單編輯
         Else
             採購單號_tb.Text = 採購單_dgv.Item(0, e.RowIndex).Value.ToString
             折扣比_tb.Text = 採購單_dgv.Item(13, e.RowIndex).Value.ToString
-            稅金計算_ch.Checked = 採購單_dgv.Item(14, e.RowIndex).Value
             稅金比_tb.Text = 採購單_dgv.Item(15, e.RowIndex).Value.ToString
+            稅金計算_ch.Checked = 採購單_dgv.Item(14, e.RowIndex).Value
             核對員_tb.Text = 採購單_dgv.Item(4, e.RowIndex).Value.ToString
             核對日期_tb.Text = 採購單_dgv.Item(5, e.RowIndex).Value.ToString
             詢價員_tb.Text = 採購單_dgv.Item(6, e.RowIndex).Value.ToString
@@ -124,7 +124,7 @@ Partial Public Class 採購單編輯
 
             If Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "HXI" Then
                 選擇公司_cb.Text = "Contoso Manufacturing Co"
-            ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "VALMELOR" Then
+            ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 8) = "VALMELOR" Then
                 選擇公司_cb.Text = "Fabrikam Trading Co"
             End If
 

@@ -24,6 +24,8 @@ Public Class 安培容量計算
         If 表定安培容量1_tb.Text = "" Then
             表定安培容量1_tb.Text = "0"
         End If
+        ' The shown value may carry thousands separators ("1,075.27"); the query compares the plain number.
+        PA3 = Replace(PA3, ",", "")
         SQL_工程公式計算.SQL_電纜清單()
         da.Fill(ds)
         Me.電纜清單_dgv.DataSource = (ds.Tables(0))

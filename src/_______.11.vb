@@ -215,7 +215,7 @@ Partial Public Class 採購單歷史檔案
 
         If Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "HXI" Then
             選擇公司_cb.Text = "Northwind Manufacturing"
-        ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "VALMELOR" Then
+        ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 8) = "VALMELOR" Then
             選擇公司_cb.Text = "Fabrikam Building Group"
         End If
 
@@ -303,7 +303,7 @@ Partial Public Class 採購單歷史檔案
 
         If Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "HXI" Then
             選擇公司_cb.Text = "Northwind Manufacturing"
-        ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "VALMELOR" Then
+        ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 8) = "VALMELOR" Then
             選擇公司_cb.Text = "Fabrikam Building Group"
         End If
 

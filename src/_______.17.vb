@@ -153,7 +153,7 @@ Partial Public Class 樣品採購單編輯
 
             If Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "HXI" Then
                 選擇公司_cb.Text = "NORTHWIND MANUFACTURING CO"
-            ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 3) = "VALMELOR" Then
+            ElseIf Microsoft.VisualBasic.Left(採購單號_tb.Text, 8) = "VALMELOR" Then
                 選擇公司_cb.Text = "CONTOSO TRADING CO"
             End If
 

@@ -818,6 +818,7 @@ Partial Public Class 合約報價單
         報價總表存檔按鈕()
         PA = 合約編號_tb.Text
         SQL_業務系統管理.SQL_合約報價送審()
+        PA47 = gUserName    'the signed-in user's superiors
         Set_主管清單()
         Set_合約清單()
         MsgBox(If(系統語言 = "繁體中文", "報價單已發送審核!!", "Penawaran dikirim untuk ditinjau!!"))

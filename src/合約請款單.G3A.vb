@@ -333,7 +333,7 @@ Partial Public Class 合約請款單
             新工作表(第一頁, "BAST")
             xlSheet.Cells(1, 1) = A01_lb.Text
             Dim 文字 As New List(Of TextBox)
-            For Each C As Control In 視窗2_pl.Controls
+            For Each C As Control In Panel3.Controls
                 If TypeOf C Is TextBox AndAlso C.Visible Then 文字.Add(CType(C, TextBox))
             Next
             文字.Sort(Function(a, b) If(a.Top = b.Top, a.Left.CompareTo(b.Left), a.Top.CompareTo(b.Top)))

@@ -490,6 +490,8 @@ Partial Public Class 工程日報表
         End If
         Dim ds As New DataSet
         圖庫清單_dgv.DataSource = Nothing
+        表頭(165) = "資料庫"
+        表頭(166) = "狀態"
         SQL_工程系統管理.SQL_工程圖片資料庫管理查詢()
         da.Fill(ds)
         圖庫清單_dgv.DataSource = ds.Tables(0)

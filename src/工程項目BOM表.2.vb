@@ -399,6 +399,8 @@ Partial Public Class 工程項目BOM表
             物料清單_dgv.RowTemplate.Height = 25
         End If
         PA1 = 群組碼_tb.Text
+        ' The unit column is named by 表頭(16), which only screens that read their texts set.
+        If 表頭(16) = "" Then 表頭(16) = "單位"
         ConnOpen()
         If 搜尋 Then
             SQL_跨介面共用.SQL_建築物料請購單申請_物料清單三()

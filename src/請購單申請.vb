@@ -225,6 +225,7 @@ Partial Public Class 請購單申請
         Set_清單2()
         Set_清單3()
         Set_清單4()
+        PA47 = gUserName    'the signed-in user's superiors
         Set_主管清單()
         作業狀態()
         Timer1.Enabled = True

@@ -221,6 +221,40 @@ Public Class 合約後續Tests
                      End Sub)
     End Sub
 
+    <Fact>
+    Public Sub 附錄合約_依甲方工程期關鍵字查詢並縮放()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = 新合約(甲, ", 工程期", ", N'第一期'")
+                         Dim 編號2 = "VALMELOR-" & 甲 & " 20260101-02"
+                         管理員執行(庫, $"INSERT INTO 合約控制表 (合約編號, 約號甲方, 約號排序, 約號尾序, 客戶名稱, 工程名稱_中, 工程名稱_英, 工程期) VALUES (N'{編號2}', N'{甲}', N'20260101', N'02', N'客戶Z{甲}', N'工程二', N'Project 2', N'第二期')")
+                         於對話框(Of 附錄合約)(Sub() 以管理員登入().附錄合約_tsm.PerformClick(),
+                                         Sub(f)
+                                             f.關鍵字搜尋_tb.Text = ""
+                                             f.合約編號1_cb.SelectedIndex = f.合約編號1_cb.Items.IndexOf(甲)
+                                             Assert.Equal(2, f.合約_dgv.Rows.Count)
+                                             f.工程期1_ch.SelectedIndex = f.工程期1_ch.Items.IndexOf("第二期")
+                                             Assert.Equal(1, f.合約_dgv.Rows.Count)
+                                             Assert.Equal(編號2, f.合約_dgv.Rows(0).Cells("合約編號").Value.ToString)
+                                             f.工程期1_ch.SelectedIndex = 0
+                                             Assert.Equal(2, f.合約_dgv.Rows.Count)
+                                             f.關鍵字搜尋_tb.Text = "客戶Z" & 甲
+                                             f.查詢_bt.PerformClick()
+                                             Assert.Equal(1, f.合約_dgv.Rows.Count)
+                                             ' the zoom widens the list and shows the project name; choosing a contract narrows it again
+                                             Dim 寬 = f.合約_dgv.Width
+                                             Assert.False(f.合約_dgv.Columns("工程").Visible)
+                                             f.縮放2_bt.PerformClick()
+                                             Assert.Equal(寬 + 400, f.合約_dgv.Width)
+                                             Assert.True(f.合約_dgv.Columns("工程").Visible)
+                                             點列(f.合約_dgv, 0)
+                                             Assert.Equal(編號2, f.合約編號_tb.Text)
+                                             Assert.Equal(寬, f.合約_dgv.Width)
+                                             Assert.False(f.合約_dgv.Columns("工程").Visible)
+                                         End Sub)
+                     End Sub)
+    End Sub
+
     ' ---------- 合約請款單 ----------
     Private Shared ReadOnly Property 請款 As 合約請款單
         Get
@@ -337,6 +371,53 @@ Public Class 合約後續Tests
                      End Sub)
     End Sub
 
+    <Fact>
+    Public Sub 合約請款單_報告移交單與縮放()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = 新合約(甲, ", 報價放行", ", 1")
+                         Try
+                             以管理員登入().合約請款單_tsm.PerformClick()
+                             處理訊息()
+                             Dim f = 請款
+                             f.關鍵字搜尋_tb.Text = 甲
+                             f.查詢_bt.PerformClick()
+                             Dim 寬 = f.合約_dgv.Width
+                             f.縮放2_bt.PerformClick()
+                             Assert.Equal(寬 + 400, f.合約_dgv.Width)
+                             Assert.True(f.合約_dgv.Columns("工程名稱_中").Visible)
+                             f.縮放2_bt.PerformClick()
+                             Assert.Equal(寬, f.合約_dgv.Width)
+                             點列(f.合約_dgv, 0)
+                             f.開新的請款單_bt.PerformClick()
+                             ' the hand-over report belongs to stages 四 and 五 only
+                             f.請款期數_cb.Text = "一"
+                             Assert.Contains("無法列印報告移交單", 取訊息(Sub() f.報告移交_bt.PerformClick()))
+                             Assert.False(f.視窗2_pl.Visible)
+                             f.請款期數_cb.Text = "四"
+                             Assert.True(f.報告移交單_ch.Checked)
+                             f.報告移交_bt.PerformClick()
+                             Assert.True(f.視窗2_pl.Visible)
+                             Assert.Equal("BERITA ACARA SERAH TERIMA PERTAMA", f.A01_lb.Text)
+                             Assert.Equal(編號, f.B22_tb.Text)
+                             Assert.Equal("客戶" & 甲, f.B07_tb.Text)
+                             f.請款單_ch.Checked = False
+                             f.主頁_ch.Checked = False
+                             Dim 內容 = 列印內容(Sub() f.列印_bt.PerformClick())
+                             Assert.Contains("BERITA ACARA SERAH TERIMA PERTAMA", 內容)
+                             Assert.Contains(編號, 內容)
+                             f.CanceL2_bt.PerformClick()
+                             Assert.False(f.視窗2_pl.Visible)
+                             f.請款期數_cb.Text = "五"
+                             f.報告移交_bt.PerformClick()
+                             Assert.Equal("BERITA ACARA SERAH TERIMA KEDUA", f.A01_lb.Text)
+                             Assert.False(f.B19_tb.Visible)
+                         Finally
+                             關閉請款()
+                         End Try
+                     End Sub)
+    End Sub
+
     ' ---------- 合約報價單審核 ----------
     Private Shared ReadOnly Property 審核 As 合約報價單審核
         Get
@@ -367,6 +448,10 @@ Public Class 合約後續Tests
                              Assert.Equal(1, f.合約_dgv.Rows.Count)
                              點列(f.合約_dgv, 0)
                              Assert.Equal(編號, f.合約編號_tb.Text)
+                             ' summary, details and the five stages' shares of the chosen contract
+                             Assert.Equal(1, f.報價總表_dgv.Rows.Count)
+                             Assert.Equal(1, f.報價明細表_dgv.Rows.Count)
+                             Assert.Equal({30D, 40D, 20D, 5D, 5D}, {f.工程款1_nud.Value, f.工程款2_nud.Value, f.工程款3_nud.Value, f.工程款4_nud.Value, f.工程款5_nud.Value})
                              Dim 內容 = 列印內容(Sub() f.列印成EXCEL_bt.PerformClick())
                              Assert.Contains(編號, 內容)
                              Assert.Contains("照明工程", 內容)
@@ -379,12 +464,18 @@ Public Class 合約後續Tests
                      End Sub)
     End Sub
     <Fact>
-    Public Sub 合約報價單審核_縮放清單與利潤表切換()
+    Public Sub 合約報價單審核_縮放清單_利潤表工資材料與規格明細切換()
         UiThread.Run(Sub()
                          Dim 甲 = 唯一()
                          Dim 編號 = 新合約(甲)
                          管理員執行(庫, $"INSERT INTO 合約報價總表 (合約編號, 流水號, 排序, ITEM, DESCRIPTION, UNIT, QTY, [UNIT PRICE], AMOUNT, REMARKS, 明細連動) VALUES (N'{編號}', N'1', N'1', N'A', N'照明工程', N'式', 1, 1000, 1000, N'', 0)")
                          管理員執行(庫, $"INSERT INTO 合約報價明細表 (合約編號, 流水號, 料號, 排序, ITEM, DESCRIPTION, UNIT, QTY, 實際數量, REMARKS, [UNIT PRICE], AMOUNT, 工資成本單價, 工資報價單價, 材料成本單價, 材料報價單價, 材料係數) VALUES (N'{編號}', N'1', N'', N'1', N'A1', N'燈具', N'PCS', 10, 10, N'', 100, 1000, 10, 20, 50, 80, 1)")
+                         ' a line with a part number whose first two specifications are ticked
+                         管理員執行(庫, $"INSERT INTO 物料編碼庫 (群組碼, 料號原則, 原則說明, 單位) VALUES (N'A01', N'R{甲}', N'電纜{甲}', N'M')")
+                         管理員執行(庫, $"INSERT INTO 物料資訊控制表 (群組碼, 料號原則, 規格庫編號, 規格庫抬頭指定) VALUES (N'A01', N'R{甲}', N'SQLB03', N'H{甲}')")
+                         管理員執行(庫, $"INSERT INTO 規格庫抬頭 (規格庫抬頭指定, A1, A2, A3, A4, A5, A6, A7, A8, 語言) VALUES (N'H{甲}', N'線徑', N'芯數', N'材質', N'', N'', N'', N'', N'', N'繁體中文')")
+                         管理員執行(庫, $"INSERT INTO 物料規格表 (群組碼, 料號原則, 料號, 圖檔編號, A1, A2, A3, 最低庫存量) VALUES (N'A01', N'R{甲}', N'M{甲}', N'', N'2.5', N'3', N'CU', 0)")
+                         管理員執行(庫, $"INSERT INTO 合約報價明細表 (合約編號, 流水號, 料號, 排序, ITEM, DESCRIPTION, UNIT, QTY, 實際數量, REMARKS, [UNIT PRICE], AMOUNT, 工資成本單價, 工資報價單價, 材料成本單價, 材料報價單價, 材料係數, 預設, D1, D2, D3) VALUES (N'{編號}', N'2', N'M{甲}', N'2', N'A2', N'', N'M', 5, 5, N'', 10, 50, 1, 2, 5, 8, 1, 0, 1, 1, 0)")
                          Try
                              以管理員登入().合約報價單審核_tsm.PerformClick()
                              處理訊息()
@@ -407,13 +498,29 @@ Public Class 合約後續Tests
                              Assert.True(f.合約_dgv.Visible)
                              Assert.Equal("", f.關鍵字搜尋_tb.Text)
                              Assert.True(列號(f.合約_dgv, "合約編號", 編號) >= 0)
-                             Assert.Equal(1, f.報價明細表_dgv.Rows.Count)
+                             Assert.Equal(2, f.報價明細表_dgv.Rows.Count)
                              按(f.利潤表_ch)
                              Assert.True(f.利潤表_ch.Checked)
                              Assert.True(f.報價明細表_dgv.Columns(8).Visible)
+                             ' labour (9-12) and material (13-16) columns follow their boxes while the profit table is on
+                             Assert.False(f.報價明細表_dgv.Columns(9).Visible)
+                             按(f.工資_ch)
+                             Assert.True(f.報價明細表_dgv.Columns(9).Visible)
+                             Assert.False(f.報價明細表_dgv.Columns(13).Visible)
+                             按(f.材料_ch)
+                             Assert.True(f.報價明細表_dgv.Columns(13).Visible)
+                             按(f.工資_ch)
+                             Assert.False(f.報價明細表_dgv.Columns(9).Visible)
                              按(f.利潤表_ch)
                              Assert.False(f.報價明細表_dgv.Columns(8).Visible)
+                             Assert.False(f.報價明細表_dgv.Columns(13).Visible)
+                             ' the description lists the ticked specifications, with their labels when 詳細資料2 is on
+                             Dim 料 = 列號(f.報價明細表_dgv, "料號", "M" & 甲)
+                             Assert.Equal($"電纜{甲} 2.5、3", f.報價明細表_dgv.Rows(料).Cells("DESCRIPTION").Value.ToString)
                              按(f.詳細資料2_ch)
+                             Assert.Equal($"電纜{甲} 線徑=2.5、芯數=3", f.報價明細表_dgv.Rows(料).Cells("DESCRIPTION").Value.ToString)
+                             按(f.詳細資料2_ch)
+                             Assert.Equal($"電纜{甲} 2.5、3", f.報價明細表_dgv.Rows(料).Cells("DESCRIPTION").Value.ToString)
                          Finally
                              關閉審核()
                          End Try

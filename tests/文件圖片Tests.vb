@@ -279,6 +279,175 @@ Public Class 文件圖片Tests
                      End Sub)
     End Sub
 
+    ''' <summary>A user's click on a row: it becomes the current row, then CellClick runs.</summary>
+    Private Shared Sub 選列(ByVal 表 As DataGridView, ByVal 列 As Integer)
+        表.CurrentCell = 表.Rows(列).Cells("Item")
+        點列(表, 列)
+    End Sub
+
+    Private Shared Function 存圖(ByVal 編號 As String, ByVal 階段 As String) As Image
+        Return Image.FromStream(New MemoryStream(CType(查表(True, $"SELECT 圖片 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}' AND 階段 = N'{階段}' AND 文件號 = N'IM01'").Rows(0)(0), Byte())))
+    End Function
+
+    ''' <summary>Size and place of the red pixel, e.g. "40x20@0,0".</summary>
+    Private Shared Function 紅點(ByVal 圖 As Image) As String
+        Dim b = New Bitmap(圖)
+        For x = 0 To b.Width - 1
+            For y = 0 To b.Height - 1
+                If b.GetPixel(x, y).ToArgb() = Color.Red.ToArgb() Then Return $"{b.Width}x{b.Height}@{x},{y}"
+            Next
+        Next
+        Return $"{b.Width}x{b.Height}@-"
+    End Function
+
+    <Fact>
+    Public Sub 簽回存檔_選資料夾_六階段翻頁_旋轉存回_放大旋轉_導成圖片()
+        UiThread.Run(Sub()
+                         Dim 編號 = 新合約("SP")
+                         Try
+                             開啟並選合約(編號)
+                             Assert.Equal("請先選擇圖片!!", 取訊息(Sub() 簽回.導成圖片_bt.PerformClick()))
+                             ' the zoom widens the list with its status columns; choosing a contract narrows it again
+                             Dim 寬 = 簽回.合約_dgv.Width
+                             簽回.縮放2_bt.PerformClick()
+                             Assert.Equal(寬 + 600, 簽回.合約_dgv.Width)
+                             Assert.True(簽回.合約_dgv.Columns("客戶名稱").Visible)
+                             點列(簽回.合約_dgv, 0)
+                             Assert.Equal(寬, 簽回.合約_dgv.Width)
+                             Assert.False(簽回.合約_dgv.Columns("客戶名稱").Visible)
+                             ' 讀取資料夾路徑_bt: the folder picked in the dialog is shown (its WebBrowser shows nothing under Mono)
+                             簽回.TabControl1.SelectedTab = 簽回.TabPage2
+                             簽回.FolderBrowserDialog1.SelectedPath = Path.GetTempPath().TrimEnd("/"c)
+                             Dim 選夾 As New Timer With {.Interval = 100}
+                             AddHandler 選夾.Tick, Sub()
+                                                     Dim 欄 = Function(名 As String) GetType(FolderBrowserDialog).GetField(名, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(簽回.FolderBrowserDialog1)
+                                                     If 欄("form") Is Nothing OrElse Not CType(欄("form"), Form).Visible Then Return
+                                                     選夾.Stop()
+                                                     CType(欄("okButton"), Button).PerformClick()
+                                                 End Sub
+                             選夾.Start()
+                             簽回.讀取資料夾路徑_bt.PerformClick()
+                             選夾.Stop()
+                             Assert.Equal(Path.GetTempPath().TrimEnd("/"c), 簽回.檔案路徑_tb.Text)
+                             Dim 階段 = {"報價", "合約", "請款", "驗收", "保固", "其他"}
+                             Dim 階段框 = {簽回.報價簽回_ch, 簽回.合約簽回_ch, 簽回.請款簽回_ch, 簽回.驗收簽回_ch, 簽回.保固簽回_ch, 簽回.其他文件_ch}
+                             For k = 1 To 6
+                                 呼叫(階段框(k - 1), "OnClick", EventArgs.Empty)
+                                 Assert.Equal("上傳完畢!!", 拖入並入系統(新圖檔($"{編號}_{k}.png", 40, 20)))
+                             Next
+                             Assert.Equal("上傳完畢!!", 拖入並入系統(新圖檔(編號 & "_7.png", 30, 30)))
+                             簽回.TabControl1.SelectedTab = 簽回.TabPage1
+                             ' page through the two 其他 documents
+                             Assert.Equal(2, 簽回.圖片清單6_dgv.Rows.Count)
+                             選列(簽回.圖片清單6_dgv, 1)
+                             Assert.Equal("IM02", 簽回.文件號_tb.Text)
+                             Assert.Equal(New Size(30, 30), 簽回.圖片6_pb.Image.Size)
+                             選列(簽回.圖片清單6_dgv, 0)
+                             Assert.Equal("IM01", 簽回.文件號_tb.Text)
+                             Assert.Equal(New Size(40, 20), 簽回.圖片6_pb.Image.Size)
+                             ' each stage's picture turned right and back left; every step is saved (the flip buttons are
+                             ' left out: libgdiplus does not flip a picture that has been drawn, see README)
+                             For k = 1 To 6
+                                 Dim 鍵 = k
+                                 Dim 按鈕 = Function(名 As String) CType(簽回.Controls.Find($"{名}{鍵}_bt", True)(0), Button)
+                                 Dim 框 = CType(簽回.Controls.Find($"圖片{k}_pb", True)(0), PictureBox)
+                                 選列(CType(簽回.Controls.Find($"圖片清單{k}_dgv", True)(0), DataGridView), 0)
+                                 Assert.Equal(階段(k - 1), 簽回.階段_tb.Text)
+                                 For Each 步 In {({"順時鐘90度旋轉", "20x40@19,0"}), ({"逆時鐘90度旋轉", "40x20@0,0"})}
+                                     按鈕(步(0)).PerformClick()
+                                     Assert.Equal(步(1), 紅點(框.Image))
+                                     Assert.Equal(步(1), 紅點(存圖(編號, 階段(k - 1))))
+                                 Next
+                             Next
+                             ' 圖片放大視窗: L90 and R90 on the picture handed over
+                             Dim 結果 As New List(Of String)
+                             Dim 計時 As New Timer With {.Interval = 100}
+                             AddHandler 計時.Tick, Sub()
+                                                     Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_圖片放大視窗
+                                                     If f Is Nothing OrElse Not f.Visible Then Return
+                                                     計時.Stop()
+                                                     Try
+                                                         For Each 鈕 In {f.順時鐘90度旋轉_bt, f.逆時鐘90度旋轉_bt}
+                                                             鈕.PerformClick()
+                                                             結果.Add(紅點(f.PictureBox1.Image))
+                                                         Next
+                                                     Finally
+                                                         f.Close()
+                                                     End Try
+                                                 End Sub
+                             計時.Start()
+                             呼叫(簽回.圖片6_pb, "OnClick", EventArgs.Empty)
+                             Assert.Equal({"20x40@19,0", "40x20@0,0"}, 結果.ToArray())
+                             ' export the chosen picture through the save dialog
+                             Dim 匯出 = Path.Combine(Path.GetTempPath(), 編號 & "_匯出.jpg")
+                             Dim 對話 As New Timer With {.Interval = 100}
+                             AddHandler 對話.Tick, Sub()
+                                                     Dim 欄 = Function(名 As String) GetType(FileDialog).GetField(名, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(簽回.SaveFileDialog1)
+                                                     Dim 窗 = CType(欄("form"), Form)
+                                                     If 窗 Is Nothing OrElse Not 窗.Visible Then Return
+                                                     對話.Stop()
+                                                     CType(欄("fileNameComboBox"), ComboBox).Text = 匯出
+                                                     CType(欄("openSaveButton"), Button).PerformClick()
+                                                 End Sub
+                             對話.Start()
+                             簽回.導成圖片_bt.PerformClick()
+                             對話.Stop()
+                             Using 圖 = Image.FromFile(匯出)
+                                 Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, 圖.RawFormat.Guid)
+                                 Assert.Equal(New Size(40, 20), 圖.Size)
+                             End Using
+                         Finally
+                             關閉(簽回)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 文件查閱視窗_簽回存檔的報價文件翻頁並旋轉()
+        UiThread.Run(Sub()
+                         Dim 甲 = "Q" & Guid.NewGuid().ToString("N").Substring(0, 6).ToUpper()
+                         Dim 編號 = "VALMELOR-" & 甲 & " 260101-1"
+                         管理員執行("MIVETRO-GPS-ERP-SYS", $"INSERT INTO 合約控制表 (合約編號, 約號甲方, 約號排序, 約號尾序, 客戶名稱, 工程名稱_中, 工程名稱_英, 工程總價, 第一期比例, 第二期比例, 第三期比例, 第四期比例, 第五期比例, 工期, 頁數, 減價, 立約日期, 合約種類, 幣別, 折讓比例, 歸零位數, 稅前歸零, 稅後歸零, 合約停止, 報價簽回, 報價放行) VALUES (N'{編號}', N'{甲}', N'260101', N'1', N'客戶{甲}', N'查閱{甲}', N'View', 1000, 30, 40, 20, 5, 5, N'180', N'16', N'', N'2026/01/01', N'工程合約', N'印尼盾', 0, 0, 0, 0, 0, 0, 1)")
+                         Dim 報價 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.合約報價單
+                         Try
+                             開啟並選合約(編號)
+                             呼叫(簽回.報價簽回_ch, "OnClick", EventArgs.Empty)
+                             Assert.Equal("上傳完畢!!", 拖入並入系統(新圖檔(編號 & "_1.png", 40, 20)))
+                             Assert.Equal("上傳完畢!!", 拖入並入系統(新圖檔(編號 & "_2.png", 30, 10)))
+                             關閉(簽回)
+                             Assert.Null(取訊息(Sub() 登入().合約報價單_tsm.PerformClick()))
+                             處理訊息()
+                             報價.關鍵字搜尋_tb.Text = "查閱" & 甲
+                             報價.查詢_bt.PerformClick()
+                             報價.合約_dgv.CurrentCell = 報價.合約_dgv.Rows(0).Cells(0)
+                             取全部訊息(Sub() 點列(報價.合約_dgv, 0))
+                             Dim 看見 As New List(Of String)
+                             Dim 計時 As New Timer With {.Interval = 100}
+                             AddHandler 計時.Tick, Sub()
+                                                     Dim 窗 = Application.OpenForms.OfType(Of 文件查閱視窗)().FirstOrDefault()
+                                                     If 窗 Is Nothing OrElse 窗.圖片清單1_dgv.DataSource Is Nothing Then Return
+                                                     計時.Stop()
+                                                     Try
+                                                         看見.Add(窗.圖片清單1_dgv.Rows.Count & ":" & 窗.圖片1_pb.Image.Size.ToString)
+                                                         窗.圖片清單1_dgv.CurrentCell = 窗.圖片清單1_dgv.Rows(1).Cells("Item")
+                                                         點列(窗.圖片清單1_dgv, 1)
+                                                         看見.Add(窗.圖片1_pb.Image.Size.ToString)
+                                                         窗.逆時鐘90度旋轉_bt.PerformClick()
+                                                         看見.Add(窗.圖片1_pb.Image.Size.ToString)
+                                                     Finally
+                                                         窗.Close()
+                                                     End Try
+                                                 End Sub
+                             計時.Start()
+                             報價.查閱文件_bt.PerformClick()
+                             Assert.Equal({"2:" & New Size(40, 20).ToString, New Size(30, 10).ToString, New Size(10, 30).ToString}, 看見.ToArray())
+                         Finally
+                             If Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_合約文件簽回存檔 IsNot Nothing Then 關閉(簽回)
+                             If Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_合約報價單 IsNot Nothing Then 關閉(報價)
+                         End Try
+                     End Sub)
+    End Sub
+
     <Fact>
     Public Sub 簽核控制表_依狀態篩選()
         UiThread.Run(Sub()
@@ -306,6 +475,36 @@ Public Class 文件圖片Tests
                              Assert.Equal(停止, 表.合約_dgv.Rows(0).Cells("合約編號").Value)
                              呼叫(表.全部資料_ch, "OnClick", EventArgs.Empty)
                              Assert.Equal("3", 表.資料數_tb.Text)
+                         Finally
+                             關閉(表)
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 簽核控制表_各簽回篩選與甲方條件()
+        UiThread.Run(Sub()
+                         Dim 前綴 = "SF" & Guid.NewGuid().ToString("N").Substring(0, 6).ToUpper()
+                         Dim 甲 = 新合約(前綴, ", 合約簽回, 請款簽回", ", 1, 1")
+                         Dim 乙 = 新合約(前綴, ", 驗收簽回, 保固簽回", ", 1, 1")
+                         Dim 丙 = 新合約(前綴)
+                         管理員執行("MIVETRO-GPS-ERP-SYS", $"UPDATE 合約控制表 SET 約號甲方 = N'{前綴}', 報價放行 = CASE WHEN 合約編號 = N'{丙}' THEN 0 ELSE 1 END WHERE 合約編號 LIKE N'{前綴}%'")
+                         Dim 表 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.合約文件簽核控制表
+                         Dim 列出 = Function() String.Join(",", 表.合約_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) If(r.Cells("合約編號").Value.ToString = 甲, "A", If(r.Cells("合約編號").Value.ToString = 乙, "B", "C"))).OrderBy(Function(x) x))
+                         Try
+                             登入().合約文件簽核控制表_tsm.PerformClick()
+                             處理訊息()
+                             表.合約編號1_cb.SelectedIndex = 表.合約編號1_cb.Items.IndexOf(前綴)
+                             Assert.Equal("A,B,C", 列出())
+                             表.關鍵字搜尋_tb.Text = 前綴
+                             For Each 例 In {({表.報價放行_ch, "A,B"}), ({表.報價未放行_ch, "C"}), ({表.合約簽回_ch, "A"}), ({表.合約未簽回_ch, "B"}),
+                                            ({表.請款簽回_ch, "A"}), ({表.請款未簽回_ch, "B"}), ({表.驗收簽回_ch, "B"}), ({表.驗收未簽回_ch, "A"}),
+                                            ({表.保固簽回_ch, "B"}), ({表.保固未簽回_ch, "A"}), ({表.報價完成_ch, "A,B,C"})}
+                                 呼叫(例(0), "OnClick", EventArgs.Empty)
+                                 Assert.True(CType(例(0), CheckBox).Checked)
+                                 Assert.Equal(CStr(例(1)), 列出())
+                             Next
+                             Assert.False(表.報價放行_ch.Checked)
                          Finally
                              關閉(表)
                          End Try

@@ -288,9 +288,238 @@ Public Class 請購Tests
                      End Sub)
     End Sub
 
+    ''' <summary>Stores a small picture of w x h for the material rule in 物料圖庫.</summary>
+    Private Shared Sub 物料圖(ByVal 群組 As String, ByVal 原則 As String, ByVal w As Integer, ByVal h As Integer)
+        查("DELETE FROM 物料圖庫 WHERE 料號原則 = N'" & 原則 & "'")
+        查("INSERT INTO 物料圖庫 (群組碼, 料號原則, 圖檔, 圖片流水號) VALUES (N'" & 群組 & "', N'" & 原則 & "', NULL, N'')")
+        Using 圖 As New System.Drawing.Bitmap(w, h), ms As New IO.MemoryStream
+            圖.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
+            SQL_Module.ConnOpen()
+            SQL_Module.SQL1 = "UPDATE 物料圖庫 SET 圖檔 = @圖 WHERE 料號原則 = N'" & 原則 & "'"
+            SQL_Module.SQL參數("@圖", ms.ToArray())
+            SQL_Module.CmdSet_For_dr()
+            SQL_Module.conn.Close()
+        End Using
+    End Sub
+
+    ''' <summary>Size of the picture a list's picture cell shows.</summary>
+    Private Shared Function 格圖尺寸(ByVal 格 As DataGridViewCell) As System.Drawing.Size
+        Return CType(格.FormattedValue, System.Drawing.Image).Size
+    End Function
+
+    ''' <summary>Clicks a control as the user does (a check box toggles, then its Click handler runs).</summary>
+    Private Shared Sub 按(ByVal 控制項 As Control)
+        執行(Sub() 控制項.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(控制項, {EventArgs.Empty}))
+    End Sub
+
+    ''' <summary>Clicks a picture box that opens 圖片放大視窗 (modal); returns the size of the picture shown there and closes it.</summary>
+    Private Shared Function 放大圖尺寸(ByVal 圖框 As PictureBox) As System.Drawing.Size
+        Dim 尺寸 As System.Drawing.Size = System.Drawing.Size.Empty
+        Dim 計時 As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler 計時.Tick, Sub()
+                                Dim 窗 = Application.OpenForms.OfType(Of 圖片放大視窗)().FirstOrDefault(Function(x) x.Visible)
+                                If 窗 Is Nothing Then Return
+                                計時.Stop()
+                                尺寸 = 窗.PictureBox1.Image.Size
+                                窗.Close()
+                            End Sub
+        計時.Start()
+        Try
+            按(圖框)
+        Finally
+            計時.Stop()
+        End Try
+        Return 尺寸
+    End Function
+
+    ''' <summary>A pending requisition opens from its list (lines with their pictures) and 閃燈_lb blinks while it is open; a line's picture opens enlarged; details label the specs, spacing sets the row height; a deleted line renumbers the rest; the status buttons switch the lists and close editing.</summary>
+    <Fact>
+    Public Sub 請購單申請_開啟待審單_圖片放大_詳細間距_刪除項次_狀態切換()
+        UiThread.Run(Sub()
+                         授權看職稱("系統管理員")
+                         待核請購單("PR-P9-D01")
+                         查("INSERT INTO 請購單明細表 (請購單號, 群組碼, 料號, 項次, 備註, 數量, 單位, 用途, 群組原則, 已採購) VALUES (N'PR-P9-D01', N'G1', N'P9-002', N'02', N'', 7, N'PCS', N'', N'G1-R', 0)")
+                         物料圖("G1", "G1-R", 6, 3)
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.請購單申請_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單申請
+                         Try
+                             執行(Sub() 點列(f.未核准_dgv, 0, "PR-P9-D01"))
+                             Assert.Equal("PR-P9-D01", f.請購單號_tb.Text)
+                             Assert.Equal(2, f.請購明細_dgv.Rows.Count)
+                             Assert.True(f.刪除_bt.Enabled)
+                             Assert.Equal(New System.Drawing.Size(6, 3), 格圖尺寸(f.請購明細_dgv.Rows(0).Cells("圖檔")))
+                             Dim 亮 = False
+                             For k = 1 To 15
+                                 處理訊息(100)
+                                 亮 = 亮 OrElse f.閃燈_lb.Visible
+                             Next
+                             Assert.True(亮)
+                             執行(Sub() 點列(f.請購明細_dgv, 1, "01"))
+                             Assert.Equal(New System.Drawing.Size(6, 3), 放大圖尺寸(f.物料圖_pb))
+                             按(f.詳細資料2_ch)
+                             Assert.Equal("尺寸=20mm、顏色=白", f.請購明細_dgv.Rows(0).Cells(表頭(13)).Value.ToString)
+                             按(f.大間距_ch)
+                             Assert.Equal(65, f.請購明細_dgv.Rows(0).Height)
+                             按(f.小間距_ch)
+                             Assert.Equal(25, f.請購明細_dgv.Rows(0).Height)
+                             執行(Sub() 點列(f.請購明細_dgv, 1, "01"))
+                             執行(Sub() f.刪除請購單上點選資料_bt.PerformClick())
+                             Assert.Equal(1, f.請購明細_dgv.Rows.Count)
+                             Dim 餘 = 查("SELECT 項次, 數量 FROM 請購單明細表 WHERE 請購單號 = N'PR-P9-D01'")
+                             Assert.DoesNotContain("02", 餘)
+                             Assert.Contains("7", 餘)
+                             執行(Sub() f.已作廢_rb.PerformClick())
+                             Assert.True(f.作廢清單_dgv.Visible)
+                             Assert.False(f.未核准_dgv.Visible)
+                             Assert.Equal("", f.請購單號_tb.Text)
+                             Assert.False(f.新增_bt.Enabled)
+                             處理訊息(600)
+                             Assert.False(f.閃燈_lb.Visible)
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    ''' <summary>An approved requisition: its picture opens enlarged, details and spacing redraw the lines, print labels the specs in the print language; a voided one can be neither approved nor voided (零用金選擇 off).</summary>
+    <Fact>
+    Public Sub 請購單核准_圖片放大_詳細間距_依列印語言列印_作廢單不可核准()
+        UiThread.Run(Sub()
+                         授權看職稱("系統管理員")
+                         待核請購單("PR-P9-L01")
+                         待核請購單("PR-P9-L02")
+                         查("UPDATE 請購單控制表 SET 核准人 = N'系統管理員', 核准日期 = N'2026/12/02-08:00:00' WHERE 請購單號 = N'PR-P9-L01'")
+                         查("UPDATE 請購單控制表 SET 核准人 = N'作廢-系統管理員', 核准日期 = N'2026/12/02-08:00:00' WHERE 請購單號 = N'PR-P9-L02'")
+                         查("DELETE FROM 倉儲分區控制表 WHERE 倉名 = N'P9倉'")
+                         查("INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'P9倉', N'1', N'0', N'P9W')")
+                         查("UPDATE 請購單明細表 SET 用途 = N'P9W' WHERE 請購單號 = N'PR-P9-L01'")
+                         查("INSERT INTO 規格庫抬頭 (規格庫抬頭指定, A1, A2, A3, A4, A5, A6, A7, A8, 語言) VALUES (N'P9H', N'Size', N'Colour', N'', N'', N'', N'', N'', N'', N'English')")
+                         物料圖("G1", "G1-R", 5, 8)
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.請購單核準_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單核准
+                         Try
+                             執行(Sub() f.已審核_rb.Checked = True)
+                             執行(Sub() 點列(f.已核准_dgv, 0, "PR-P9-L01"))
+                             Assert.False(f.請購單核准_bt.Enabled)
+                             Assert.True(f.確認列印_bt.Enabled)
+                             Assert.Equal(New System.Drawing.Size(5, 8), 格圖尺寸(f.請購明細_dgv.Rows(0).Cells("圖檔")))
+                             執行(Sub() 點列(f.請購明細_dgv, 1, "01"))
+                             Assert.Equal(New System.Drawing.Size(5, 8), 放大圖尺寸(f.物料圖_pb))
+                             按(f.詳細資料2_ch)
+                             Assert.Equal("尺寸=20mm、顏色=白", f.請購明細_dgv.Rows(0).Cells(表頭(13)).Value.ToString)
+                             按(f.大間距_ch)
+                             Assert.Equal(65, f.請購明細_dgv.Rows(0).Height)
+                             按(f.中間距_ch)
+                             Assert.Equal(35, f.請購明細_dgv.Rows(0).Height)
+                             按(f.小間距_ch)
+                             Assert.Equal(25, f.請購明細_dgv.Rows(0).Height)
+                             f.系統語言_cb.Text = "English"
+                             Dim 表 = 列印內容(Sub() f.確認列印_bt.PerformClick())
+                             Assert.Contains("Size=20mm、Colour=白", 表)
+                             執行(Sub() f.已作廢_rb.Checked = True)
+                             執行(Sub() 點列(f.作廢清單_dgv, 0, "PR-P9-L02"))
+                             Assert.Equal("PR-P9-L02", f.請購單號_tb.Text)
+                             Assert.False(f.請購單核准_bt.Enabled)
+                             Assert.False(f.請購單作廢_bt.Enabled)
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    ''' <summary>Spacing sets the row height of the lines; refresh lists a requisition approved after the screen opened.</summary>
+    <Fact>
+    Public Sub 樣品請購單歷史檔案_間距與重新整理()
+        UiThread.Run(Sub()
+                         授權看職稱("系統管理員")
+                         查("DELETE FROM 樣品請購單控制表 WHERE 請購單號 IN (N'SR-P9-03', N'SR-P9-04'); DELETE FROM 樣品請購單明細表 WHERE 請購單號 = N'SR-P9-03'")
+                         查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-03', N'系統管理員', N'2026/12/01-08:00:00', N'系統管理員', N'2026/12/02-08:00:00', 0)")
+                         查("INSERT INTO 樣品請購單明細表 (請購單號, 項次, 品名, 規格, 備註, 數量, 單位, 用途, 已採購) VALUES (N'SR-P9-03', N'01', N'樣品P9C', N'5x5', N'', 1, N'PCS', N'', 0)")
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.樣品請購單一覽表_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.樣品請購單歷史檔案
+                         Try
+                             執行(Sub() 點列(f.已核准_dgv, 0, "SR-P9-03"))
+                             按(f.大間距1_ch)
+                             Assert.Equal(75, f.請購明細_dgv.Rows(0).Height)
+                             按(f.中間距1_ch)
+                             Assert.Equal(45, f.請購明細_dgv.Rows(0).Height)
+                             按(f.小間距1_ch)
+                             Assert.Equal(25, f.請購明細_dgv.Rows(0).Height)
+                             查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-04', N'系統管理員', N'2026/12/01-08:00:00', N'系統管理員', N'2026/12/03-08:00:00', 0)")
+                             Assert.DoesNotContain("SR-P9-04", 列出(f.已核准_dgv))
+                             執行(Sub() f.重新整理_tsm.PerformClick())
+                             Assert.Contains("SR-P9-04", 列出(f.已核准_dgv))
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    ''' <summary>Materials are browsed by group (also chosen by its translated name), by the rule's first part and by its middle part; refresh lists a requisition filed after the screen opened.</summary>
+    <Fact>
+    Public Sub 請購單申請_依群組與料號原則瀏覽物料_重新整理()
+        UiThread.Run(Sub()
+                         授權看職稱("系統管理員")
+                         查("DELETE FROM 物料群組 WHERE 群組碼 = N'Q9'; DELETE FROM 物料編碼庫 WHERE 群組碼 = N'Q9'; DELETE FROM 物料圖庫 WHERE 群組碼 = N'Q9'; DELETE FROM 物料編碼庫轉語言 WHERE 群組碼 = N'Q9'")
+                         查("INSERT INTO 物料群組 (群組碼, 群組名稱_中, 群組名稱_英, 群組名稱_印) VALUES (N'Q9', N'P9鋼材', N'P9 Steel', N'P9 Baja')")
+                         For Each 項 In {"Q9-STL-0001|鋼條", "Q9-PIP-0002|鋼管"}
+                             Dim v = 項.Split("|"c)
+                             查("INSERT INTO 物料編碼庫 (群組碼, 料號原則, 原則說明, 單位) VALUES (N'Q9', N'" & v(0) & "', N'" & v(1) & "', N'PCS')")
+                             查("INSERT INTO 物料圖庫 (群組碼, 料號原則, 圖檔, 圖片流水號) VALUES (N'Q9', N'" & v(0) & "', NULL, N'')")
+                             查("INSERT INTO 物料編碼庫轉語言 (群組碼, 料號原則, 品名, 語言) VALUES (N'Q9', N'" & v(0) & "', N'" & v(1) & "', N'繁體中文')")
+                         Next
+                         查("DELETE FROM 請購單控制表 WHERE 請購單號 = N'PR-P9-F01'")
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.請購單申請_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單申請
+                         Dim 規則 As Func(Of String) = Function() String.Join(",", f.物料清單_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("料號原則").Value.ToString).OrderBy(Function(x) x))
+                         Try
+                             執行(Sub() f.新群組1_cb.SelectedIndex = f.新群組1_cb.Items.IndexOf("P9鋼材"))
+                             Assert.Equal("Q9", f.群組編碼_cb.Text)
+                             Assert.Equal("Q9-PIP-0002,Q9-STL-0001", 規則())
+                             執行(Sub() f.物料原則一_cb.SelectedIndex = f.物料原則一_cb.Items.IndexOf("Q9"))
+                             Assert.Equal("PIP,STL", String.Join(",", f.物料原則二_cb.Items.Cast(Of Object).Select(Function(x) x.ToString)))
+                             Assert.Equal("Q9-PIP-0002,Q9-STL-0001", 規則())
+                             執行(Sub() f.物料原則二_cb.SelectedIndex = f.物料原則二_cb.Items.IndexOf("STL"))
+                             Assert.Equal("Q9-STL-0001", 規則())
+                             查("INSERT INTO 請購單控制表 (請購單號, 合約號, 申請人, 申請日期, 核准人, 核准日期, 需求日期, 乙方, 甲方, 立約日, 序號, 備註, 轉採) VALUES (N'PR-P9-F01', N'', N'系統管理員', N'2026/12/01-08:00:00', N'', N'', N'2026/12/20', N'', N'', N'', N'', N'', 0)")
+                             Assert.DoesNotContain("PR-P9-F01", 列出(f.未核准_dgv))
+                             執行(Sub() f.重新整理_bt.PerformClick())
+                             Assert.Contains("PR-P9-F01", 列出(f.未核准_dgv))
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
     Private Shared Sub 需求日期(ByVal p As DateTimePicker)
         p.Format = DateTimePickerFormat.Short
         p.CustomFormat = Nothing
         p.Value = Today.AddDays(7)
+    End Sub
+    <Fact>
+    Public Sub 請購單申請_主管清單為登入者的上級()
+        UiThread.Run(Sub()
+                         Dim 尾 = Guid.NewGuid().ToString("N").Substring(0, 6)
+                         綁定本機(True)
+                         查($"INSERT INTO 使用者權限管理表 (帳號, 密碼, 姓名, 部門, 職稱, 級別, CC33) VALUES (N'ap{尾}', N'pw', N'申請人{尾}', N'部{尾}', N'專員', N'08', 1)")
+                         查($"INSERT INTO 使用者權限管理表 (帳號, 姓名, 部門, 職稱, 級別) VALUES (N'bs{尾}', N'主管{尾}', N'部{尾}', N'經理', N'03')")
+                         查($"INSERT INTO 使用者權限管理表 (帳號, 姓名, 部門, 職稱, 級別) VALUES (N'ot{尾}', N'他部{尾}', N'他{尾}', N'經理', N'03')")
+                         Try
+                             LoginTests.登出()
+                             Assert.Null(LoginTests.登入為($"ap{尾}", "pw"))
+                             處理訊息()
+                             執行(Sub() 主視窗.請購單申請_tsm.PerformClick())
+                             Dim 名單 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單申請.主管_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString).ToList()
+                             Assert.Contains($"主管{尾}", 名單)
+                             Assert.DoesNotContain($"他部{尾}", 名單)
+                         Finally
+                             If Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_請購單申請 IsNot Nothing Then Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.請購單申請.Close()
+                             LoginTests.登出()
+                         End Try
+                     End Sub)
     End Sub
 End Class
