@@ -14,6 +14,9 @@ Friend Module 測試環境
 
     Friend Sub 啟動()
         If 伺服器 IsNot Nothing Then Return
+        ' Every test runs in this one process, whose helper processes (servers) hold pool threads; the sign-in's
+        ' 1.5 s server check runs on a pool thread and must not wait for Mono to add one.
+        Threading.ThreadPool.SetMinThreads(50, 50)
         根目錄 = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", ".."))
         結構目錄 = Path.Combine(根目錄, "src", "Database")
         伺服器程式 = Path.Combine(根目錄, "stubs", "SqlServer", "bin", "Debug", "net48", "SqlServer.exe")
