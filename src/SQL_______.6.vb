@@ -18,7 +18,6 @@ Module SQL_連線狀態模組1
     ''' </summary>
     Public Function ConnectTest1(ByVal varServerIP As String, Optional ByVal varTimeout As Decimal = 1.5) As Boolean
 
-        RemoveHandler BgWorker1.DoWork, AddressOf BgWorker1_DoWork    ' one handler, however often the sign-in runs
         AddHandler BgWorker1.DoWork, AddressOf BgWorker1_DoWork
         If BgWorker1.CancellationPending Then BgWorker1.CancelAsync()
 
