@@ -533,9 +533,13 @@ Public Class 採購Tests
                          執行(Sub() 主.採購單編輯_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單編輯
                          Dim 行 As Func(Of DataGridViewRow) = Function() f.明細_dgv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("料號").Value.ToString = "P9-019")
+                         Dim 色帶 = "價格漲跌幅(%) 綠色: " & 全域變數.比例1 & " ~ " & 全域變數.比例2 & "，藍色: " & 全域變數.比例2 & " ~ " & 全域變數.比例3 & "，粉紅色: ≧ " & 全域變數.比例3
                          全域變數.比例1 = 10 : 全域變數.比例2 = 30 : 全域變數.比例3 = 50
                          Try
+                             Assert.Equal(色帶, f.Label4.Text)
+                             Assert.Equal("沒有採購單號，不可列印成詢價單", 執行(Sub() f.列印成詢價單_bt.PerformClick()))
                              執行(Sub() 點內容(f.採購單_dgv, 0, "VALMELOR-C-P9-P02"))
+                             Assert.Equal("詢價單已匯出至Excel", 執行(Sub() f.列印成詢價單_bt.PerformClick()))
                              Assert.Equal("Fabrikam Trading Co", f.選擇公司_cb.Text)
                              Assert.Equal(2, f.明細_dgv.Rows.Count)
                              Assert.Equal("33 % ↗", 行().Cells("SP%").Value.ToString)
