@@ -71,4 +71,31 @@ Friend Module UiThread
         End Try
         Return 訊息
     End Function
+
+    ''' <summary>Runs a user action; any unhandled exception of the UI loop fails the test; returns the message shown.</summary>
+    Friend Function 執行(ByVal 動作 As Action) As String
+        Dim 錯 As Exception = Nothing
+        Dim h As Threading.ThreadExceptionEventHandler = Sub(s, e) If 錯 Is Nothing AndAlso Not TypeOf e.Exception Is ObjectDisposedException Then 錯 = e.Exception
+        AddHandler Application.ThreadException, h
+        Try
+            Dim m = 取訊息(動作)
+            處理訊息(100)
+            If 錯 IsNot Nothing Then Throw New Exception("UI exception", 錯)
+            Return m
+        Finally
+            RemoveHandler Application.ThreadException, h
+        End Try
+    End Function
+
+    ''' <summary>Clicks the first row of 清單 whose column 欄 shows 值, as a user does.</summary>
+    Friend Sub 點列(ByVal 清單 As DataGridView, ByVal 欄 As Integer, ByVal 值 As String)
+        For Each 列 As DataGridViewRow In 清單.Rows
+            If 列.Cells(欄).Value.ToString = 值 Then
+                Dim m = 清單.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                m.Invoke(清單, {New DataGridViewCellEventArgs(欄, 列.Index)})
+                Return
+            End If
+        Next
+        Throw New Exception(值 & " not listed in " & 清單.Name)
+    End Sub
 End Module

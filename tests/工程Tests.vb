@@ -516,38 +516,6 @@ Public Class 工程Tests
                          End Try
                      End Sub)
     End Sub
-    Private Shared FTP伺服器 As Process
-    Private Shared FTP根目錄, FTP地址 As String
-
-    ''' <summary>Starts one pyftpdlib server (user hxftp) for this class and points the program's FTP address and folder at it.</summary>
-    Private Shared Sub 指向FTP()
-        If FTP伺服器 Is Nothing Then
-            FTP根目錄 = IO.Path.Combine(IO.Path.GetTempPath(), "hx_ftp8_" & Guid.NewGuid().ToString("N"))
-            IO.Directory.CreateDirectory(IO.Path.Combine(FTP根目錄, "UPLOAD"))
-            Dim 聽 As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            聽.Start()
-            Dim 埠 = CType(聽.LocalEndpoint, Net.IPEndPoint).Port
-            聽.Stop()
-            FTP伺服器 = Process.Start(New ProcessStartInfo("/usr/bin/python3", $"-m pyftpdlib -i 127.0.0.1 -p {埠} -d ""{FTP根目錄}"" -u hxftp -P hxftp -w") With {
-                .UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
-            FTP伺服器.BeginErrorReadLine()
-            FTP伺服器.BeginOutputReadLine()
-            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not FTP伺服器.HasExited Then FTP伺服器.Kill()
-            For i = 1 To 100
-                Try
-                    Using c As New Net.Sockets.TcpClient("127.0.0.1", 埠)
-                    End Using
-                    Exit For
-                Catch ex As Net.Sockets.SocketException
-                    Threading.Thread.Sleep(100)
-                End Try
-            Next
-            FTP地址 = $"ftp://127.0.0.1:{埠}/"
-        End If
-        全域變數.Target = FTP地址
-        全域變數.FTP物理位置 = FTP根目錄 & "/"
-    End Sub
-
     Private Shared Function 日報圖(ByVal 流水 As String) As String
         Return 管理員執行("MIVETRO-IMAGE-01", $"SELECT 圖片號, DATALENGTH(圖片) FROM 工程日報圖庫 WHERE 文件號 = N'{流水}' ORDER BY 圖片號")
     End Function

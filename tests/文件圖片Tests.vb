@@ -1,7 +1,5 @@
 Imports System.Drawing
 Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
 Imports HX_VALMELOR_ERP_SYS
 Imports HX_VALMELOR_ERP_SYS.SQL_Module
 
@@ -11,9 +9,6 @@ Imports HX_VALMELOR_ERP_SYS.SQL_Module
 ''' </summary>
 <Collection("UI")>
 Public Class 文件圖片Tests
-    Private Shared FTP伺服器 As Process
-    Private Shared FTP根目錄, FTP地址 As String
-
     Public Sub New()
         測試環境.啟動()
         啟動FTP()
@@ -25,44 +20,10 @@ Public Class 文件圖片Tests
         End Get
     End Property
 
-    Private Shared Sub 啟動FTP()
-        If FTP伺服器 IsNot Nothing Then Return
-        FTP根目錄 = Path.Combine(Path.GetTempPath(), "hx_ftp_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Path.Combine(FTP根目錄, "UPLOAD"))
-        Dim 聽 As New TcpListener(IPAddress.Loopback, 0)
-        聽.Start()
-        Dim 埠 = CType(聽.LocalEndpoint, IPEndPoint).Port
-        聽.Stop()
-        FTP伺服器 = Process.Start(New ProcessStartInfo("/usr/bin/python3", $"-m pyftpdlib -i 127.0.0.1 -p {埠} -d ""{FTP根目錄}"" -u hxftp -P hxftp -w") With {
-            .UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
-        FTP伺服器.BeginErrorReadLine()
-        FTP伺服器.BeginOutputReadLine()
-        AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf 停止FTP
-        AddHandler AppDomain.CurrentDomain.ProcessExit, AddressOf 停止FTP
-        For i = 1 To 100
-            Try
-                Using c As New TcpClient("127.0.0.1", 埠)
-                End Using
-                Exit For
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
-        FTP地址 = $"ftp://127.0.0.1:{埠}/"
-    End Sub
-
-    Private Shared Sub 停止FTP(sender As Object, e As EventArgs)
-        Try
-            FTP伺服器.Kill()
-        Catch ex As InvalidOperationException
-        End Try
-    End Sub
-
     ''' <summary>Signs in and points the FTP address and folder (read from FTP資料庫管理 at sign-in) at this run's server.</summary>
     Private Shared Function 登入() As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS
         Dim 主 = 以管理員登入()
-        全域變數.Target = FTP地址
-        全域變數.FTP物理位置 = FTP根目錄 & "/"
+        指向FTP()
         Return 主
     End Function
 

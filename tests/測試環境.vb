@@ -22,23 +22,12 @@ Friend Module 測試環境
         伺服器程式 = Path.Combine(根目錄, "stubs", "SqlServer", "bin", "Debug", "net48", "SqlServer.exe")
         資料目錄 = Path.Combine(Path.GetTempPath(), "hx_test_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(資料目錄)
-        Dim 聽 As New TcpListener(IPAddress.Loopback, 0)
-        聽.Start()
-        Dim 埠 = CType(聽.LocalEndpoint, IPEndPoint).Port
-        聽.Stop()
+        Dim 埠 = 空閒埠()
         伺服器 = Process.Start(New ProcessStartInfo("mono", $"""{伺服器程式}"" {埠} ""{資料目錄}"" ""{結構目錄}""") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         伺服器.BeginOutputReadLine()
         伺服器.BeginErrorReadLine()
-        For 次 As Integer = 1 To 300
-            Try
-                Using 試 As New TcpClient("127.0.0.1", 埠)
-                End Using
-                Exit For
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
+        等候埠(埠, 300)
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() 伺服器.Kill()
         伺服器位址 = "127.0.0.1," & 埠
         全域變數.登入人IP = 伺服器位址
@@ -48,6 +37,55 @@ Friend Module 測試環境
         SQL_連線字串_正式_管理SQL()
         SQL_連線字串_正式_LINE_SQL()
         SQL_連線字串_本機()
+    End Sub
+
+    Private Function 空閒埠() As Integer
+        Dim 聽 As New TcpListener(IPAddress.Loopback, 0)
+        聽.Start()
+        Dim 埠 = CType(聽.LocalEndpoint, IPEndPoint).Port
+        聽.Stop()
+        Return 埠
+    End Function
+
+    Private Sub 等候埠(ByVal 埠 As Integer, ByVal 次數 As Integer)
+        For 次 As Integer = 1 To 次數
+            Try
+                Using 試 As New TcpClient("127.0.0.1", 埠)
+                End Using
+                Exit For
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+    End Sub
+
+    Private FTP伺服器 As Process
+    Friend FTP根目錄, FTP地址 As String
+
+    ''' <summary>
+    ''' Starts the FTP server (Debian's pyftpdlib, user hxftp) once for the run, on a free port, with the folders
+    ''' UPLOAD and SYSTEM; the SQL stand-in reads the same folder (OPENROWSET).
+    ''' </summary>
+    Friend Sub 啟動FTP()
+        If FTP伺服器 IsNot Nothing Then Return
+        FTP根目錄 = Path.Combine(Path.GetTempPath(), "hx_ftp_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(FTP根目錄, "UPLOAD"))
+        Directory.CreateDirectory(Path.Combine(FTP根目錄, "SYSTEM"))
+        Dim 埠 = 空閒埠()
+        FTP伺服器 = Process.Start(New ProcessStartInfo("/usr/bin/python3", $"-m pyftpdlib -i 127.0.0.1 -p {埠} -d ""{FTP根目錄}"" -u hxftp -P hxftp -w") With {
+            .UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
+        FTP伺服器.BeginErrorReadLine()
+        FTP伺服器.BeginOutputReadLine()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not FTP伺服器.HasExited Then FTP伺服器.Kill()
+        等候埠(埠, 100)
+        FTP地址 = $"ftp://127.0.0.1:{埠}/"
+    End Sub
+
+    ''' <summary>Points the program's FTP address and folder (read from FTP資料庫管理 at sign-in) at this run's server.</summary>
+    Friend Sub 指向FTP()
+        啟動FTP()
+        全域變數.Target = FTP地址
+        全域變數.FTP物理位置 = FTP根目錄 & "/"
     End Sub
 
     ''' <summary>Runs a statement with the stand-in's command line, as README tells an administrator to.</summary>

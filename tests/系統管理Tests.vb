@@ -1,8 +1,6 @@
 Imports System.IO
 Imports System.Drawing
 Imports System.Linq
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.Reflection
 Imports HX_VALMELOR_ERP_SYS
 Imports HX_VALMELOR_ERP_SYS.SQL_Module
@@ -13,44 +11,8 @@ Imports HX_VALMELOR_ERP_SYS.SQL_Module
 ''' </summary>
 <Collection("UI")>
 Public Class 系統管理Tests
-    Private Shared FTP伺服器 As Process
-    Private Shared FTP根目錄, FTP地址 As String
-
     Public Sub New()
         測試環境.啟動()
-    End Sub
-
-    ''' <summary>The FTP server (Debian's pyftpdlib) whose folders the SQL stand-in reads, started once.</summary>
-    Private Shared Sub 啟動FTP()
-        If FTP伺服器 IsNot Nothing Then Return
-        FTP根目錄 = Path.Combine(Path.GetTempPath(), "hx_ftp_" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(Path.Combine(FTP根目錄, "SYSTEM"))
-        Dim 聽 As New TcpListener(IPAddress.Loopback, 0)
-        聽.Start()
-        Dim 埠 = CType(聽.LocalEndpoint, IPEndPoint).Port
-        聽.Stop()
-        FTP伺服器 = Process.Start(New ProcessStartInfo("/usr/bin/python3", $"-m pyftpdlib -i 127.0.0.1 -p {埠} -d ""{FTP根目錄}"" -u hxftp -P hxftp -w") With {
-            .UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
-        FTP伺服器.BeginErrorReadLine()
-        FTP伺服器.BeginOutputReadLine()
-        Dim 停止 As EventHandler = Sub()
-                                     Try
-                                         FTP伺服器.Kill()
-                                     Catch ex As InvalidOperationException
-                                     End Try
-                                 End Sub
-        AddHandler AppDomain.CurrentDomain.DomainUnload, 停止
-        AddHandler AppDomain.CurrentDomain.ProcessExit, 停止
-        For i = 1 To 100
-            Try
-                Using c As New TcpClient("127.0.0.1", 埠)
-                End Using
-                Exit For
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
-        FTP地址 = $"ftp://127.0.0.1:{埠}/"
     End Sub
 
     Private Shared Function 圖檔(ByVal 色 As Color) As Byte()
@@ -249,8 +211,7 @@ Public Class 系統管理Tests
                          Try
                              Assert.Null(LoginTests.登入為("t138", "pw"))
                              處理訊息()
-                             全域變數.Target = FTP地址
-                             全域變數.FTP物理位置 = FTP根目錄 & "/"
+                             指向FTP()
                              測試環境.主視窗.系統通用變數管理_tsm.PerformClick()
                              處理訊息()
                              f = 表單.系統通用變數管理

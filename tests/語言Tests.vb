@@ -22,21 +22,6 @@ Public Class 語言Tests
         Return 管理員執行(庫, sql)
     End Function
 
-    ''' <summary>Runs a user action; an unhandled exception of the UI loop fails the test; returns the message shown.</summary>
-    Private Shared Function 執行(ByVal 動作 As Action) As String
-        Dim 錯 As Exception = Nothing
-        Dim h As Threading.ThreadExceptionEventHandler = Sub(s, e) If 錯 Is Nothing AndAlso Not TypeOf e.Exception Is ObjectDisposedException Then 錯 = e.Exception
-        AddHandler Application.ThreadException, h
-        Try
-            Dim m = 取訊息(動作)
-            處理訊息(100)
-            If 錯 IsNot Nothing Then Throw New Exception("UI exception", 錯)
-            Return m
-        Finally
-            RemoveHandler Application.ThreadException, h
-        End Try
-    End Function
-
     ''' <summary>Signs in and picks 語言 in the main window's language box.</summary>
     Private Shared Function 切換(ByVal 語言 As String) As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS
         Dim 主 = 以管理員登入()
