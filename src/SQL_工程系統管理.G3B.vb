@@ -1,39 +1,4 @@
 Partial Module SQL_工程系統管理
-#Region "物料群組 (開發模板庫)"
-    Friend Sub SQL_物料群組_查詢(ByVal 群組碼 As String)
-        Call ConnOpen()
-        SQL1 = "SELECT 群組碼, 群組名稱_中, 群組名稱_英, 群組名稱_印 FROM 物料群組 WHERE 群組碼 = @群組碼"
-        SQL參數("@群組碼", 群組碼)
-        Call CmdSet_For_dr()
-    End Sub
-
-    Friend Sub SQL_物料群組_新增(ByVal 群組碼 As String, ByVal 名稱中 As String, ByVal 名稱英 As String, ByVal 名稱印 As String)
-        Call ConnOpen()
-        SQL1 = "INSERT INTO 物料群組 (群組碼, 群組名稱_中, 群組名稱_英, 群組名稱_印) VALUES (@群組碼, @名稱中, @名稱英, @名稱印)"
-        SQL參數("@群組碼", 群組碼)
-        SQL參數("@名稱中", 名稱中)
-        SQL參數("@名稱英", 名稱英)
-        SQL參數("@名稱印", 名稱印)
-        Call CmdSet_For_dr()
-    End Sub
-
-    Friend Sub SQL_物料群組_修改(ByVal 群組碼 As String, ByVal 名稱中 As String, ByVal 名稱英 As String, ByVal 名稱印 As String)
-        Call ConnOpen()
-        SQL1 = "UPDATE 物料群組 SET 群組名稱_中 = @名稱中, 群組名稱_英 = @名稱英, 群組名稱_印 = @名稱印 WHERE 群組碼 = @群組碼"
-        SQL參數("@群組碼", 群組碼)
-        SQL參數("@名稱中", 名稱中)
-        SQL參數("@名稱英", 名稱英)
-        SQL參數("@名稱印", 名稱印)
-        Call CmdSet_For_dr()
-    End Sub
-
-    Friend Sub SQL_物料群組_刪除(ByVal 群組碼 As String)
-        Call ConnOpen()
-        SQL1 = "DELETE FROM 物料群組 WHERE 群組碼 = @群組碼"
-        SQL參數("@群組碼", 群組碼)
-        Call CmdSet_For_dr()
-    End Sub
-#End Region
 #Region "工程材料表"
     ''' <summary>
     ''' The material lines (lines with a part number) of one contract's quotation.

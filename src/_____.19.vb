@@ -12,7 +12,6 @@ Public Class 開發模板庫
 
     Public Sub New()
         InitializeComponent()
-        AddHandler WORD_bt.Click, AddressOf WORD_bt_Click
     End Sub
 
     Private Sub Set_進度明細清單()
@@ -347,71 +346,6 @@ Public Class 開發模板庫
 
             MsgBox("翻譯完成!")
         End If
-    End Sub
-
-    ''' <summary>
-    ''' Writes the translation test (input and its three languages) into a new Word document as a table.
-    ''' </summary>
-    Private Sub WORD_bt_Click(sender As Object, e As EventArgs)
-        Oword = CreateObject("Word.Application")
-        Oword.Visible = True
-        Odoc = Oword.Documents.Add
-        Otable = Odoc.Tables.Add(Odoc.Range, 4, 2)
-        Otable.Borders.Enable = True
-        Dim 標題() As String = {"輸入", A1_lb.Text, A2_lb.Text, A3_lb.Text}
-        Dim 內容() As String = {輸入_tb.Text, 中文_tb.Text, 英文_tb.Text, 印尼文_tb.Text}
-        For i As Integer = 0 To 3
-            Otable.Cell(i + 1, 1).Range.Text = 標題(i)
-            Otable.Cell(i + 1, 2).Range.Text = 內容(i)
-        Next
-    End Sub
-
-    Private Sub 群組新增_bt_Click(sender As Object, e As EventArgs) Handles 群組新增_bt.Click
-        If 群組碼_tb.Text = "" Or 類別1_tb.Text = "" Then
-            MsgBox(If(系統語言 = "繁體中文", "請輸入群組碼與名稱!!", "Please enter the group code and name!!"))
-            Exit Sub
-        End If
-        SQL_物料群組_查詢(群組碼_tb.Text)
-        Dim 已存在 As Boolean = dr.Read
-        conn.Close()
-        If 已存在 Then
-            MsgBox(If(系統語言 = "繁體中文", "群組碼重複!!", "Duplicate group code!!"))
-            Exit Sub
-        End If
-        SQL_物料群組_新增(群組碼_tb.Text, 類別1_tb.Text, 類別2_tb.Text, 類別3_tb.Text)
-        conn.Close()
-        MsgBox(If(系統語言 = "繁體中文", "新增完成!!", "Add complete!!"))
-    End Sub
-
-    Private Sub 群組修改_bt_Click(sender As Object, e As EventArgs) Handles 群組修改_bt.Click
-        If 群組碼_tb.Text = "" Then
-            MsgBox(If(系統語言 = "繁體中文", "沒有選擇資料!!", "No Data Selected!!"))
-            Exit Sub
-        End If
-        SQL_物料群組_修改(群組碼_tb.Text, 類別1_tb.Text, 類別2_tb.Text, 類別3_tb.Text)
-        conn.Close()
-        MsgBox(If(系統語言 = "繁體中文", "存檔完成!!", "Save complete!!"))
-    End Sub
-
-    Private Sub 群組刪除_bt_Click(sender As Object, e As EventArgs) Handles 群組刪除_bt.Click
-        If 群組碼_tb.Text = "" Then
-            MsgBox(If(系統語言 = "繁體中文", "沒有選擇資料!!", "No Data Selected!!"))
-            Exit Sub
-        End If
-        SQL_物料群組_刪除(群組碼_tb.Text)
-        conn.Close()
-        類別1_tb.Text = "" : 類別2_tb.Text = "" : 類別3_tb.Text = ""
-        MsgBox(If(系統語言 = "繁體中文", "刪除完成!!", "Delete complete!!"))
-    End Sub
-
-    Private Sub 群組碼_tb_Leave(sender As Object, e As EventArgs) Handles 群組碼_tb.Leave
-        SQL_物料群組_查詢(群組碼_tb.Text)
-        If dr.Read Then
-            類別1_tb.Text = dr("群組名稱_中").ToString
-            類別2_tb.Text = dr("群組名稱_英").ToString
-            類別3_tb.Text = dr("群組名稱_印").ToString
-        End If
-        conn.Close()
     End Sub
 
 End Class

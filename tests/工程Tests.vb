@@ -279,7 +279,7 @@ Public Class 工程Tests
     End Function
 
     <Fact>
-    Public Sub 開發模板庫甘特圖翻譯WORD群組與縮放()
+    Public Sub 開發模板庫甘特圖翻譯與縮放()
         Dim 碼 = "Z" & Guid.NewGuid().ToString("N").Substring(0, 5)
         UiThread.Run(Sub()
                          Dim 主 = 以管理員登入()
@@ -325,24 +325,9 @@ Public Class 工程Tests
                                                          End Sub))
                              Assert.Equal(New String() {碼 & "測試", 碼 & "測試", 碼 & "測試"}, {f.中文_tb.Text, f.英文_tb.Text, f.印尼文_tb.Text})
                              Assert.False(f.等待翻譯_tim.Enabled)
-                             Dim 開始 = DateTime.Now
-                             f.WORD_bt.PerformClick()
-                             Assert.Contains(IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetTempPath(), "Word"), "*.txt").Where(Function(x) IO.File.GetLastWriteTime(x) >= 開始.AddSeconds(-1)), Function(x) IO.File.ReadAllText(x).Contains(碼 & "測試"))
                              f.修改群組_bt.PerformClick()
                              Assert.False(f.視窗1_pl.Visible)
                              f.修改群組_bt.PerformClick()
-                             f.群組碼_tb.Text = 碼
-                             f.類別1_tb.Text = ""
-                             Assert.Equal("請輸入群組碼與名稱!!", 取訊息(Sub() f.群組新增_bt.PerformClick()))
-                             f.類別1_tb.Text = "測試群組"
-                             Assert.Equal("新增完成!!", 取訊息(Sub() f.群組新增_bt.PerformClick()))
-                             Assert.Equal("群組碼重複!!", 取訊息(Sub() f.群組新增_bt.PerformClick()))
-                             f.類別2_tb.Text = "Test group"
-                             Assert.Equal("存檔完成!!", 取訊息(Sub() f.群組修改_bt.PerformClick()))
-                             Assert.Contains("測試群組" & vbTab & "Test group", 管理員執行("MIVETRO-GPS-ERP-SYS", $"SELECT 群組名稱_中, 群組名稱_英 FROM 物料群組 WHERE 群組碼 = N'{碼}'"))
-                             f.類別1_tb.Text = "" : f.類別2_tb.Text = ""
-                             GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.群組碼_tb, {EventArgs.Empty})
-                             Assert.Equal({"測試群組", "Test group"}, {f.類別1_tb.Text, f.類別2_tb.Text})
                              Dim 位置 = f.空間2.Bounds
                              f.ZOOM_bt.PerformClick()
                              Assert.False(f.空間1.Visible)
@@ -351,8 +336,6 @@ Public Class 工程Tests
                              f.ZOOM_bt.PerformClick()
                              Assert.True(f.空間1.Visible)
                              Assert.Equal(位置, f.空間2.Bounds)
-                             Assert.Equal("刪除完成!!", 取訊息(Sub() f.群組刪除_bt.PerformClick()))
-                             Assert.Contains("(0 rows", 管理員執行("MIVETRO-GPS-ERP-SYS", $"SELECT 群組碼 FROM 物料群組 WHERE 群組碼 = N'{碼}'"))
                          Finally
                              f.Close()
                              處理訊息()
