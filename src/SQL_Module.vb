@@ -189,6 +189,63 @@ Namespace SQL_Module
             End If
             Access1.Close()
         End Sub
+        ''' <summary>Fills one period's list of a contract's lines (合約報價單, 合約報價單審核, 合約請款單) with its DataSet.</summary>
+        Public Sub Set_合約明細(ByVal 清單 As DataGridView, ByVal ds As DataSet)
+            清單.DataSource = Nothing
+            ds.Clear()
+            清單.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
+            清單.ColumnHeadersHeight = 25
+            清單.AllowUserToAddRows = False
+            SQL_業務系統管理.SQL_合約明細讀取()
+            da.Fill(ds)
+            清單.DataSource = ds.Tables(0)
+            conn.Close()
+            清單.Columns(0).Visible = False
+            清單.Columns(1).Visible = False
+            清單.Columns(2).FillWeight = 20
+            清單.Columns(3).FillWeight = 140
+            清單.Columns(4).FillWeight = 20
+            清單.Columns(5).FillWeight = 50
+            清單.Columns(2).ReadOnly = True
+            清單.Columns(5).ReadOnly = True
+            清單.Columns(2).DefaultCellStyle.Format = "#,##0"
+            清單.Columns(4).DefaultCellStyle.Format = "#,##0.00"
+            清單.Columns(5).DefaultCellStyle.Format = "#,##0"
+            清單.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            清單.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        End Sub
+        ''' <summary>Starts the translator on 文字 (message "沒有資料" when empty) and 計時, which waits for its files (工程日報表, 工程項目BOM表).</summary>
+        Public Sub 開始翻譯(ByVal 文字 As String, ByVal 計時 As Timer)
+            If 文字 = "" Then
+                MsgBox("沒有資料")
+                Exit Sub
+            End If
+            For Each f In {"ch.txt", "en.txt", "in.txt"}
+                If IO.File.Exists(IO.Path.Combine(Application.StartupPath, f)) Then IO.File.Delete(IO.Path.Combine(Application.StartupPath, f))
+            Next
+            翻譯 = Replace(文字, Chr(13) + Chr(10), " ")
+            GOOGLE翻譯.MyModule2.執行翻譯()
+            計時.Enabled = True
+        End Sub
+
+        ''' <summary>
+        ''' The translation in the language ticked (TW Chinese, IN Indonesian, otherwise English), once
+        ''' the translator has written its files; a ticked 取消 stops waiting.
+        ''' </summary>
+        Public Function 讀取翻譯(ByVal 計時 As Timer, ByVal TW As CheckBox, ByVal [IN] As CheckBox, Optional ByVal 取消 As CheckBox = Nothing) As String
+            If 取消 IsNot Nothing AndAlso 取消.Checked Then
+                計時.Enabled = False
+                取消.Checked = False
+                Return Nothing
+            End If
+            Dim fp As String = Application.StartupPath
+            If IO.File.Exists(IO.Path.Combine(fp, "ch.txt")) = False Then Return Nothing
+            計時.Enabled = False
+            Dim 檔 As String = If(TW.Checked, "ch.txt", If([IN].Checked, "in.txt", "en.txt"))
+            Using readline As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(IO.Path.Combine(fp, 檔))
+                Return readline.ReadLine
+            End Using
+        End Function
         ''' <summary>
         ''' DataBindingComplete handler of the lists that show pictures: Mono's DataGridView makes no column
         ''' for Byte() (picture) data, where .NET makes a DataGridViewImageColumn. The missing column is

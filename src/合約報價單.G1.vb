@@ -33,31 +33,6 @@ Partial Public Class 合約報價單
         合約_dgv.Columns("工程名稱_中").Visible = 放大
     End Sub
 
-    Private Sub Set_合約明細(ByVal 清單 As DataGridView, ByVal ds As DataSet)
-        清單.DataSource = Nothing
-        ds.Clear()
-        清單.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
-        清單.ColumnHeadersHeight = 25
-        清單.AllowUserToAddRows = False
-        SQL_業務系統管理.SQL_合約明細讀取()
-        da.Fill(ds)
-        清單.DataSource = ds.Tables(0)
-        conn.Close()
-        清單.Columns(0).Visible = False
-        清單.Columns(1).Visible = False
-        清單.Columns(2).FillWeight = 20
-        清單.Columns(3).FillWeight = 140
-        清單.Columns(4).FillWeight = 20
-        清單.Columns(5).FillWeight = 50
-        清單.Columns(2).ReadOnly = True
-        清單.Columns(5).ReadOnly = True
-        清單.Columns(2).DefaultCellStyle.Format = "#,##0"
-        清單.Columns(4).DefaultCellStyle.Format = "#,##0.00"
-        清單.Columns(5).DefaultCellStyle.Format = "#,##0"
-        清單.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        清單.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-    End Sub
-
     Private Sub Set_合約明細1()
         Set_合約明細(第1期_dgv, ds7)
     End Sub

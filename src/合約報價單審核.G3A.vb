@@ -4,30 +4,6 @@ Partial Public Class 合約報價單審核
     Dim 合約試算表頭(40) As String
 
 #Region "下拉清單與明細"
-    Private Sub Set_合約明細(ByVal 期_dgv As DataGridView, ByVal 期_ds As DataSet)
-        期_dgv.DataSource = Nothing
-        期_ds.Clear()
-        期_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
-        期_dgv.ColumnHeadersHeight = 25
-        期_dgv.AllowUserToAddRows = False
-        SQL_業務系統管理.SQL_合約明細讀取()
-        da.Fill(期_ds)
-        期_dgv.DataSource = 期_ds.Tables(0)
-        conn.Close()
-        期_dgv.Columns(0).Visible = False
-        期_dgv.Columns(1).Visible = False
-        期_dgv.Columns(2).FillWeight = 20
-        期_dgv.Columns(3).FillWeight = 140
-        期_dgv.Columns(4).FillWeight = 20
-        期_dgv.Columns(5).FillWeight = 50
-        期_dgv.Columns(2).ReadOnly = True
-        期_dgv.Columns(5).ReadOnly = True
-        期_dgv.Columns(2).DefaultCellStyle.Format = "#,##0"
-        期_dgv.Columns(4).DefaultCellStyle.Format = "#,##0.00"
-        期_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
-        期_dgv.Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        期_dgv.Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-    End Sub
     Private Sub Set_合約明細1()
         Set_合約明細(第1期_dgv, ds7)
     End Sub
