@@ -315,40 +315,13 @@ Partial Public Class 工程項目BOM表
         開始翻譯(項目_tb.Text, 等待翻譯1_tim)
     End Sub
 
-    Private Sub 開始翻譯(ByVal 文字 As String, ByVal 計時 As Timer)
-        If 文字 = "" Then
-            MsgBox("沒有資料")
-            Exit Sub
-        End If
-        For Each f In {"ch.txt", "en.txt", "in.txt"}
-            If File.Exists(Path.Combine(Application.StartupPath, f)) Then File.Delete(Path.Combine(Application.StartupPath, f))
-        Next
-        翻譯 = Replace(文字, Chr(13) + Chr(10), " ")
-        GOOGLE翻譯.MyModule2.執行翻譯()
-        計時.Enabled = True
-    End Sub
-
-    ''' <summary>
-    ''' The translated text replaces the box in the language ticked: TW Chinese, IN Indonesian,
-    ''' otherwise English.
-    ''' </summary>
-    Private Function 讀取翻譯(ByVal 計時 As Timer) As String
-        Dim fp As String = Application.StartupPath
-        If File.Exists(Path.Combine(fp, "ch.txt")) = False Then Return Nothing
-        計時.Enabled = False
-        Dim 檔 As String = If(TW_ch.Checked, "ch.txt", If(IN_ch.Checked, "in.txt", "en.txt"))
-        Using readline As StreamReader = My.Computer.FileSystem.OpenTextFileReader(Path.Combine(fp, 檔))
-            Return readline.ReadLine
-        End Using
-    End Function
-
     Private Sub 等待翻譯_tim_Tick(sender As Object, e As EventArgs) Handles 等待翻譯_tim.Tick
-        Dim 譯 As String = 讀取翻譯(等待翻譯_tim)
+        Dim 譯 As String = 讀取翻譯(等待翻譯_tim, TW_ch, IN_ch)
         If 譯 IsNot Nothing Then 主項目_tb.Text = 譯
     End Sub
 
     Private Sub 等待翻譯1_tim_Tick(sender As Object, e As EventArgs) Handles 等待翻譯1_tim.Tick
-        Dim 譯 As String = 讀取翻譯(等待翻譯1_tim)
+        Dim 譯 As String = 讀取翻譯(等待翻譯1_tim, TW_ch, IN_ch)
         If 譯 IsNot Nothing Then 項目_tb.Text = 譯
     End Sub
 
