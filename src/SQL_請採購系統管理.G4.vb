@@ -244,12 +244,17 @@ Partial Module SQL_請採購系統管理
     End Sub
 
     Friend Sub SQL_採購單控制表_新增()
+        控制表_新增("採購單控制表", "採購單號")
+    End Sub
+
+    ''' <summary>The head row of a purchase order (採購單控制表) or a sample order (樣品採購單控制表, numbered in 單號欄) from PA1-PA8, DTP2, BL1 and DTP.</summary>
+    Private Sub 控制表_新增(ByVal 表 As String, ByVal 單號欄 As String)
         Call ConnOpen()
-        SQL1 = "INSERT INTO 採購單控制表 (採購單號, 供應商編號, 需求日期, 使用地點, 核對員, 核對日期, 詢價員, 尋價日期, 請購單號, 核准, 圖片編碼, 驗證碼, 一級核准,
+        SQL1 = "INSERT INTO " & 表 & " (" & 單號欄 & ", 供應商編號, 需求日期, 使用地點, 核對員, 核對日期, 詢價員, 尋價日期, 請購單號, 核准, 圖片編碼, 驗證碼, 一級核准,
                                           DISC, 稅, PPN, 一級核准核准日期, 核准日期, 採購員, 採購日期, 一級核准簽名檔編號)
-                VALUES (@採購單號, @供應商編號, @需求日期, @使用地點, N'', N'', @詢價員, @尋價日期, @請購單號, N'', N'', N'', N'',
+                VALUES (@單號, @供應商編號, @需求日期, @使用地點, N'', N'', @詢價員, @尋價日期, @請購單號, N'', N'', N'', N'',
                         @DISC, @稅, @PPN, N'', N'', @採購員, @採購日期, N'')"
-        SQL參數("@採購單號", PA1)
+        SQL參數("@單號", PA1)
         SQL參數("@供應商編號", PA2)
         SQL參數("@需求日期", DTP2)
         SQL參數("@使用地點", PA3)
@@ -549,24 +554,7 @@ Partial Module SQL_請採購系統管理
     End Sub
 
     Friend Sub SQL_樣品採購單控制表_新增()
-        Call ConnOpen()
-        SQL1 = "INSERT INTO 樣品採購單控制表 (行政物料請購單號, 供應商編號, 需求日期, 使用地點, 核對員, 核對日期, 詢價員, 尋價日期, 請購單號, 核准, 圖片編碼, 驗證碼, 一級核准,
-                                              DISC, 稅, PPN, 一級核准核准日期, 核准日期, 採購員, 採購日期, 一級核准簽名檔編號)
-                VALUES (@單號, @供應商編號, @需求日期, @使用地點, N'', N'', @詢價員, @尋價日期, @請購單號, N'', N'', N'', N'',
-                        @DISC, @稅, @PPN, N'', N'', @採購員, @採購日期, N'')"
-        SQL參數("@單號", PA1)
-        SQL參數("@供應商編號", PA2)
-        SQL參數("@需求日期", DTP2)
-        SQL參數("@使用地點", PA3)
-        SQL參數("@詢價員", PA4)
-        SQL參數("@尋價日期", PA5)
-        SQL參數("@請購單號", PA6)
-        SQL參數("@DISC", Val(PA7))
-        SQL參數("@稅", BL1)
-        SQL參數("@PPN", Val(PA8))
-        SQL參數("@採購員", gUserName)
-        SQL參數("@採購日期", DTP)
-        Call CmdSet_For_dr()
+        控制表_新增("樣品採購單控制表", "行政物料請購單號")
     End Sub
 
     Friend Sub SQL_樣品採購單明細表_新增()
