@@ -9,8 +9,8 @@ Partial Module SQL_倉儲系統管理
     Private Const 明細連結 As String = " LEFT OUTER JOIN 物料規格表 ON 倉儲明細表.料號 = 物料規格表.料號
                 LEFT OUTER JOIN 物料資訊控制表 ON 物料規格表.群組碼 = 物料資訊控制表.群組碼 AND 物料規格表.料號原則 = 物料資訊控制表.料號原則 "
 
-    ''' <summary>Stock of warehouse 倉名編號 per part: the lines of 庫存_dgv (PA10 holds the search fragment).</summary>
-    Private Sub 庫存清單(ByVal 倉名編號 As String)
+    ''' <summary>Stock of warehouse 倉名編號 per part: the lines of 庫存_dgv (PA10 holds the search fragment; 查詢字, when given, is looked for in 倉名, 群組碼, 品名 and 料號).</summary>
+    Private Sub 庫存清單(ByVal 倉名編號 As String, Optional ByVal 查詢字 As String = "")
         Call ConnOpen()
         SQL1 = "SELECT ISNULL(物料規格表.料號原則, N'') AS 料號原則, ISNULL(物料資訊控制表.規格庫抬頭指定, N'') AS 規格庫抬頭指定, 物料規格表.群組碼, ISNULL(物料資訊控制表.品名, N'') AS [" + 表頭(12) + "],
                        物料規格表.料號 AS [" + 表頭(77) + "], SUM(ISNULL(倉儲明細表.入庫, 0) - ISNULL(倉儲明細表.出庫, 0)) AS [" + 表頭(78) + "],
@@ -20,12 +20,13 @@ Partial Module SQL_倉儲系統管理
                 FROM 倉儲明細表 INNER JOIN 物料規格表 ON 倉儲明細表.料號 = 物料規格表.料號
                        LEFT OUTER JOIN 物料資訊控制表 ON 物料規格表.群組碼 = 物料資訊控制表.群組碼 AND 物料規格表.料號原則 = 物料資訊控制表.料號原則
                        LEFT OUTER JOIN 倉儲分區控制表 ON 倉儲明細表.倉名編號 = 倉儲分區控制表.倉名編號
-                WHERE 倉儲明細表.倉名編號 = @倉名編號 AND ISNULL(倉儲明細表.審核人, N'') NOT LIKE N'作廢%' " & PA10 & "
+                WHERE 倉儲明細表.倉名編號 = @倉名編號 AND ISNULL(倉儲明細表.審核人, N'') NOT LIKE N'作廢%' " & PA10 & If(查詢字 = "", "", " AND (倉儲分區控制表.倉名 LIKE @查詢 OR 物料規格表.群組碼 LIKE @查詢 OR 物料資訊控制表.品名 LIKE @查詢 OR 倉儲明細表.料號 LIKE @查詢) ") & "
                 GROUP BY 物料規格表.料號原則, 物料資訊控制表.規格庫抬頭指定, 物料規格表.群組碼, 物料資訊控制表.品名, 物料規格表.料號,
                        物料規格表.A1, 物料規格表.A2, 物料規格表.A3, 物料規格表.A4, 物料規格表.A5, 物料規格表.A6, 物料規格表.A7, 物料規格表.A8, 物料規格表.圖檔編號
                 HAVING SUM(ISNULL(倉儲明細表.入庫, 0) - ISNULL(倉儲明細表.出庫, 0)) > 0
                 ORDER BY 物料規格表.群組碼, 物料規格表.料號"
         SQL參數("@倉名編號", 倉名編號)
+        If 查詢字 <> "" Then SQL參數("@查詢", "%" & 查詢字 & "%")
         Call CmdSet_For_DGV()
     End Sub
 
@@ -110,8 +111,8 @@ Partial Module SQL_倉儲系統管理
         Call CmdSet_For_dr()
     End Sub
 
-    Friend Sub SQL_倉儲領料申請_庫存清單(ByVal 倉名編號 As String)
-        庫存清單(倉名編號)
+    Friend Sub SQL_倉儲領料申請_庫存清單(ByVal 倉名編號 As String, ByVal 查詢字 As String)
+        庫存清單(倉名編號, 查詢字)
     End Sub
 
     Friend Sub SQL_倉儲領料申請_單據()

@@ -458,12 +458,12 @@ Partial Public Class 倉儲領料申請
         conn.Close()
     End Sub
 
-    Private KKKJJ2 As String
+    Private 查詢字 As String = ""
     Private DTP As String, DTP1 As String, EDR As Integer, ESTR As String
     Private ReadOnly 對話框(15) As String
     Private ReadOnly ds12 As New DataSet
 
-    ''' <summary>Stock of the chosen warehouse (倉名編號_tb) in 庫存_dgv; PA10 holds the search condition.</summary>
+    ''' <summary>Stock of the chosen warehouse (倉名編號_tb) in 庫存_dgv; 查詢字 is the search text.</summary>
     Private Sub Set_清單()
         Dim objDataSet As DataSet = New DataSet()
         庫存_dgv.DataSource = Nothing
@@ -477,7 +477,7 @@ Partial Public Class 倉儲領料申請
         ElseIf 小間距_ch.Checked = True And 中間距_ch.Checked = False And 大間距_ch.Checked = False Then
             庫存_dgv.RowTemplate.Height = 25
         End If
-        SQL_倉儲系統管理.SQL_倉儲領料申請_庫存清單(倉名編號_tb.Text)
+        SQL_倉儲系統管理.SQL_倉儲領料申請_庫存清單(倉名編號_tb.Text, 查詢字)
         da.Fill(objDataSet)
         庫存_dgv.DataSource = objDataSet.Tables(0)
         conn.Close()
@@ -956,13 +956,10 @@ Partial Public Class 倉儲領料申請
 
     Private Sub 查詢_tsm_Click(sender As Object, e As EventArgs) Handles 查詢_tsm.Click
         PA = InputBox(對話框(3))
-        Dim 查詢字 As String = Replace(PA, "'", "''")
-        KKKJJ2 = " AND (倉儲分區控制表.倉名 LIKE N'%" & 查詢字 & "%' OR 物料規格表.群組碼 LIKE N'%" & 查詢字 & "%' OR 物料資訊控制表.品名 LIKE N'%" & 查詢字 & "%' OR 倉儲明細表.料號 LIKE N'%" & 查詢字 & "%') "
-        PA10 = KKKJJ2
+        查詢字 = PA
         Set_清單()
-        KKKJJ2 = ""
+        查詢字 = ""
         PA = ""
-        PA10 = ""
     End Sub
 
     Private Sub 小間距_ch_Click(sender As Object, e As EventArgs) Handles 小間距_ch.Click
