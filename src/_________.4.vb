@@ -121,8 +121,7 @@ Partial Public Class 營運成本收支決算表
     ''' <summary>
     ''' ReadOnly lets these thirteen references be set only in a declaration or in a constructor of
     ''' this class. Other members can still fill or clear each DataSet's contents but cannot swap in
-    ''' a new DataSet. None has an initializer, so each stays Nothing until a constructor assigns
-    ''' it.
+    ''' a new DataSet. Each is created by its own initializer (As New DataSet).
     ''' </summary>
     Private ReadOnly ds As New DataSet
     Private ReadOnly ds1 As New DataSet
