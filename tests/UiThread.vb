@@ -91,11 +91,30 @@ Friend Module UiThread
     Friend Sub 點列(ByVal 清單 As DataGridView, ByVal 欄 As Integer, ByVal 值 As String)
         For Each 列 As DataGridViewRow In 清單.Rows
             If 列.Cells(欄).Value.ToString = 值 Then
-                Dim m = 清單.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                m.Invoke(清單, {New DataGridViewCellEventArgs(欄, 列.Index)})
+                點格(清單, 欄, 列.Index)
                 Return
             End If
         Next
         Throw New Exception(值 & " not listed in " & 清單.Name)
     End Sub
+
+    ''' <summary>Clicks cell (欄, 列) of 表 as the user does: it becomes the current cell (when shown) and the grid's 方法 handlers run.</summary>
+    Friend Sub 點格(ByVal 表 As DataGridView, ByVal 欄 As Integer, ByVal 列 As Integer, Optional ByVal 方法 As String = "OnCellClick")
+        If 表.Columns(欄).Visible AndAlso 表.Rows(列).Visible Then 表.CurrentCell = 表.Rows(列).Cells(欄)
+        GetType(DataGridView).GetMethod(方法, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(表, {New DataGridViewCellEventArgs(欄, 列)})
+        處理訊息(50)
+    End Sub
+
+    ''' <summary>The index of the first row of 表 whose column 欄 shows 值, or -1.</summary>
+    Friend Function 列(ByVal 表 As DataGridView, ByVal 欄 As String, ByVal 值 As String) As Integer
+        For i = 0 To 表.Rows.Count - 1
+            If 表.Rows(i).Cells(欄).Value.ToString = 值 Then Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>The first column of every row of 清單, joined with commas.</summary>
+    Friend Function 列出(ByVal 清單 As DataGridView) As String
+        Return String.Join(",", 清單.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString))
+    End Function
 End Module

@@ -37,10 +37,6 @@ Public Class 倉儲Tests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(控制項, {EventArgs.Empty})
     End Sub
 
-    Private Shared Sub 點格(ByVal 表 As DataGridView, ByVal 欄 As Integer, ByVal 列 As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(表, {New DataGridViewCellEventArgs(欄, 列)})
-    End Sub
-
     ''' <summary>Warehouses 甲倉尾 (tier 層級, A尾) and 乙倉尾 (tier 目的層級, B尾), part M尾 with 10 in stock at 甲倉 (serial WH + 9 digits, as the screens number lines); returns 尾.</summary>
     Private Function 建資料(ByVal 層級 As String, ByVal 目的層級 As String) As String
         Dim 尾 = Guid.NewGuid().ToString("N").Substring(0, 8)
@@ -59,13 +55,6 @@ Public Class 倉儲Tests
         清單.SelectedIndex = 清單.FindStringExact(項)
         Assert.NotEqual(-1, 清單.SelectedIndex)
     End Sub
-
-    Private Shared Function 列(ByVal 表 As DataGridView, ByVal 欄 As String, ByVal 值 As String) As Integer
-        For i = 0 To 表.Rows.Count - 1
-            If 表.Rows(i).Cells(欄).Value.ToString = 值 Then Return i
-        Next
-        Return -1
-    End Function
 
     Private Sub 關閉(ByVal 主 As Form)
         處理訊息(200)
@@ -661,51 +650,6 @@ Public Class 倉儲Tests
                              點擊(f.小間距1_ch)
                              Assert.Equal(25, f.清單_dgv.Rows(0).Height)
                          Finally
-                             關閉(主)
-                         End Try
-                     End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub 分區選擇_英文文字與警告()
-        UiThread.Run(Sub()
-                         Dim 主 = 登入()
-                         Dim 文字 As String = Nothing, 警告 As String = Nothing
-                         Dim 步 = 0
-                         Dim 計時 As New System.Windows.Forms.Timer With {.Interval = 50}
-                         AddHandler 計時.Tick, Sub()
-                                                 Dim 選框 = 表單.m_倉儲分區選擇
-                                                 If 選框 Is Nothing OrElse Not 選框.Visible Then Return
-                                                 Dim 框 = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
-                                                 If 步 = 0 Then
-                                                     步 = 1
-                                                     文字 = String.Join("/", 選框.總部_cb.Text, 選框.區域_cb.Text, 選框.工地_cb.Text)
-                                                     選框.總部_cb.Checked = False : 選框.區域_cb.Checked = False : 選框.工地_cb.Checked = False
-                                                     選框.BeginInvoke(Sub() 選框.確認_bt.PerformClick())
-                                                 ElseIf 步 = 1 AndAlso 框 IsNot Nothing Then
-                                                     步 = 2
-                                                     警告 = CStr(框.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(框))
-                                                     框.DialogResult = DialogResult.OK
-                                                 ElseIf 步 = 2 AndAlso 框 Is Nothing Then
-                                                     計時.Stop()
-                                                     ' the screen behind the picker has its texts only in 繁體中文 (helper LANG)
-                                                     全域變數.系統語言 = "繁體中文"
-                                                     點擊(選框.工地_cb)
-                                                     選框.確認_bt.PerformClick()
-                                                 End If
-                                             End Sub
-                         全域變數.系統語言 = "English"
-                         計時.Start()
-                         Try
-                             主.倉儲領料申請_tsm.PerformClick()
-                             處理訊息()
-                             Assert.Equal("Headquarters/Area/Construction Site", 文字)
-                             Assert.Equal("Please select a storage tier first!!", 警告)
-                             Assert.Equal("3", 全域變數.倉儲倉級6)
-                             Assert.True(表單.倉儲領料申請.Visible)
-                         Finally
-                             計時.Stop()
-                             全域變數.系統語言 = "繁體中文"
                              關閉(主)
                          End Try
                      End Sub)

@@ -10,19 +10,11 @@ Public Class 採購Tests
         測試環境.啟動()
     End Sub
 
-    Private Shared Function 查(ByVal sql As String) As String
-        Return 管理員執行(庫, sql)
-    End Function
-
     Private Shared Function 列印內容(ByVal 列印 As Action) As String
         Dim 自 = DateTime.UtcNow.AddSeconds(-1)
         執行(列印)
         Dim 目錄 = New IO.DirectoryInfo(IO.Path.Combine(IO.Path.GetTempPath(), "Excel"))
         Return String.Join(vbLf, 目錄.GetFiles("*.tsv").Where(Function(x) x.LastWriteTimeUtc >= 自).Select(Function(x) IO.File.ReadAllText(x.FullName)))
-    End Function
-
-    Private Shared Function 列出(ByVal 清單 As DataGridView) As String
-        Return String.Join(",", 清單.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString))
     End Function
 
     Private Shared Sub 點內容(ByVal 清單 As DataGridView, ByVal 欄 As Integer, ByVal 值 As String)

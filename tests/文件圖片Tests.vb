@@ -27,22 +27,6 @@ Public Class 文件圖片Tests
         Return 主
     End Function
 
-    Private Shared Function 查表(ByVal 圖庫 As Boolean, ByVal 指令 As String) As DataTable
-        If 圖庫 Then
-            全域變數.圖片庫 = "MIVETRO-IMAGE-01"
-            SQL_連線字串_圖片資料庫()
-            ConnOpen_工程圖庫SQL()
-        Else
-            ConnOpen()
-        End If
-        SQL1 = 指令
-        CmdSet_For_DGV()
-        Dim ds As New DataSet
-        da.Fill(ds)
-        conn.Close()
-        Return ds.Tables(0)
-    End Function
-
     Private Shared Sub 呼叫(ByVal 物件 As Object, ByVal 方法 As String, ByVal 參數 As EventArgs)
         Dim t = 物件.GetType()
         Dim m As Reflection.MethodInfo = Nothing
@@ -130,13 +114,13 @@ Public Class 文件圖片Tests
                              Dim 檔 = 新圖檔(編號 & "_a.png", 40, 20)
                              Assert.Equal("上傳完畢!!", 拖入並入系統(檔))
                              Assert.Equal("上傳完畢!!", 拖入並入系統(新圖檔(編號 & "_b.png", 30, 30)))
-                             Dim 圖 = 查表(True, $"SELECT 文件號, 圖片 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}' AND 階段 = N'合約' ORDER BY 文件號")
+                             Dim 圖 = 查表($"SELECT 文件號, 圖片 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}' AND 階段 = N'合約' ORDER BY 文件號", True)
                              Assert.Equal(2, 圖.Rows.Count)
                              Assert.Equal("IM01", 圖.Rows(0)("文件號"))
                              Assert.Equal("IM02", 圖.Rows(1)("文件號"))
                              Assert.Equal(File.ReadAllBytes(檔), CType(圖.Rows(0)("圖片"), Byte()))
                              Assert.Empty(Directory.GetFiles(Path.Combine(FTP根目錄, "UPLOAD"), 編號 & "*"))
-                             Dim 合約 = 查表(False, $"SELECT 合約簽回, 報價簽回, 簽回檔圖庫 FROM 合約控制表 WHERE 合約編號 = N'{編號}'")
+                             Dim 合約 = 查表($"SELECT 合約簽回, 報價簽回, 簽回檔圖庫 FROM 合約控制表 WHERE 合約編號 = N'{編號}'")
                              Assert.True(CBool(合約.Rows(0)("合約簽回")))
                              Assert.False(CBool(合約.Rows(0)("報價簽回")))
                              Assert.Equal("MIVETRO-IMAGE-01", 合約.Rows(0)("簽回檔圖庫"))
@@ -173,8 +157,8 @@ Public Class 文件圖片Tests
                              Assert.False(File.Exists(Path.Combine(FTP根目錄, "UPLOAD", 編號 & ".txt")))
                              Assert.Equal("", 簽回.檔案名稱_tb.Text)
                              Assert.Null(取訊息(Sub() 簽回.圖檔入系統_bt.PerformClick()))
-                             Assert.Equal(0, 查表(True, $"SELECT 文件號 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}'").Rows.Count)
-                             Assert.False(CBool(查表(False, $"SELECT 其他文件 FROM 合約控制表 WHERE 合約編號 = N'{編號}'").Rows(0)(0)))
+                             Assert.Equal(0, 查表($"SELECT 文件號 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}'", True).Rows.Count)
+                             Assert.False(CBool(查表($"SELECT 其他文件 FROM 合約控制表 WHERE 合約編號 = N'{編號}'").Rows(0)(0)))
                          Finally
                              關閉(簽回)
                          End Try
@@ -209,7 +193,7 @@ Public Class 文件圖片Tests
                              Assert.Equal("報價", 簽回.階段_tb.Text)
                              Assert.Equal("IM01", 簽回.文件號_tb.Text)
                              簽回.順時鐘90度旋轉1_bt.PerformClick()
-                             Dim 存回 = CType(查表(True, $"SELECT 圖片 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}'").Rows(0)(0), Byte())
+                             Dim 存回 = CType(查表($"SELECT 圖片 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}'", True).Rows(0)(0), Byte())
                              Using 圖 = Image.FromStream(New MemoryStream(存回))
                                  Assert.Equal(New Size(20, 40), 圖.Size)
                              End Using
@@ -230,7 +214,7 @@ Public Class 文件圖片Tests
                              Assert.Equal(New Size(20, 40), 放大尺寸)
                              Assert.Equal(New Size(40, 20), 轉後尺寸)
                              Assert.Equal(編號 & " 報價 IM01 ?", 取訊息(Sub() 簽回.刪除圖片_bt.PerformClick()))
-                             Assert.Equal(0, 查表(True, $"SELECT 文件號 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}'").Rows.Count)
+                             Assert.Equal(0, 查表($"SELECT 文件號 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}'", True).Rows.Count)
                              Assert.Equal(0, 簽回.圖片清單1_dgv.Rows.Count)
                              Assert.Null(簽回.圖片1_pb.Image)
                              Assert.Equal("請先選擇圖片!!", 取訊息(Sub() 簽回.刪除圖片_bt.PerformClick()))
@@ -247,7 +231,7 @@ Public Class 文件圖片Tests
     End Sub
 
     Private Shared Function 存圖(ByVal 編號 As String, ByVal 階段 As String) As Image
-        Return Image.FromStream(New MemoryStream(CType(查表(True, $"SELECT 圖片 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}' AND 階段 = N'{階段}' AND 文件號 = N'IM01'").Rows(0)(0), Byte())))
+        Return Image.FromStream(New MemoryStream(CType(查表($"SELECT 圖片 FROM 合約簽回文件 WHERE 合約編號 = N'{編號}' AND 階段 = N'{階段}' AND 文件號 = N'IM01'", True).Rows(0)(0), Byte())))
     End Function
 
     ''' <summary>Size and place of the red pixel, e.g. "40x20@0,0".</summary>
@@ -483,16 +467,16 @@ Public Class 文件圖片Tests
                              Assert.Contains(窗.資料夾清單_dgv.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(0).Value.ToString = "UPLOAD")
                              窗.資料夾名稱_tb.Text = 名稱 : 窗.指定頁面_tb.Text = "測試頁" : 窗.備註_tb.Text = "備註" : 窗.指定_tb.Text = "90"
                              窗.新增_bt.PerformClick()
-                             Assert.Equal(90, 查表(False, $"SELECT 指定 FROM FTP資料夾管理 WHERE 資料夾名稱 = N'{名稱}'").Rows(0)(0))
+                             Assert.Equal(90, 查表($"SELECT 指定 FROM FTP資料夾管理 WHERE 資料夾名稱 = N'{名稱}'").Rows(0)(0))
                              Dim 列 = 窗.資料夾清單_dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value.ToString = 名稱).Index
                              窗.資料夾名稱_tb.Text = "" : 窗.指定頁面_tb.Text = ""
                              點列(窗.資料夾清單_dgv, 列)
                              Assert.Equal("測試頁", 窗.指定頁面_tb.Text)
                              窗.備註_tb.Text = "改過"
                              窗.修改_bt.PerformClick()
-                             Assert.Equal("改過", 查表(False, $"SELECT 備註 FROM FTP資料夾管理 WHERE 資料夾名稱 = N'{名稱}'").Rows(0)(0))
+                             Assert.Equal("改過", 查表($"SELECT 備註 FROM FTP資料夾管理 WHERE 資料夾名稱 = N'{名稱}'").Rows(0)(0))
                              Assert.Equal("確定要刪除該筆資料!!", 取訊息(Sub() 窗.刪除_bt.PerformClick()))
-                             Assert.Equal(0, 查表(False, $"SELECT 指定 FROM FTP資料夾管理 WHERE 資料夾名稱 = N'{名稱}'").Rows.Count)
+                             Assert.Equal(0, 查表($"SELECT 指定 FROM FTP資料夾管理 WHERE 資料夾名稱 = N'{名稱}'").Rows.Count)
                              Assert.DoesNotContain(窗.資料夾清單_dgv.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(0).Value.ToString = 名稱)
                          Finally
                              關閉(窗)

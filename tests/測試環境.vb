@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
 Imports HX_VALMELOR_ERP_SYS
+Imports HX_VALMELOR_ERP_SYS.SQL_Module
 
 ''' <summary>
 ''' Starts the SQL Server stand-in once for the test run (a free port on 127.0.0.1, a fresh data folder, the
@@ -87,6 +88,28 @@ Friend Module 測試環境
         全域變數.Target = FTP地址
         全域變數.FTP物理位置 = FTP根目錄 & "/"
     End Sub
+
+    ''' <summary>The rows 指令 reads through the program's own connection (圖庫: the image catalog MIVETRO-IMAGE-01).</summary>
+    Friend Function 查表(ByVal 指令 As String, Optional ByVal 圖庫 As Boolean = False) As DataTable
+        If 圖庫 Then
+            全域變數.圖片庫 = "MIVETRO-IMAGE-01"
+            SQL_連線字串_圖片資料庫()
+            ConnOpen_工程圖庫SQL()
+        Else
+            ConnOpen()
+        End If
+        SQL1 = 指令
+        CmdSet_For_DGV()
+        Dim ds As New DataSet
+        da.Fill(ds)
+        conn.Close()
+        Return ds.Tables(0)
+    End Function
+
+    ''' <summary>Runs 指令 on MIVETRO-GPS-ERP-SYS with the stand-in's command line; returns what it prints.</summary>
+    Friend Function 查(ByVal 指令 As String) As String
+        Return 管理員執行("MIVETRO-GPS-ERP-SYS", 指令)
+    End Function
 
     ''' <summary>Runs a statement with the stand-in's command line, as README tells an administrator to.</summary>
     Friend Function 管理員執行(ByVal 資料庫 As String, ByVal 指令 As String) As String

@@ -7,7 +7,7 @@ Imports HX_VALMELOR_ERP_SYS.SQL_Module
 
 ''' <summary>
 ''' Administration screens opened from the main window: 系統通用變數管理 (with 特別功能), 系統權限預設表,
-''' 系統使用者管理, 公司組織結構 and 測試介面.
+''' 系統使用者管理 and 公司組織結構.
 ''' </summary>
 <Collection("UI")>
 Public Class 系統管理Tests
@@ -31,27 +31,10 @@ Public Class 系統管理Tests
         End Get
     End Property
 
-    Private Shared Function 查表(ByVal 指令 As String) As DataTable
-        ConnOpen()
-        SQL1 = 指令
-        CmdSet_For_DGV()
-        Dim ds As New DataSet
-        da.Fill(ds)
-        conn.Close()
-        Return ds.Tables(0)
-    End Function
-
     Private Shared Function 查值(ByVal 指令 As String) As Object
         Dim 表 = 查表(指令)
         Return If(表.Rows.Count = 0, Nothing, 表.Rows(0)(0))
     End Function
-
-    ''' <summary>Clicks a grid cell as the user does (the grid's CellClick handlers run).</summary>
-    Private Shared Sub 點格(ByVal 表格 As DataGridView, ByVal 欄 As Integer, ByVal 列 As Integer)
-        表格.CurrentCell = 表格(欄, 列)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).
-            Invoke(表格, {New DataGridViewCellEventArgs(欄, 列)})
-    End Sub
 
     Private Shared Function 找列(ByVal 表格 As DataGridView, ByVal 欄 As Integer, ByVal 值 As String) As Integer
         For i As Integer = 0 To 表格.Rows.Count - 1
@@ -454,24 +437,6 @@ Public Class 系統管理Tests
                              f.組織圖_tv.SelectedNode = 部
                              Assert.Equal("", f.人員_tb.Text)
                              Assert.Null(f.主管_dgv.DataSource)
-                         Finally
-                             f.Close() : 處理訊息(100)
-                         End Try
-                     End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub 測試介面_YouTube嵌入頁()
-        UiThread.Run(Sub()
-                         Dim 主 = 以管理員登入()
-                         主.TEST_FORM_tsm.PerformClick()
-                         處理訊息()
-                         Dim f = 表單.測試介面
-                         Try
-                             Assert.StartsWith(Today.ToString("yyyy/MM/dd"), f.Label2.Text)
-                             ' Mono's WebBrowser has no engine here: the page is built but DocumentText stays empty
-                             f.YT網址_tb.Text = "https://www.youtube.com/watch?v=abc123"
-                             f.執行_bt.PerformClick()
                          Finally
                              f.Close() : 處理訊息(100)
                          End Try

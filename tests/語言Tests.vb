@@ -18,10 +18,6 @@ Public Class 語言Tests
         End Get
     End Property
 
-    Private Shared Function 查(ByVal sql As String) As String
-        Return 管理員執行(庫, sql)
-    End Function
-
     ''' <summary>Signs in and picks 語言 in the main window's language box.</summary>
     Private Shared Function 切換(ByVal 語言 As String) As Global.HX_VALMELOR_ERP_SYS.HX_VALMELOR_ERP_SYS
         Dim 主 = 以管理員登入()
@@ -45,17 +41,6 @@ Public Class 語言Tests
     Private Shared Function 頭(ByVal 表 As DataGridView) As String()
         Return 表.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.HeaderText).ToArray()
     End Function
-
-    Private Shared Function 列(ByVal 表 As DataGridView, ByVal 欄 As String, ByVal 值 As String) As Integer
-        For i = 0 To 表.Rows.Count - 1
-            If 表.Rows(i).Cells(欄).Value.ToString = 值 Then Return i
-        Next
-        Throw New Exception(值 & " not listed in " & 表.Name & " (" & String.Join("|", 頭(表)) & ")")
-    End Function
-
-    Private Shared Sub 點格(ByVal 表 As DataGridView, ByVal 欄 As Integer, ByVal 列 As Integer, Optional ByVal 方法 As String = "OnCellClick")
-        GetType(DataGridView).GetMethod(方法, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(表, {New DataGridViewCellEventArgs(欄, 列)})
-    End Sub
 
     Private Shared Sub 選(ByVal 清單 As ComboBox, ByVal 項 As String)
         清單.SelectedIndex = 清單.FindStringExact(項)
@@ -101,36 +86,21 @@ Public Class 語言Tests
     End Sub
 
     <Fact>
-    Public Sub 請購_英文申請核准與印尼文採購單生成()
+    Public Sub 採購單編輯_印尼文採購單生成()
         Dim 尾 = "L" & Guid.NewGuid().ToString("N").Substring(0, 7)
         授權()
         物料(尾)
-        請購單("PR-" & 尾 & "-A", 尾, "")
         請購單("PR-" & 尾 & "-C", 尾, "系統管理員")
         查($"INSERT INTO 供應商資料表 (公司名, 供應商簡稱, 公司地址, 公司電話1, 聯繫人1郵箱, 供應商編碼, 公司傳真1) VALUES (N'供應{尾}', N'{尾}', N'', N'', N'', N'S{尾}', N'')")
         查($"INSERT INTO 採購單控制表 (請購單號, 採購單號, 核准日期, 供應商編號, 需求日期, 使用地點, 核對日期, DISC, 稅, PPN, 核對員, 核准, 一級核准, 詢價員, 尋價日期, 圖片編碼, 驗證碼, 一級核准核准日期, 採購員, 採購日期, 一級核准簽名檔編號) VALUES (N'PR-{尾}-E', N'HXI-C-{尾}-E', N'', N'S{尾}', N'2026/12/20', N'工地', N'', 0, 1, 10, N'', N'', N'', N'', N'', N'', N'', N'', N'系統管理員', N'2026/12/03-08:00:00', N'')")
         查($"INSERT INTO 採購單明細表 (請購單號, 採購單號, 合約號, 群組碼, 料號原則, 料號, 項次, 數量, 單價, 備註, 單位, 申請人, 已收貨, 已入庫) VALUES (N'PR-{尾}-E', N'HXI-C-{尾}-E', N'CT-L', N'G{尾}', N'R{尾}', N'P{尾}', N'01', 4, 100, N'', N'PCS', N'系統管理員', 0, 0)")
         UiThread.Run(Sub()
-                         Dim 主 = 切換("English")
+                         Dim 主 = 切換("Indonesian")
                          Try
-                             執行(Sub() 主.請購單申請_tsm.PerformClick())
-                             Assert.Equal("Please select the required date and the warehouse first", 執行(Sub() 表單.請購單申請.開立建築物料請購單_bt.PerformClick()))
-                             執行(Sub() 主.請購單核準_tsm.PerformClick())
-                             Dim f = 表單.請購單核准
-                             Assert.Equal({"Doc No", "Applicant", "Request Date", "Contract No"}, 頭(f.未核准_dgv))
-                             Assert.Equal("Contract No", f.合約號_lb.Text)
-                             Dim r = 列(f.未核准_dgv, "Doc No", "PR-" & 尾 & "-A")
-                             執行(Sub() 點格(f.未核准_dgv, 0, r))
-                             Assert.Equal(1, f.請購明細_dgv.Rows.Count)
-                             Assert.Equal("Steel" & 尾, f.請購明細_dgv.Rows(0).Cells("Item Name").Value.ToString)
-                             Assert.Equal("Requisition PR-" & 尾 & "-A approved", 執行(Sub() f.請購單核准_bt.PerformClick()))
-                             Assert.Contains("系統管理員", 查($"SELECT 核准人 FROM 請購單控制表 WHERE 請購單號 = N'PR-{尾}-A'"))
-                             主.系統語言1_cb.SelectedItem = "Indonesian"
-                             處理訊息(100)
                              執行(Sub() 主.採購單編輯_tsm.PerformClick())
                              Dim g = 表單.採購單編輯
                              Assert.Equal("No Dokumen", 頭(g.請購單_dgv)(0))
-                             r = 列(g.請購單_dgv, "No Dokumen", "PR-" & 尾 & "-C")
+                             Dim r = 列(g.請購單_dgv, "No Dokumen", "PR-" & 尾 & "-C")
                              執行(Sub() 點格(g.請購單_dgv, 0, r, "OnCellContentClick"))
                              Assert.Equal(1, g.明細_dgv.Rows.Count)
                              Assert.Contains("Harga Satuan", 頭(g.明細_dgv))

@@ -9,9 +9,6 @@ Public Class 請購Tests
         測試環境.啟動()
     End Sub
 
-    Private Shared Function 查(ByVal sql As String) As String
-        Return 管理員執行(庫, sql)
-    End Function
     Private Shared Sub 授權看職稱(ByVal 職稱 As String)
         查("DELETE FROM 系統跨部門權限表 WHERE 姓名 = N'系統管理員' AND 職稱 = N'" & 職稱 & "'")
         查("INSERT INTO 系統跨部門權限表 (帳號, 姓名, 職稱, 時效, 授權) VALUES (N'admin', N'系統管理員', N'" & 職稱 & "', N'', 1)")
@@ -58,10 +55,6 @@ Public Class 請購Tests
         執行(列印)
         Dim 目錄 = New IO.DirectoryInfo(IO.Path.Combine(IO.Path.GetTempPath(), "Excel"))
         Return String.Join(vbLf, 目錄.GetFiles("*.tsv").Where(Function(x) x.LastWriteTimeUtc >= 自).Select(Function(x) IO.File.ReadAllText(x.FullName)))
-    End Function
-
-    Private Shared Function 列出(ByVal 清單 As DataGridView) As String
-        Return String.Join(",", 清單.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString))
     End Function
 
     Private Shared Sub 待核請購單(ByVal 單號 As String)

@@ -16,17 +16,6 @@ Public Class 財務Tests
         End Get
     End Property
 
-    Private Shared Sub 點格(ByVal 表 As DataGridView, ByVal 欄 As Integer, ByVal 列 As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(表, {New DataGridViewCellEventArgs(欄, 列)})
-    End Sub
-
-    Private Shared Function 列(ByVal 表 As DataGridView, ByVal 欄 As String, ByVal 值 As String) As Integer
-        For i = 0 To 表.Rows.Count - 1
-            If 表.Rows(i).Cells(欄).Value.ToString = 值 Then Return i
-        Next
-        Return -1
-    End Function
-
     Private Sub 關閉(ByVal 主 As Form)
         處理訊息(200)
         For Each f As Form In 主.MdiChildren
