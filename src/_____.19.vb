@@ -12,6 +12,7 @@ Public Class 開發模板庫
 
     Public Sub New()
         InitializeComponent()
+        AddHandler WORD_bt.Click, AddressOf WORD_bt_Click
     End Sub
 
     Private Sub Set_進度明細清單()
@@ -346,6 +347,23 @@ Public Class 開發模板庫
 
             MsgBox("翻譯完成!")
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes the translation test (input and its three languages) into a new Word document as a table.
+    ''' </summary>
+    Private Sub WORD_bt_Click(sender As Object, e As EventArgs)
+        Oword = CreateObject("Word.Application")
+        Oword.Visible = True
+        Odoc = Oword.Documents.Add
+        Otable = Odoc.Tables.Add(Odoc.Range, 4, 2)
+        Otable.Borders.Enable = True
+        Dim 標題() As String = {"輸入", A1_lb.Text, A2_lb.Text, A3_lb.Text}
+        Dim 內容() As String = {輸入_tb.Text, 中文_tb.Text, 英文_tb.Text, 印尼文_tb.Text}
+        For i As Integer = 0 To 3
+            Otable.Cell(i + 1, 1).Range.Text = 標題(i)
+            Otable.Cell(i + 1, 2).Range.Text = 內容(i)
+        Next
     End Sub
 
 End Class

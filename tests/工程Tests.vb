@@ -279,7 +279,7 @@ Public Class 工程Tests
     End Function
 
     <Fact>
-    Public Sub 開發模板庫甘特圖翻譯與縮放()
+    Public Sub 開發模板庫甘特圖翻譯WORD與縮放()
         Dim 碼 = "Z" & Guid.NewGuid().ToString("N").Substring(0, 5)
         UiThread.Run(Sub()
                          Dim 主 = 以管理員登入()
@@ -325,6 +325,9 @@ Public Class 工程Tests
                                                          End Sub))
                              Assert.Equal(New String() {碼 & "測試", 碼 & "測試", 碼 & "測試"}, {f.中文_tb.Text, f.英文_tb.Text, f.印尼文_tb.Text})
                              Assert.False(f.等待翻譯_tim.Enabled)
+                             Dim 開始 = DateTime.Now
+                             f.WORD_bt.PerformClick()
+                             Assert.Contains(IO.Directory.GetFiles(IO.Path.Combine(IO.Path.GetTempPath(), "Word"), "*.txt").Where(Function(x) IO.File.GetLastWriteTime(x) >= 開始.AddSeconds(-1)), Function(x) IO.File.ReadAllText(x).Contains(碼 & "測試"))
                              f.修改群組_bt.PerformClick()
                              Assert.False(f.視窗1_pl.Visible)
                              f.修改群組_bt.PerformClick()
