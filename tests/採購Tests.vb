@@ -448,6 +448,20 @@ Public Class 採購Tests
                      End Sub)
     End Sub
 
+    <Fact>
+    Public Sub 採購單歷史檔案_未選單列印_提示先選單()
+        UiThread.Run(Sub()
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.採購單一覽表_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單歷史檔案
+                         Try
+                             Assert.Equal("請先選擇採購單", 執行(Sub() f.確認列印_bt.PerformClick()))
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
     ''' <summary>A sample order shows both signatures, the QR code and its totals; marked amounts sum on the status bar; spacing sets the row height; the menu prints it; refresh lists an order approved after the screen opened.</summary>
     <Fact>
     Public Sub 樣品採購單歷史檔案_簽名QR碼_合計與選取合計_間距_選單列印()

@@ -222,7 +222,7 @@ Public Class 系統管理Tests
                              Dim 上傳 = Path.Combine(FTP根目錄, "SYSTEM", "t138.png")
                              ' no file named yet
                              f.檔案名稱_tb.Text = ""
-                             取訊息(Sub() f.圖檔入系統_bt.PerformClick())
+                             Assert.Equal("請先選擇圖檔", 取訊息(Sub() f.圖檔入系統_bt.PerformClick()))
                              Assert.Null(查值("SELECT 編碼 FROM 系統介面圖片 WHERE 編碼 = N'T138'"))
                              File.WriteAllBytes(上傳, 圖檔(Color.Red))
                              f.檔案名稱_tb.Text = "t138.png"
@@ -233,7 +233,7 @@ Public Class 系統管理Tests
                              ' a second insert is refused; a change replaces the picture
                              File.WriteAllBytes(上傳, 圖檔(Color.Blue))
                              f.檔案名稱_tb.Text = "t138.png"
-                             取訊息(Sub() f.圖檔入系統_bt.PerformClick())
+                             Assert.Equal("此介面已有圖檔，請用圖檔修改", 取訊息(Sub() f.圖檔入系統_bt.PerformClick()))
                              Assert.Equal(1, 查表("SELECT 編碼 FROM 系統介面圖片 WHERE 編碼 = N'T138'").Rows.Count)
                              取訊息(Sub() f.圖檔修改_bt.PerformClick())
                              Assert.False(File.Exists(上傳))
