@@ -20,7 +20,6 @@ Public Class 請購Tests
     <Fact>
     Public Sub 請購單申請_開立加明細申請完成()
         UiThread.Run(Sub()
-                         授權看職稱("系統管理員")
                          查("DELETE FROM 倉儲分區控制表 WHERE 倉名 = N'P9倉'")
                          查("INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'P9倉', N'1', N'0', N'P9W')")
                          Dim 主 = 以管理員登入()
@@ -76,7 +75,6 @@ Public Class 請購Tests
     <Fact>
     Public Sub 請購單核准_核准()
         UiThread.Run(Sub()
-                         授權看職稱("系統管理員")
                          待核請購單("PR-P9-A01")
                          Dim 主 = 以管理員登入()
                          執行(Sub() 主.請購單核準_tsm.PerformClick())
@@ -106,7 +104,6 @@ Public Class 請購Tests
     <Fact>
     Public Sub 請購單核准_作廢_未選單_級別與授權()
         UiThread.Run(Sub()
-                         授權看職稱("系統管理員")
                          待核請購單("PR-P9-V01")
                          Dim 主 = 以管理員登入()
                          執行(Sub() 主.請購單核準_tsm.PerformClick())
@@ -137,7 +134,6 @@ Public Class 請購Tests
     <Fact>
     Public Sub 樣品請購單歷史檔案_列出已核准並看明細()
         UiThread.Run(Sub()
-                         授權看職稱("系統管理員")
                          查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-01', N'系統管理員', N'2026/12/01-08:00:00', N'系統管理員', N'2026/12/02-08:00:00', 0)")
                          查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-02', N'系統管理員', N'2026/12/01-08:00:00', N'', N'', 0)")
                          查("INSERT INTO 樣品請購單明細表 (請購單號, 項次, 品名, 規格, 備註, 數量, 單位, 用途, 已採購) VALUES (N'SR-P9-01', N'01', N'樣品P9', N'10x10', N'', 2, N'PCS', N'', 0)")
@@ -160,7 +156,6 @@ Public Class 請購Tests
     <Fact>
     Public Sub 請購單申請_必填_複製與刪除()
         UiThread.Run(Sub()
-                         授權看職稱("系統管理員")
                          查("DELETE FROM 倉儲分區控制表 WHERE 倉名 = N'P9倉'")
                          查("INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'P9倉', N'1', N'0', N'P9W')")
                          Dim 主 = 以管理員登入()
@@ -230,7 +225,6 @@ Public Class 請購Tests
     <Fact>
     Public Sub 請購單核准_修改存檔與刪除項次()
         UiThread.Run(Sub()
-                         授權看職稱("系統管理員")
                          查("DELETE FROM 倉儲分區控制表 WHERE 倉名 = N'P9倉'")
                          查("INSERT INTO 倉儲分區控制表 (倉名, 倉級, CXL, 倉名編號) VALUES (N'P9倉', N'1', N'0', N'P9W')")
                          待核請購單("PR-P9-E01")
@@ -308,7 +302,6 @@ Public Class 請購Tests
     <Fact>
     Public Sub 請購單申請_開啟待審單_圖片放大_詳細間距_刪除項次_狀態切換()
         UiThread.Run(Sub()
-                         授權看職稱("系統管理員")
                          待核請購單("PR-P9-D01")
                          查("INSERT INTO 請購單明細表 (請購單號, 群組碼, 料號, 項次, 備註, 數量, 單位, 用途, 群組原則, 已採購) VALUES (N'PR-P9-D01', N'G1', N'P9-002', N'02', N'', 7, N'PCS', N'', N'G1-R', 0)")
                          物料圖("G1", "G1-R", 6, 3)
@@ -358,7 +351,6 @@ Public Class 請購Tests
     <Fact>
     Public Sub 請購單核准_圖片放大_詳細間距_依列印語言列印_作廢單不可核准()
         UiThread.Run(Sub()
-                         授權看職稱("系統管理員")
                          待核請購單("PR-P9-L01")
                          待核請購單("PR-P9-L02")
                          查("UPDATE 請購單控制表 SET 核准人 = N'系統管理員', 核准日期 = N'2026/12/02-08:00:00' WHERE 請購單號 = N'PR-P9-L01'")
@@ -405,7 +397,6 @@ Public Class 請購Tests
     <Fact>
     Public Sub 樣品請購單歷史檔案_間距與重新整理()
         UiThread.Run(Sub()
-                         授權看職稱("系統管理員")
                          查("DELETE FROM 樣品請購單控制表 WHERE 請購單號 IN (N'SR-P9-03', N'SR-P9-04'); DELETE FROM 樣品請購單明細表 WHERE 請購單號 = N'SR-P9-03'")
                          查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-03', N'系統管理員', N'2026/12/01-08:00:00', N'系統管理員', N'2026/12/02-08:00:00', 0)")
                          查("INSERT INTO 樣品請購單明細表 (請購單號, 項次, 品名, 規格, 備註, 數量, 單位, 用途, 已採購) VALUES (N'SR-P9-03', N'01', N'樣品P9C', N'5x5', N'', 1, N'PCS', N'', 0)")
@@ -434,7 +425,6 @@ Public Class 請購Tests
     <Fact>
     Public Sub 請購單申請_依群組與料號原則瀏覽物料_重新整理()
         UiThread.Run(Sub()
-                         授權看職稱("系統管理員")
                          查("DELETE FROM 物料群組 WHERE 群組碼 = N'Q9'; DELETE FROM 物料編碼庫 WHERE 群組碼 = N'Q9'; DELETE FROM 物料圖庫 WHERE 群組碼 = N'Q9'; DELETE FROM 物料編碼庫轉語言 WHERE 群組碼 = N'Q9'")
                          查("INSERT INTO 物料群組 (群組碼, 群組名稱_中, 群組名稱_英, 群組名稱_印) VALUES (N'Q9', N'P9鋼材', N'P9 Steel', N'P9 Baja')")
                          For Each 項 In {"Q9-STL-0001|鋼條", "Q9-PIP-0002|鋼管"}
