@@ -103,6 +103,7 @@ Partial Public Class 工程日報表
     End Sub
 
     Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs) Handles 語轉扭_bt.Click
+        介面 = "工程日報表"
         語言轉換讀取()
         時段下拉清單讀取()
         Set_工程日報表()

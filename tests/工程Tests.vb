@@ -239,12 +239,12 @@ Public Class 工程Tests
                              Assert.Equal(1, f.清單_dgv.Rows.Count)
                              f.下一天_bt.PerformClick()
                              Assert.Equal(0, f.清單_dgv.Rows.Count)
-                             全域變數.系統語言 = "Indonesian"
+                             主.系統語言1_cb.SelectedItem = "Indonesian"
                              f.語轉扭_bt.PerformClick()
                              Assert.Equal("Item", f.清單_dgv.Columns(4).HeaderText)
                              Assert.Equal(New Object() {"Berawan", "Cerah", "Hujan"}, f.天氣_cb.Items.Cast(Of Object).ToArray())
                          Finally
-                             全域變數.系統語言 = "繁體中文"
+                             主.系統語言1_cb.SelectedItem = "繁體中文"
                              f.Close()
                              處理訊息()
                          End Try
