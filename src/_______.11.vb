@@ -118,10 +118,10 @@ Partial Public Class 採購單歷史檔案
             已超出 = False
         End If
         If 明細_dgv.SelectedCells.Count > 0 Then
-            ' Only column 8 is summed. Thousands separators are dropped before Val, which would
+            ' Only column 9 (金額) is summed. Thousands separators are dropped before Val, which would
             ' otherwise stop at the first comma. For example, "1,234,567" becomes "1234567", and
             ' 1234567 plus 250 shows as "Total : 1,234,817".
-            If 明細_dgv.SelectedCells(0).ColumnIndex = 8 Then
+            If 明細_dgv.SelectedCells(0).ColumnIndex = 9 Then
                 If 已超出 = False Then
                     Dim 加總要素 As Double = 0
                     For 選取序號 = 0 To 明細_dgv.SelectedCells.Count - 1

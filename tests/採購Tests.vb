@@ -422,7 +422,7 @@ Public Class 採購Tests
                              Assert.True(有QR碼(f.QRCode_pb))
                              Assert.Equal("1,320", f.總金額_tb.Text)
                              Assert.Equal(New System.Drawing.Size(4, 4), 格圖尺寸(f.明細_dgv.Rows(0).Cells("Image")))
-                             Assert.Equal("Total : 350", 選取合計(主, f.明細_dgv, 8))
+                             Assert.Equal("Total : 1,200", 選取合計(主, f.明細_dgv, 9))
                              按(f.詳細資料2_ch)
                              Assert.Equal("尺寸=3mm", f.明細_dgv.Rows(0).Cells(表頭(13)).Value.ToString)
                              按(f.大間距1_ch)
