@@ -7,8 +7,8 @@ Partial Public Class HX_VALMELOR_ERP_SYS
     Private NN1 As Integer
 
     ''' <summary>
-    ''' User switch for rank "00": takes on the chosen user's rank, permissions and name, then applies
-    ''' the menus, the desktop and the to-do list again.
+    ''' User switch for rank "00": takes on the chosen user's rank, permissions, name and department, shows
+    ''' the name in the title as the sign-in does, then applies the menus, the desktop and the to-do list again.
     ''' </summary>
     Private Sub 使用者1_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 使用者1_cb.SelectedIndexChanged
         If 使用者1_cb.Text = gUserName Then Exit Sub
@@ -22,7 +22,11 @@ Partial Public Class HX_VALMELOR_ERP_SYS
             Next
         End If
         conn.Close()
+        SQL_使用者部門_主畫面(使用者1_cb.Text)
+        If dr.Read Then 登入人部門 = dr("部門").ToString
+        conn.Close()
         gUserName = 使用者1_cb.Text
+        Me.Text = Split(Me.Text, "  --  ")(0) & "  --  " & g_conn_type & "  --  " & gUserName & "  --  系統版本  :" & 版本 & If(gUserName = "王小明", " -- IP : " & 登入人IP, "")
         HXGPSERPSYS_Load(Me, EventArgs.Empty)
         HXGPSERPSYS_Siz()
         更新_bt.PerformClick()

@@ -47,4 +47,23 @@ Public Class MainWindowTests
                          Assert.Equal("檔案(&F)", 主.檔案_tsm.Text)
                      End Sub)
     End Sub
+
+    <Fact>
+    Public Sub 切換使用者_部門與標題隨之改變()
+        Dim 名 = "切換" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        測試環境.管理員執行("MIVETRO-GPS-ERP-SYS", $"INSERT INTO 使用者權限管理表 (帳號, 姓名, 部門, 職稱, 級別) VALUES (N'{名}', N'{名}', N'工程部', N'301', N'03')")
+        UiThread.Run(Sub()
+                         Dim 主 = 以管理員登入()
+                         Try
+                             主.使用者1_cb.Items.Add(名)
+                             主.使用者1_cb.SelectedItem = 名
+                             處理訊息()
+                             Assert.Equal("工程部", 全域變數.登入人部門)
+                             Assert.Contains("  --  " & 名 & "  --  ", 主.Text)
+                         Finally
+                             主.使用者1_cb.SelectedItem = "系統管理員"
+                             處理訊息()
+                         End Try
+                     End Sub)
+    End Sub
 End Class
