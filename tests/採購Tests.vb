@@ -414,7 +414,7 @@ Public Class 採購Tests
                              Assert.True(有QR碼(f.QRCode_pb))
                              Assert.Equal("1,320", f.總金額_tb.Text)
                              Assert.Equal(New System.Drawing.Size(4, 4), 格圖尺寸(f.明細_dgv.Rows(0).Cells("Image")))
-                             Assert.Equal("Total : 350", 選取合計(主, f.明細_dgv, 8))
+                             Assert.Equal("Total : 1,200", 選取合計(主, f.明細_dgv, 9))
                              按(f.詳細資料2_ch)
                              Assert.Equal("尺寸=3mm", f.明細_dgv.Rows(0).Cells(表頭(13)).Value.ToString)
                              按(f.大間距1_ch)
@@ -434,6 +434,20 @@ Public Class 採購Tests
                              Assert.DoesNotContain("HXI-C-P9-Q03", 列出(f.已核准_dgv))
                              執行(Sub() f.重新整理_tsm.PerformClick())
                              Assert.Contains("HXI-C-P9-Q03", 列出(f.已核准_dgv))
+                         Finally
+                             f.Close()
+                         End Try
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub 採購單歷史檔案_未選單列印_提示先選單()
+        UiThread.Run(Sub()
+                         Dim 主 = 以管理員登入()
+                         執行(Sub() 主.採購單一覽表_tsm.PerformClick())
+                         Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.採購單歷史檔案
+                         Try
+                             Assert.Equal("請先選擇採購單", 執行(Sub() f.確認列印_bt.PerformClick()))
                          Finally
                              f.Close()
                          End Try
