@@ -1366,6 +1366,7 @@ Partial Class 合約報價單
         Me.Label31.Name = "Label31"
         Me.Label31.TabIndex = 2126
         Me.Label31.Text = "合計項"
+        Me.合計項_cb.Items.AddRange(New Object() {"", "合 計 Total", "稅金 10% Tax", "稅金 11% Tax", "管理費 0%", "管理費 1%", "管理費 2%", "管理費 3%", "管理費 4%", "管理費 5%", "管理費 6%", "管理費 7%", "管理費 8%", "管理費 9%", "管理費 10%", "總計 Grand Total"})
         Me.合計項_cb.Location = New System.Drawing.Point(60, 153)
         Me.合計項_cb.Name = "合計項_cb"
         Me.合計項_cb.Size = New System.Drawing.Size(154, 24)
@@ -2417,6 +2418,7 @@ Partial Class 合約報價單
         Me.Label14.Name = "Label14"
         Me.Label14.TabIndex = 2267
         Me.Label14.Text = "合計項"
+        Me.合計項1_cb.Items.AddRange(New Object() {"", "合 計 Total", "稅金 10% Tax", "稅金 11% Tax", "管理費 0%", "管理費 1%", "管理費 2%", "管理費 3%", "管理費 4%", "管理費 5%", "管理費 6%", "管理費 7%", "管理費 8%", "管理費 9%", "管理費 10%", "總計 Grand Total"})
         Me.合計項1_cb.Location = New System.Drawing.Point(60, 175)
         Me.合計項1_cb.Name = "合計項1_cb"
         Me.合計項1_cb.Size = New System.Drawing.Size(154, 24)
