@@ -14,6 +14,7 @@ Partial Public Class 合約報價單
         試算表_cb.Items.Clear()
         試算表_cb.Text = "試算表1"
         表號_tb.Text = "B01"
+        明細表流水_tb.Text = "" : 總表流水_tb.Text = "" : 係數流水號_tb.Text = ""
 
         Call 合約種類下拉清單讀取()
         Call 客戶名稱下拉清單讀取()
