@@ -164,6 +164,10 @@ Module Translator
         For Each m As Match In Regex.Matches(s, "\bCAST\s*\(\s*[^()]*?\s+AS\s+(?<t>\w+)\s*(\((?<a>[^)]*)\))?\s*\)\s+AS\s+(?<n>" & 括 & "\d+" & 括 & "|\w+)", RegexOptions.IgnoreCase)
             st.Hints(名(m.Groups("n").Value, 表)) = 型別(m.Groups("t").Value, m.Groups("a").Value)
         Next
+        ' A numeric literal AS name: int, or numeric(p,s) from its digits (0.0 is numeric(1,1)), rows or no rows.
+        For Each m As Match In Regex.Matches(s, "(?<=(\bSELECT|,)\s*)(?<i>\d+)(\.(?<f>\d+))?\s+AS\s+(?<n>" & 括 & "\d+" & 括 & "|\w+)", RegexOptions.IgnoreCase)
+            st.Hints(名(m.Groups("n").Value, 表)) = If(m.Groups("f").Success, 型別("numeric", (m.Groups("i").Value.TrimStart("0"c) & m.Groups("f").Value).Length & "," & m.Groups("f").Length), "TSINT")
+        Next
         ' TOP (n) -> LIMIT n at the end of that SELECT.
         Dim 頂 = Regex.Matches(s, "\bSELECT(?<d>\s+DISTINCT)?\s+TOP\s*(?:\(\s*(?<n>[^)]+?)\s*\)|(?<n>\d+))(\s+PERCENT)?", RegexOptions.IgnoreCase)
         For k = 頂.Count - 1 To 0 Step -1
