@@ -673,6 +673,7 @@ Partial Class 合約報價單審核
         Me.DGV位置2.Visible = False
         Me.DGV位置2.TabIndex = 68
         Me.DGV位置2.Maximum = New Decimal(New Integer() {1215752191, 0, 0, 0})
+        Me.DGV位置2.Minimum = New Decimal(New Integer() {1, 0, 0, -2147483648})
         Me.DGV位置2.ThousandsSeparator = True
         Me.DGV位置1.Location = New Point(1268, 2000)
         Me.DGV位置1.Size = New Size(80, 20)
@@ -680,6 +681,7 @@ Partial Class 合約報價單審核
         Me.DGV位置1.Visible = False
         Me.DGV位置1.TabIndex = 69
         Me.DGV位置1.Maximum = New Decimal(New Integer() {1215752191, 0, 0, 0})
+        Me.DGV位置1.Minimum = New Decimal(New Integer() {1, 0, 0, -2147483648})
         Me.DGV位置1.ThousandsSeparator = True
         Me.明細表流水_tb.Location = New Point(1358, 2000)
         Me.明細表流水_tb.Size = New Size(80, 20)

@@ -526,4 +526,24 @@ Public Class 合約後續Tests
                          End Try
                      End Sub)
     End Sub
+    <Fact>
+    Public Sub 合約報價單審核_開啟無報價列的合約()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = 新合約(甲)
+                         Try
+                             以管理員登入().合約報價單審核_tsm.PerformClick()
+                             處理訊息()
+                             Dim f = 審核
+                             f.關鍵字搜尋_tb.Text = 甲
+                             f.查詢_bt.PerformClick()
+                             點列(f.合約_dgv, 0)
+                             Assert.Equal(編號, f.合約編號_tb.Text)
+                             Assert.Equal(0, f.報價總表_dgv.Rows.Count)
+                             Assert.Equal(0, f.報價明細表_dgv.Rows.Count)
+                         Finally
+                             關閉審核()
+                         End Try
+                     End Sub)
+    End Sub
 End Class
