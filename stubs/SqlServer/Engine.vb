@@ -33,7 +33,9 @@ End Class
 
 Module Catalogs
     Public 資料夾, 結構夾 As String
-    Public 預設資料庫 As String = "MIVETRO-GPS-ERP-SYS"
+    ' The login's default database, used when a login names no catalog: only the image catalog's connection
+    ' (ConString2) can, when a contract has no 簽回檔圖庫.
+    Public 預設資料庫 As String = "MIVETRO-IMAGE-01"
     Private ReadOnly 建立鎖 As New Object
 
     Sub Init(dataDir As String, schemaDir As String)
