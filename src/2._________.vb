@@ -66,6 +66,7 @@ Partial Public Class 營運成本收支決算表
         月6_dgv.Columns(6).Visible = False
         月6_dgv.Columns(7).Visible = False
         月6_dgv.Columns(8).Visible = False
+        月6_dgv.PerformLayout()
         月6_dgv.Columns(9).FillWeight = 75
         月6_dgv.Columns(9).DefaultCellStyle.Format = "#,##0"
         月6_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -207,6 +208,7 @@ Partial Public Class 營運成本收支決算表
         月7_dgv.Columns(6).Visible = False
         月7_dgv.Columns(7).Visible = False
         月7_dgv.Columns(8).Visible = False
+        月7_dgv.PerformLayout()
         月7_dgv.Columns(9).FillWeight = 75
         月7_dgv.Columns(9).DefaultCellStyle.Format = "#,##0"
         月7_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -327,6 +329,7 @@ Partial Public Class 營運成本收支決算表
         月8_dgv.Columns(6).Visible = False
         月8_dgv.Columns(7).Visible = False
         月8_dgv.Columns(8).Visible = False
+        月8_dgv.PerformLayout()
         月8_dgv.Columns(9).FillWeight = 75
         月8_dgv.Columns(9).DefaultCellStyle.Format = "#,##0"
         月8_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

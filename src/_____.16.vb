@@ -69,5 +69,6 @@ Partial Public Class 合約請款單
         Else
             合約_dgv.Columns("工程名稱_中").Visible = False
         End If
+        合約_dgv.PerformLayout()
     End Sub
 End Class

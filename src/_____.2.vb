@@ -133,6 +133,7 @@ Partial Public Class 工程材料表
         Else
             合約_dgv.Columns("工程名稱_中").Visible = False
         End If
+        合約_dgv.PerformLayout()
     End Sub
 
     Private Sub 工程材料表_Load(sender As Object, e As EventArgs) Handles MyBase.Load

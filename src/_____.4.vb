@@ -74,6 +74,7 @@ Partial Public Class 合約報價單
         Next
 
         合約1_dgv.Columns("工程名稱_中").Visible = True
+        合約1_dgv.PerformLayout()
 
     End Sub
 End Class

@@ -39,6 +39,7 @@ Partial Public Class 系統權限預設表
         For i As Integer = 0 To 權限數量 - 1
             清單_dgv.Columns(i + 2).Visible = False
         Next
+        清單_dgv.PerformLayout()
     End Sub
     ''' <summary>
     ''' Same load as Set_權限清單, except the first two columns here are read-only.
@@ -73,6 +74,7 @@ Partial Public Class 系統權限預設表
         For i As Integer = 0 To 權限數量 - 1
             清單1_dgv.Columns(i + 2).Visible = False
         Next
+        清單1_dgv.PerformLayout()
     End Sub
     Private Sub 系統權限預設表_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' This form opens as an MDI child of the main window, then maximizes inside it.

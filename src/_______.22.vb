@@ -217,6 +217,7 @@ Partial Public Class 系統使用者管理
         For i As Integer = 0 To 權限數量 - 1 Step 1
             清單_dgv.Columns(12 + i).Visible = False
         Next
+        清單_dgv.PerformLayout()
         ' Passwords are masked only while the show button is enabled and the hide button is
         ' disabled. Every row's column 2 is then overwritten with ten asterisks.
         If 顯示密碼_bt.Enabled = True And 隱藏密碼_bt.Enabled = False Then

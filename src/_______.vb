@@ -331,6 +331,7 @@ Partial Public Class 合約報價單審核
         Else
             合約_dgv.Columns("工程名稱_中").Visible = False
         End If
+        合約_dgv.PerformLayout()
 
     End Sub
 

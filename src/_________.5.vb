@@ -171,6 +171,7 @@ Partial Public Class 營運成本收支決算表
         月1_dgv.Columns(6).Visible = False
         月1_dgv.Columns(7).Visible = False
         月1_dgv.Columns(8).Visible = False
+        月1_dgv.PerformLayout()
         月1_dgv.Columns(9).FillWeight = 75
         月1_dgv.Columns(9).DefaultCellStyle.Format = "#,##0" '套格式
         月1_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -273,6 +274,7 @@ Partial Public Class 營運成本收支決算表
         月2_dgv.Columns(6).Visible = False
         月2_dgv.Columns(7).Visible = False
         月2_dgv.Columns(8).Visible = False
+        月2_dgv.PerformLayout()
         月2_dgv.Columns(9).FillWeight = 75
         月2_dgv.Columns(9).DefaultCellStyle.Format = "#,##0" '套格式
         月2_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

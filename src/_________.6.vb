@@ -30,6 +30,7 @@ Partial Public Class 營運成本收支決算表
         月3_dgv.Columns(6).Visible = False
         月3_dgv.Columns(7).Visible = False
         月3_dgv.Columns(8).Visible = False
+        月3_dgv.PerformLayout()
         月3_dgv.Columns(9).FillWeight = 75
         月3_dgv.Columns(9).DefaultCellStyle.Format = "#,##0"
         月3_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -151,6 +152,7 @@ Partial Public Class 營運成本收支決算表
         月4_dgv.Columns(6).Visible = False
         月4_dgv.Columns(7).Visible = False
         月4_dgv.Columns(8).Visible = False
+        月4_dgv.PerformLayout()
         月4_dgv.Columns(9).FillWeight = 75
         月4_dgv.Columns(9).DefaultCellStyle.Format = "#,##0"
         月4_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -259,6 +261,7 @@ Partial Public Class 營運成本收支決算表
         月5_dgv.Columns(6).Visible = False
         月5_dgv.Columns(7).Visible = False
         月5_dgv.Columns(8).Visible = False
+        月5_dgv.PerformLayout()
         月5_dgv.Columns(9).FillWeight = 75
         月5_dgv.Columns(9).DefaultCellStyle.Format = "#,##0"
         月5_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

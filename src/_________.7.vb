@@ -38,6 +38,7 @@ Partial Public Class 營運成本收支決算表
         月9_dgv.Columns(6).Visible = 0
         月9_dgv.Columns(7).Visible = 0
         月9_dgv.Columns(8).Visible = 0
+        月9_dgv.PerformLayout()
         月9_dgv.Columns(9).FillWeight = 75
         月9_dgv.Columns(9).DefaultCellStyle.Format = "#,##0"   '千分位
         月9_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -165,6 +166,7 @@ Partial Public Class 營運成本收支決算表
         月10_dgv.Columns(6).Visible = 0
         月10_dgv.Columns(7).Visible = 0
         月10_dgv.Columns(8).Visible = 0
+        月10_dgv.PerformLayout()
         月10_dgv.Columns(9).FillWeight = 75
         月10_dgv.Columns(9).DefaultCellStyle.Format = "#,##0"   '千分位
         月10_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -276,6 +278,7 @@ Partial Public Class 營運成本收支決算表
         月11_dgv.Columns(6).Visible = 0
         月11_dgv.Columns(7).Visible = 0
         月11_dgv.Columns(8).Visible = 0
+        月11_dgv.PerformLayout()
         月11_dgv.Columns(9).FillWeight = 75
         月11_dgv.Columns(9).DefaultCellStyle.Format = "#,##0"   '千分位
         月11_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

@@ -26,6 +26,7 @@ Partial Public Class 營運成本收支決算表
         月12_dgv.Columns(6).Visible = False
         月12_dgv.Columns(7).Visible = False
         月12_dgv.Columns(8).Visible = False
+        月12_dgv.PerformLayout()
         月12_dgv.Columns(9).FillWeight = 75
         月12_dgv.Columns(9).DefaultCellStyle.Format = "#,##0"
         月12_dgv.Columns(9).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

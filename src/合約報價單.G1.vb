@@ -31,6 +31,7 @@ Partial Public Class 合約報價單
             If IsDBNull(合約_dgv.Item("審核通過", X).Value) Then 合約_dgv.Item("審核通過", X).Value = False
         Next
         合約_dgv.Columns("工程名稱_中").Visible = 放大
+        合約_dgv.PerformLayout()
     End Sub
 
     Private Sub Set_合約明細(ByVal 清單 As DataGridView, ByVal ds As DataSet)

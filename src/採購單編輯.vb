@@ -37,6 +37,7 @@ Partial Public Class 採購單編輯
         For c As Integer = 1 To 採購單_dgv.Columns.Count - 1
             採購單_dgv.Columns(c).Visible = (c = 2)
         Next
+        採購單_dgv.PerformLayout()
         採購單_dgv.ReadOnly = True
     End Sub
 
