@@ -38,6 +38,7 @@ Public Class 公司組織結構
 
         Me.WindowState = FormWindowState.Maximized '全螢幕
         Me.AutoScroll = True  '卷軸出現
+        If 組織圖_tv.Nodes.Count > 0 Then Return ' Mono runs Load again once MdiParent is set: the trees are filled once
 
         組織圖_tv.Nodes.Add("MIVETRO / VALMELOR LTD. C.")
 
