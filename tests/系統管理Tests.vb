@@ -327,6 +327,7 @@ Public Class 系統管理Tests
                          Dim f = 表單.系統使用者管理
                          Try
                              Assert.Equal("**********", f.清單_dgv(2, 0).Value)
+                             Assert.All(f.清單_dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible), Sub(c) Assert.True(c.Width > 30, c.Name & " " & c.Width))
                              f.新增_bt.PerformClick()
                              f.帳號_tb.Text = "t134"
                              f.密碼_tb.Text = "pw134"
@@ -441,8 +442,8 @@ Public Class 系統管理Tests
                          處理訊息()
                          Dim f = 表單.公司組織結構
                          Try
-                             Dim 部 = f.組織圖_tv.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "6.研發部")
-                             Assert.Equal({"T136經理", "T136專員"}, 部.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).Distinct())
+                             Dim 部 = Assert.Single(f.組織圖_tv.Nodes(0).Nodes.Cast(Of TreeNode), Function(n) n.Text = "6.研發部")
+                             Assert.Equal({"T136經理", "T136專員"}, 部.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
                              Assert.Equal(Color.Red, 部.Nodes(0).ForeColor)
                              For Each 樹 In {f.組織圖1_tv, f.組織圖2_tv, f.組織圖3_tv}
                                  Assert.Contains(樹.Nodes(0).Nodes.Cast(Of TreeNode), Function(n) n.Text.StartsWith("6") AndAlso n.Nodes.Count > 0)
