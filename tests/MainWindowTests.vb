@@ -47,4 +47,24 @@ Public Class MainWindowTests
                          Assert.Equal("檔案(&F)", 主.檔案_tsm.Text)
                      End Sub)
     End Sub
+
+    <Fact>
+    Public Sub 關閉畫面後主視窗仍在且可開下一畫面()
+        UiThread.Run(Sub()
+                         Dim 程式 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Application ' My.Application, made at the program's start
+                         Dim 主 = 以管理員登入()
+                         Dim 表單 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms
+                         主.系統使用者管理_tsm.PerformClick()
+                         處理訊息()
+                         主.公司組織結構_tsm.PerformClick()
+                         處理訊息()
+                         表單.公司組織結構.Close()
+                         處理訊息()
+                         主.系統權限預設表_tsm.PerformClick()
+                         處理訊息()
+                         Assert.True(主.Visible)
+                         Assert.True(表單.系統權限預設表.Visible)
+                         表單.系統權限預設表.Close() : 處理訊息(100)
+                     End Sub)
+    End Sub
 End Class
