@@ -422,7 +422,6 @@ Public Class 工程Tests
         UiThread.Run(Sub()
                          Dim 主 = 以管理員登入()
                          主.工程客變單_tsm.PerformClick()
-                         處理訊息() ' shown before it is closed, as a user sees it (see README, Known limits of Mono)
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.工程客變單
                          Try
                              Assert.Same(主, f.MdiParent)
