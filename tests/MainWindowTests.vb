@@ -51,7 +51,8 @@ Public Class MainWindowTests
     <Fact>
     Public Sub 關閉畫面後主視窗仍在且可開下一畫面()
         UiThread.Run(Sub()
-                         Dim 程式 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Application ' My.Application, made at the program's start
+                         Dim 程式 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Application ' the program's start (Startup) as My.Application runs it
+                         程式.GetType().GetMethod("OnStartup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(程式, {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
                          Dim 主 = 以管理員登入()
                          Dim 表單 = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms
                          主.系統使用者管理_tsm.PerformClick()
