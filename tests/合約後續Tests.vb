@@ -22,23 +22,6 @@ Public Class 合約後續Tests
         Return "T" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper()
     End Function
 
-    Private Shared Function 查詢(ByVal 指令 As String) As DataTable
-        ConnOpen()
-        SQL1 = 指令
-        CmdSet_For_DGV()
-        Dim ds As New DataSet
-        da.Fill(ds)
-        conn.Close()
-        Return ds.Tables(0)
-    End Function
-
-    Private Shared Function 列號(ByVal 表 As DataGridView, ByVal 欄 As String, ByVal 值 As String) As Integer
-        For i = 0 To 表.Rows.Count - 1
-            If 表.Rows(i).Cells(欄).Value.ToString = 值 Then Return i
-        Next
-        Return -1
-    End Function
-
     Private Shared Sub 點列(ByVal 表 As DataGridView, ByVal 列 As Integer)
         Dim 欄 = 0
         Do While Not 表.Columns(欄).Visible
@@ -122,11 +105,11 @@ Public Class 合約後續Tests
                          Try
                              Dim f = 開啟進度()
                              Assert.True(f.Visible)
-                             Assert.True(列號(f.合約清單_dgv, 表頭(134), 編號) >= 0)
+                             Assert.True(列(f.合約清單_dgv, 表頭(134), 編號) >= 0)
                              f.甲方_cb.Text = 甲
                              f.甲方_cb.SelectedIndex = f.甲方_cb.Items.IndexOf(甲)
                              Assert.Equal(2, f.合約清單_dgv.Rows.Count)
-                             Dim 列1 = 列號(f.合約清單_dgv, 表頭(134), 編號), 列2 = 列號(f.合約清單_dgv, 表頭(134), 編號2)
+                             Dim 列1 = 列(f.合約清單_dgv, 表頭(134), 編號), 列2 = 列(f.合約清單_dgv, 表頭(134), 編號2)
                              Assert.Equal("VALMELOR", f.合約清單_dgv.Rows(列1).Cells("乙方").Value.ToString)
                              Assert.Equal("MIVETRO", f.合約清單_dgv.Rows(列2).Cells("乙方").Value.ToString)
                              ' warranty expiry: acceptance date plus the warranty months, else the "not accepted" text
@@ -152,7 +135,7 @@ Public Class 合約後續Tests
                          Dim 級別 = 全域變數.登入人級別
                          Try
                              Dim f = 開啟進度()
-                             點列(f.合約清單_dgv, 列號(f.合約清單_dgv, 表頭(134), 編號))
+                             點列(f.合約清單_dgv, 列(f.合約清單_dgv, 表頭(134), 編號))
                              ' the same number as another contract is refused
                              於對話框(Of 合約編號修改器)(Sub() f.修改合約編號_bt.PerformClick(),
                                                   Sub(d)
@@ -161,16 +144,16 @@ Public Class 合約後續Tests
                                                       d.甲方_tb.Text = p(1)
                                                       Assert.Contains("相同單號", 取訊息(Sub() d.確定_bt.PerformClick()))
                                                   End Sub)
-                             點列(f.合約清單_dgv, 列號(f.合約清單_dgv, 表頭(134), 編號))
+                             點列(f.合約清單_dgv, 列(f.合約清單_dgv, 表頭(134), 編號))
                              於對話框(Of 合約編號修改器)(Sub() f.修改合約編號_bt.PerformClick(),
                                                   Sub(d)
                                                       d.尾序_tb.Text = "99"
                                                       Assert.Contains("修改完成", 取訊息(Sub() d.確定_bt.PerformClick()))
                                                   End Sub)
                              Dim 新 = 編號.Replace("-01", "-99")
-                             Assert.True(列號(f.合約清單_dgv, 表頭(134), 新) >= 0)
-                             Assert.Equal(1, 查詢($"SELECT 合約編號 FROM 合約控制表 WHERE 合約編號 = N'{新}' AND 約號尾序 = N'99'").Rows.Count)
-                             Assert.Equal(新, 查詢($"SELECT 合約編號 FROM 請款單 WHERE 請款編號 = N'P6{甲}'").Rows(0)(0).ToString)
+                             Assert.True(列(f.合約清單_dgv, 表頭(134), 新) >= 0)
+                             Assert.Equal(1, 查表($"SELECT 合約編號 FROM 合約控制表 WHERE 合約編號 = N'{新}' AND 約號尾序 = N'99'").Rows.Count)
+                             Assert.Equal(新, 查表($"SELECT 合約編號 FROM 請款單 WHERE 請款編號 = N'P6{甲}'").Rows(0)(0).ToString)
                              ' level above 3 is refused
                              全域變數.登入人級別 = "05"
                              點列(f.合約清單_dgv, 0)
@@ -205,7 +188,7 @@ Public Class 合約後續Tests
                                              f.其他內容_tb.Text = "追加燈具"
                                              取訊息(Sub() f.存檔_bt.PerformClick())
                                              Assert.Equal(1, f.合約附錄_dgv.Rows.Count)
-                                             Dim 表 = 查詢($"SELECT 追加減金額, 結算總金額, 其他內容 FROM 附錄合約 WHERE 合約編號 = N'{編號}'")
+                                             Dim 表 = 查表($"SELECT 追加減金額, 結算總金額, 其他內容 FROM 附錄合約 WHERE 合約編號 = N'{編號}'")
                                              Assert.Equal(1, 表.Rows.Count)
                                              Assert.Equal(1050000.0, CDbl(表.Rows(0)("結算總金額")))
                                              f.新增資料_bt.PerformClick()
@@ -216,7 +199,7 @@ Public Class 合約後續Tests
                                              Assert.Contains(編號 & "-A01", 列印內容(Sub() f.列印_bt.PerformClick()))
                                              取訊息(Sub() f.刪除_bt.PerformClick())
                                              Assert.Equal(0, f.合約附錄_dgv.Rows.Count)
-                                             Assert.Equal(0, 查詢($"SELECT 附錄編號 FROM 附錄合約 WHERE 合約編號 = N'{編號}'").Rows.Count)
+                                             Assert.Equal(0, 查表($"SELECT 附錄編號 FROM 附錄合約 WHERE 合約編號 = N'{編號}'").Rows.Count)
                                          End Sub)
                      End Sub)
     End Sub
@@ -305,20 +288,20 @@ Public Class 合約後續Tests
                              Assert.Equal(1, f.請款單_dgv.Rows.Count)
                              Assert.Equal(300000D, f.BNUD1.Value)
                              Assert.Equal(淨額 - 300000D, f.ANUD5.Value)
-                             Assert.Equal(CDbl(淨額) - 300000.0, CDbl(查詢($"SELECT 剩餘款 FROM 合約控制表 WHERE 合約編號 = N'{編號}'").Rows(0)(0)), 2)
+                             Assert.Equal(CDbl(淨額) - 300000.0, CDbl(查表($"SELECT 剩餘款 FROM 合約控制表 WHERE 合約編號 = N'{編號}'").Rows(0)(0)), 2)
                              ' a new claim above the remainder is not added
                              f.開新的請款單_bt.PerformClick()
                              f.請款期數_cb.Text = "二"
                              f.請款金額_nud.Value = 800000
                              f.付款期限_cb.Text = "30"
                              取訊息(Sub() f.存檔_bt.PerformClick())
-                             Assert.Equal(1, 查詢($"SELECT 請款編號 FROM 請款單 WHERE 合約編號 = N'{編號}'").Rows.Count)
+                             Assert.Equal(1, 查表($"SELECT 請款編號 FROM 請款單 WHERE 合約編號 = N'{編號}'").Rows.Count)
                              ' edit the saved claim
                              點列(f.請款單_dgv, 0)
                              Assert.Equal(單號, f.請款單號_tb.Text)
                              f.請款金額_nud.Value = 250000
                              取訊息(Sub() f.存檔_bt.PerformClick())
-                             Assert.Equal(250000.0, CDbl(查詢($"SELECT 請款金額 FROM 請款單 WHERE 請款編號 = N'{單號}'").Rows(0)(0)))
+                             Assert.Equal(250000.0, CDbl(查表($"SELECT 請款金額 FROM 請款單 WHERE 請款編號 = N'{單號}'").Rows(0)(0)))
                              f.請款單_ch.Checked = True
                              Assert.Contains(單號, 列印內容(Sub() f.列印_bt.PerformClick()))
                              Assert.Contains("刪除完成", 取訊息(Sub() f.刪除_bt.PerformClick()))
@@ -348,18 +331,18 @@ Public Class 合約後續Tests
                              Next
                              取訊息(Sub() f.新增資料_bt.PerformClick())
                              Assert.Equal(10, f.第1期_dgv.Rows.Count)
-                             Assert.Equal(10, 查詢($"SELECT 細項 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1'").Rows.Count)
+                             Assert.Equal(10, 查表($"SELECT 細項 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1'").Rows.Count)
                              Assert.Equal("2", f.第1期_dgv.Rows(1).Cells("細項").Value.ToString)
                              Assert.Equal("10", f.第1期_dgv.Rows(9).Cells("細項").Value.ToString)
                              f.第1期_dgv.Rows(0).Cells("內容").Value = "訂金"
                              f.第1期_dgv.Rows(0).Cells("比例").Value = 10
                              f.第1期_dgv.Rows(0).Cells("金額").Value = 100000
                              取訊息(Sub() f.存檔_tb.PerformClick())
-                             Assert.Equal("訂金", 查詢($"SELECT 內容 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1' AND 細項 = 1").Rows(0)(0).ToString)
+                             Assert.Equal("訂金", 查表($"SELECT 內容 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1' AND 細項 = 1").Rows(0)(0).ToString)
                              點列(f.第1期_dgv, 1)
                              Assert.Equal("2", f.明細選項_bt.Text)
                              Assert.Contains("刪除完成", 取訊息(Sub() f.刪除資料_bt.PerformClick()))
-                             Assert.Equal(9, 查詢($"SELECT 細項 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1'").Rows.Count)
+                             Assert.Equal(9, 查表($"SELECT 細項 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1'").Rows.Count)
                              Assert.Equal(9, f.第1期_dgv.Rows.Count)
                              ' the stages must add up to 100 %
                              f.工程款5_nud.Value = 0
@@ -457,7 +440,7 @@ Public Class 合約後續Tests
                              Assert.Contains("照明工程", 內容)
                              Assert.Contains("放行成功", 取訊息(Sub() f.放行_bt.PerformClick()))
                              Assert.Equal(0, f.合約_dgv.Rows.Count)
-                             Assert.True(CBool(查詢($"SELECT 報價放行 FROM 合約控制表 WHERE 合約編號 = N'{編號}'").Rows(0)(0)))
+                             Assert.True(CBool(查表($"SELECT 報價放行 FROM 合約控制表 WHERE 合約編號 = N'{編號}'").Rows(0)(0)))
                          Finally
                              關閉審核()
                          End Try
@@ -497,7 +480,7 @@ Public Class 合約後續Tests
                              f.合約編號清單_bt.PerformClick()
                              Assert.True(f.合約_dgv.Visible)
                              Assert.Equal("", f.關鍵字搜尋_tb.Text)
-                             Assert.True(列號(f.合約_dgv, "合約編號", 編號) >= 0)
+                             Assert.True(列(f.合約_dgv, "合約編號", 編號) >= 0)
                              Assert.Equal(2, f.報價明細表_dgv.Rows.Count)
                              按(f.利潤表_ch)
                              Assert.True(f.利潤表_ch.Checked)
@@ -515,7 +498,7 @@ Public Class 合約後續Tests
                              Assert.False(f.報價明細表_dgv.Columns(8).Visible)
                              Assert.False(f.報價明細表_dgv.Columns(13).Visible)
                              ' the description lists the ticked specifications, with their labels when 詳細資料2 is on
-                             Dim 料 = 列號(f.報價明細表_dgv, "料號", "M" & 甲)
+                             Dim 料 = 列(f.報價明細表_dgv, "料號", "M" & 甲)
                              Assert.Equal($"電纜{甲} 2.5、3", f.報價明細表_dgv.Rows(料).Cells("DESCRIPTION").Value.ToString)
                              按(f.詳細資料2_ch)
                              Assert.Equal($"電纜{甲} 線徑=2.5、芯數=3", f.報價明細表_dgv.Rows(料).Cells("DESCRIPTION").Value.ToString)
