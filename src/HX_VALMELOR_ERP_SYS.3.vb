@@ -27,6 +27,10 @@ Partial Public Class HX_VALMELOR_ERP_SYS
         conn.Close()
         gUserName = 使用者1_cb.Text
         Me.Text = Split(Me.Text, "  --  ")(0) & "  --  " & g_conn_type & "  --  " & gUserName & "  --  系統版本  :" & 版本 & If(gUserName = "王小明", " -- IP : " & 登入人IP, "")
+        ' The Load only hides separators, so those hidden for the previous user are shown again first.
+        For Each 分割線 As ToolStripSeparator In {ToolStripSeparator1, ToolStripSeparator2, ToolStripSeparator3, ToolStripSeparator5, ToolStripSeparator6, ToolStripSeparator7, ToolStripSeparator8, ToolStripSeparator9, ToolStripSeparator11, ToolStripSeparator14, ToolStripSeparator15, ToolStripSeparator16, ToolStripSeparator17, ToolStripSeparator18, ToolStripSeparator19, ToolStripSeparator20, ToolStripSeparator21, ToolStripSeparator22, ToolStripSeparator23, ToolStripSeparator24, ToolStripSeparator25, ToolStripSeparator27, ToolStripSeparator28, ToolStripSeparator29, ToolStripSeparator30, ToolStripSeparator31, ToolStripSeparator32, ToolStripSeparator33, ToolStripSeparator34, ToolStripSeparator35, ToolStripSeparator36, ToolStripSeparator37}
+            分割線.Visible = True
+        Next
         HXGPSERPSYS_Load(Me, EventArgs.Empty)
         HXGPSERPSYS_Siz()
         更新_bt.PerformClick()

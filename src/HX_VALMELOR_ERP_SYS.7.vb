@@ -322,8 +322,7 @@ Partial Public Class HX_VALMELOR_ERP_SYS
         '選單當程式隱藏時分割線也一起隱藏
         If 單次授權功能_tsm.Visible = False Then ToolStripSeparator36.Visible = False
 
-        ' Separators are only ever hidden here, never shown again, so they keep their designer
-        ' visibility whenever any permission in their group is granted.
+        ' Separators are only hidden here; the user switch shows them again before it runs this Load.
         If CC(8) = False Then ToolStripSeparator37.Visible = False
 
         ' CC(98) covers both the contract body and the appendix entries, so it counts once for

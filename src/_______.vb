@@ -118,6 +118,7 @@ Partial Public Class 合約報價單審核
 
     Private Sub Set_合約報價明細表()
         報價明細表_dgv.DataSource = Nothing
+        If 報價明細表_dgv.Columns.Contains("係數") Then 報價明細表_dgv.Columns.Remove("係數")
         ds14.Clear()
         報價明細表_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         報價明細表_dgv.ColumnHeadersHeight = 40

@@ -60,6 +60,10 @@ Public Class MainWindowTests
                              處理訊息()
                              Assert.Equal("工程部", 全域變數.登入人部門)
                              Assert.Contains("  --  " & 名 & "  --  ", 主.Text)
+                             Assert.False(主.ToolStripSeparator1.Available)
+                             主.使用者1_cb.SelectedItem = "系統管理員"
+                             處理訊息()
+                             Assert.True(主.ToolStripSeparator1.Available)
                          Finally
                              主.使用者1_cb.SelectedItem = "系統管理員"
                              處理訊息()

@@ -510,6 +510,32 @@ Public Class 合約後續Tests
                      End Sub)
     End Sub
     <Fact>
+    Public Sub 合約報價單審核_依序開啟兩個合約_各見其報價列()
+        UiThread.Run(Sub()
+                         Dim 甲 = 唯一()
+                         Dim 編號 = {新合約(甲 & "A"), 新合約(甲 & "B")}
+                         For i = 0 To 1
+                             管理員執行(庫, $"INSERT INTO 合約報價明細表 (合約編號, 流水號, 料號, 排序, ITEM, DESCRIPTION, UNIT, QTY, 實際數量, REMARKS, [UNIT PRICE], AMOUNT, 工資成本單價, 工資報價單價, 材料成本單價, 材料報價單價, 材料係數) VALUES (N'{編號(i)}', N'1', N'', N'1', N'A{i}', N'燈具', N'PCS', 10, 10, N'', 0, 0, 0, 0, {50 * (i + 1)}, 0, 1)")
+                         Next
+                         Try
+                             以管理員登入().合約報價單審核_tsm.PerformClick()
+                             處理訊息()
+                             Dim f = 審核
+                             f.關鍵字搜尋_tb.Text = 甲
+                             f.查詢_bt.PerformClick()
+                             For i = 0 To 1
+                                 點列(f.合約_dgv, 列(f.合約_dgv, "合約編號", 編號(i)))
+                                 Assert.Equal(編號(i), f.合約編號_tb.Text)
+                                 Assert.Equal(1, f.報價明細表_dgv.Rows.Count)
+                                 Assert.Equal("A" & i, f.報價明細表_dgv.Rows(0).Cells("ITEM").Value.ToString)
+                                 Assert.Equal(50 * (i + 1), CDec(f.報價明細表_dgv.Rows(0).Cells(5).Value)) ' material cost at the default rate 100
+                             Next
+                         Finally
+                             關閉審核()
+                         End Try
+                     End Sub)
+    End Sub
+    <Fact>
     Public Sub 合約報價單審核_開啟無報價列的合約()
         UiThread.Run(Sub()
                          Dim 甲 = 唯一()
