@@ -117,6 +117,9 @@ Partial Public Class 合約報價單審核
     End Sub
 
     Private Sub Set_合約報價明細表()
+        ' Mono generates a bound list's columns again when its handle is made (its page first shown),
+        ' which would undo the formatting below and give 材料係數 to 係數, so the handle is made first.
+        If Not 報價明細表_dgv.IsHandleCreated Then 報價明細表_dgv.Handle.ToString()
         報價明細表_dgv.DataSource = Nothing
         If 報價明細表_dgv.Columns.Contains("係數") Then 報價明細表_dgv.Columns.Remove("係數")
         ds14.Clear()

@@ -525,6 +525,8 @@ Public Class 合約後續Tests
                              f.查詢_bt.PerformClick()
                              For i = 0 To 1
                                  點列(f.合約_dgv, 列(f.合約_dgv, "合約編號", 編號(i)))
+                                 f.TabControl1.SelectedTab = f.工程合約報價明細_tc ' a user looks at the lines: their list is first shown now
+                                 處理訊息()
                                  Assert.Equal(編號(i), f.合約編號_tb.Text)
                                  Assert.Equal(1, f.報價明細表_dgv.Rows.Count)
                                  Assert.Equal("A" & i, f.報價明細表_dgv.Rows(0).Cells("ITEM").Value.ToString)
