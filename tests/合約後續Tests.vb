@@ -408,6 +408,15 @@ Public Class 合約後續Tests
         End Get
     End Property
 
+    ''' <summary>Opens 合約報價單審核 from the main window's menu and lists the contracts found by 關鍵字.</summary>
+    Private Shared Function 開啟審核(ByVal 關鍵字 As String) As 合約報價單審核
+        以管理員登入().合約報價單審核_tsm.PerformClick()
+        處理訊息()
+        審核.關鍵字搜尋_tb.Text = 關鍵字
+        審核.查詢_bt.PerformClick()
+        Return 審核
+    End Function
+
     Private Shared Sub 關閉審核()
         If Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.m_合約報價單審核 IsNot Nothing Then 審核.Close()
         處理訊息(50)
@@ -460,11 +469,7 @@ Public Class 合約後續Tests
                          管理員執行(庫, $"INSERT INTO 物料規格表 (群組碼, 料號原則, 料號, 圖檔編號, A1, A2, A3, 最低庫存量) VALUES (N'A01', N'R{甲}', N'M{甲}', N'', N'2.5', N'3', N'CU', 0)")
                          管理員執行(庫, $"INSERT INTO 合約報價明細表 (合約編號, 流水號, 料號, 排序, ITEM, DESCRIPTION, UNIT, QTY, 實際數量, REMARKS, [UNIT PRICE], AMOUNT, 工資成本單價, 工資報價單價, 材料成本單價, 材料報價單價, 材料係數, 預設, D1, D2, D3) VALUES (N'{編號}', N'2', N'M{甲}', N'2', N'A2', N'', N'M', 5, 5, N'', 10, 50, 1, 2, 5, 8, 1, 0, 1, 1, 0)")
                          Try
-                             以管理員登入().合約報價單審核_tsm.PerformClick()
-                             處理訊息()
-                             Dim f = 審核
-                             f.關鍵字搜尋_tb.Text = 甲
-                             f.查詢_bt.PerformClick()
+                             Dim f = 開啟審核(甲)
                              Dim 寬 = f.合約_dgv.Width
                              Assert.True(f.合約_dgv.Visible)
                              點列(f.合約_dgv, 0)
@@ -518,11 +523,7 @@ Public Class 合約後續Tests
                              管理員執行(庫, $"INSERT INTO 合約報價明細表 (合約編號, 流水號, 料號, 排序, ITEM, DESCRIPTION, UNIT, QTY, 實際數量, REMARKS, [UNIT PRICE], AMOUNT, 工資成本單價, 工資報價單價, 材料成本單價, 材料報價單價, 材料係數) VALUES (N'{編號(i)}', N'1', N'', N'1', N'A{i}', N'燈具', N'PCS', 10, 10, N'', 0, 0, 0, 0, {50 * (i + 1)}, 0, 1)")
                          Next
                          Try
-                             以管理員登入().合約報價單審核_tsm.PerformClick()
-                             處理訊息()
-                             Dim f = 審核
-                             f.關鍵字搜尋_tb.Text = 甲
-                             f.查詢_bt.PerformClick()
+                             Dim f = 開啟審核(甲)
                              For i = 0 To 1
                                  點列(f.合約_dgv, 列(f.合約_dgv, "合約編號", 編號(i)))
                                  f.TabControl1.SelectedTab = f.工程合約報價明細_tc ' a user looks at the lines: their list is first shown now
@@ -543,11 +544,7 @@ Public Class 合約後續Tests
                          Dim 甲 = 唯一()
                          Dim 編號 = 新合約(甲)
                          Try
-                             以管理員登入().合約報價單審核_tsm.PerformClick()
-                             處理訊息()
-                             Dim f = 審核
-                             f.關鍵字搜尋_tb.Text = 甲
-                             f.查詢_bt.PerformClick()
+                             Dim f = 開啟審核(甲)
                              點列(f.合約_dgv, 0)
                              Assert.Equal(編號, f.合約編號_tb.Text)
                              Assert.Equal(0, f.報價總表_dgv.Rows.Count)
