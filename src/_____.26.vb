@@ -288,6 +288,7 @@ Partial Public Class 請購單核准
         已核准_dgv.Columns(10).Visible = False
         已核准_dgv.Columns(11).Visible = False
         已核准_dgv.Columns(6).FillWeight = 120
+        已核准_dgv.PerformLayout()
     End Sub
 
 
@@ -316,6 +317,7 @@ Partial Public Class 請購單核准
         作廢清單_dgv.Columns(10).Visible = False
         作廢清單_dgv.Columns(11).Visible = False
         作廢清單_dgv.Columns(6).FillWeight = 120
+        作廢清單_dgv.PerformLayout()
     End Sub
 #End Region
 

@@ -486,6 +486,9 @@ Partial Public Class 請購單核准
             未核准_dgv.Visible = False
             已作廢_lb.Visible = True
             作廢清單_dgv.Visible = True
+            ' Mono generates a bound list's columns again when it is first shown, so the list is bound
+            ' again once it is shown, which hides its hidden columns again.
+            Set_清單3()
             已核准_dgv.Visible = False
             已審核_lb.Visible = False
             請購明細_dgv.DataSource = Nothing
@@ -506,6 +509,7 @@ Partial Public Class 請購單核准
             已作廢_lb.Visible = False
             作廢清單_dgv.Visible = False
             已核准_dgv.Visible = True
+            Set_清單2() ' bound again once shown, as 作廢清單_dgv above
             已審核_lb.Visible = True
             請購明細_dgv.DataSource = Nothing
             請購單號_tb.Text = ""

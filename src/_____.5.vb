@@ -256,6 +256,11 @@ Partial Public Class 合約報價單
         合約_p.Visible = False
         使用計算機_ch.Checked = False
         SQL2 = ""
+        ' Mono generates a bound list's columns again when its handle is made (its page first shown),
+        ' which would undo the formatting done after binding, so these lists' handles are made first.
+        For Each 清單 As DataGridView In {報價明細表_dgv, 報價係數_dgv, 報價係數1_dgv, 試算表_dgv}
+            清單.Handle.ToString()
+        Next
         ' CInt throws if the level text is not numeric. Users at level 5 or below can stop or
         ' delete contracts.
         If CInt(登入人級別) > 5 Then

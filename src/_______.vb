@@ -3,6 +3,8 @@ Partial Public Class 合約報價單審核
 
 #Region "設定物件"
     Private Sub Set_合約報價係數()
+        ' The handle is made before binding, as in Set_合約報價明細表.
+        If Not 報價係數_dgv.IsHandleCreated Then 報價係數_dgv.Handle.ToString()
         報價係數_dgv.DataSource = Nothing
         ds16.Clear()
         報價係數_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
@@ -26,6 +28,8 @@ Partial Public Class 合約報價單審核
     End Sub
 
     Private Sub Set_合約報價總表()
+        ' The handle is made before binding, as in Set_合約報價明細表.
+        If Not 報價總表_dgv.IsHandleCreated Then 報價總表_dgv.Handle.ToString()
         報價總表_dgv.DataSource = Nothing
         ' Cleared before Fill, because Fill adds rows to a table that already exists instead of
         ' replacing it.
@@ -178,6 +182,7 @@ Partial Public Class 合約報價單審核
         Next
 
         報價明細表_dgv.Columns(0).Visible = False
+        報價明細表_dgv.PerformLayout()
         報價明細表_dgv.EditMode = DataGridViewEditMode.EditOnEnter
         報價明細表_dgv.Columns(1).ReadOnly = True
         報價明細表_dgv.Columns(2).ReadOnly = True

@@ -171,6 +171,7 @@ Partial Public Class 合約報價單
         End If
         報價明細表_dgv.Columns("S").Visible = 啟用批量選擇_ch.Checked
         報價明細表_dgv.Columns(0).Visible = False
+        報價明細表_dgv.PerformLayout()
         報價明細表_dgv.EditMode = DataGridViewEditMode.EditOnEnter
         For Each i As Integer In {1, 2, 4, 5, 6, 10, 11, 12, 14, 15, 16, 17}
             報價明細表_dgv.Columns(i).ReadOnly = True
@@ -308,6 +309,7 @@ Partial Public Class 合約報價單
             試算表_dgv.Columns(i + 2).FillWeight = 30
             試算表_dgv.Columns(i + 2).Visible = i <= 試算控制表_dgv.Rows.Count
         Next
+        試算表_dgv.PerformLayout()
         試算表_dgv.Columns("Total").ReadOnly = True
         試算表_dgv.Columns("Total").DefaultCellStyle.Format = "#,##0.##"
         試算表_dgv.EditMode = If(使用計算機_ch.Checked, DataGridViewEditMode.EditOnF2, DataGridViewEditMode.EditOnEnter)

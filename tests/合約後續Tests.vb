@@ -532,6 +532,7 @@ Public Class 合約後續Tests
                                  Assert.Equal(1, f.報價明細表_dgv.Rows.Count)
                                  Assert.Equal("A" & i, f.報價明細表_dgv.Rows(0).Cells("ITEM").Value.ToString)
                                  Assert.Equal(50 * (i + 1), CDec(f.報價明細表_dgv.Rows(0).Cells(5).Value)) ' material cost at the default rate 100
+                                 Assert.False(f.報價係數_dgv.Columns("流水號").Visible OrElse f.報價總表_dgv.Columns("流水號").Visible) ' hidden by the code, still hidden once shown
                              Next
                          Finally
                              關閉審核()

@@ -83,6 +83,7 @@ Public Class 請購Tests
                              Assert.DoesNotContain("PR-P9-A01", 列出(f.未核准_dgv))
                              Assert.Contains("PR-P9-A01", 列出(f.已核准_dgv))
                              f.已審核_rb.Checked = True
+                             Assert.False(f.已核准_dgv.Columns(3).Visible) ' hidden by the code, still hidden once the list is shown
                              執行(Sub() 點列(f.已核准_dgv, 0, "PR-P9-A01"))
                              Dim 表 = 列印內容(Sub() f.確認列印_bt.PerformClick())
                              Assert.Contains("PR-P9-A01", 表)
