@@ -91,6 +91,7 @@ Partial Public Class 請購單申請
         未核准_dgv.Columns(10).Visible = False
         未核准_dgv.Columns(11).Visible = False
         未核准_dgv.Columns(6).FillWeight = 120 '合約號
+        未核准_dgv.PerformLayout()
     End Sub
 
     ''' <summary>

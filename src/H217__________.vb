@@ -46,6 +46,7 @@ Partial Public Class 樣品採購單歷史檔案
         已核准_dgv.Columns(14).Visible = False
         已核准_dgv.Columns(15).Visible = False
         已核准_dgv.Columns(16).Visible = False
+        已核准_dgv.PerformLayout()
     End Sub
 
     Private Sub Set_清單2()
@@ -81,6 +82,7 @@ Partial Public Class 樣品採購單歷史檔案
         已作廢_dgv.Columns(14).Visible = False
         已作廢_dgv.Columns(15).Visible = False
         已作廢_dgv.Columns(16).Visible = False
+        已作廢_dgv.PerformLayout()
     End Sub
     Private Sub ComboBox2下拉表單資料載入()
         '調用SQL內容

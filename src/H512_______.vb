@@ -82,6 +82,7 @@ Public Class 盤盈盤損審核
         Me.清單_dgv.Columns(21).Visible = False
         Me.清單_dgv.Columns(22).Visible = False
         Me.清單_dgv.Columns(23).Visible = False
+        Me.清單_dgv.PerformLayout()
 
         ' Quantities show with thousands separators, for example 12345 shows as "12,345".
         Me.清單_dgv.Columns(7).DefaultCellStyle.Format = "#,##0"

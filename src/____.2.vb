@@ -72,6 +72,7 @@ Partial Public Class 附錄合約
                 合約_dgv.Columns("Project").Visible = False
             End If
         End If
+        合約_dgv.PerformLayout()
 
     End Sub
 
@@ -98,6 +99,7 @@ Partial Public Class 附錄合約
         合約附錄_dgv.Columns(5).Visible = False
         合約附錄_dgv.Columns(6).Visible = False
         合約附錄_dgv.Columns(7).FillWeight = 70
+        合約附錄_dgv.PerformLayout()
     End Sub
     '查詢選項
     Private Sub 甲方條件下拉清單讀取()

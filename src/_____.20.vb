@@ -105,6 +105,7 @@ Partial Public Class 採購單驗收
                 未入庫_dgv.Columns(16).Visible = False
             End If
         End If
+        未入庫_dgv.PerformLayout()
 
         ' Header labels are looked up only on the first row and when 規格庫抬頭指定 differs from the
         ' previous row, so rows grouped by that key cost one lookup per group. Unsorted rows still

@@ -80,6 +80,7 @@ Partial Public Class 請購單核准
                 請購明細_dgv.Columns(20).Visible = False
             End If
         End If
+        請購明細_dgv.PerformLayout()
         ' The labels are cleared so that a failed first lookup does not carry labels over from an
         ' earlier load.
         AAA1 = ""

@@ -262,6 +262,7 @@ Partial Public Class 請購單核准
         未核准_dgv.Columns(10).Visible = False
         未核准_dgv.Columns(11).Visible = False
         未核准_dgv.Columns(6).FillWeight = 120
+        未核准_dgv.PerformLayout()
     End Sub
 
     Private Sub Set_清單2()

@@ -494,6 +494,7 @@ Partial Public Class 合約報價單
                 物料規格_dgv.Columns(10).FillWeight = 80
                 物料規格_dgv.Columns(11).FillWeight = 80
             End If
+            物料規格_dgv.PerformLayout()
 
             物料規格_dgv.EditMode = DataGridViewEditMode.EditOnEnter
 

@@ -435,6 +435,7 @@ Partial Public Class 物料轉倉申請
         Next
         庫存_dgv.Columns(3).FillWeight = 200
         庫存_dgv.Columns(4).FillWeight = 200
+        庫存_dgv.PerformLayout()
         For i As Integer = 5 To 7
             庫存_dgv.Columns(i).DefaultCellStyle.Format = "#,##0"
             庫存_dgv.Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter

@@ -229,6 +229,7 @@ Public Class 合約執行進度
         合約清單_dgv.Columns("SOP6/驗收").FillWeight = 20
         合約清單_dgv.Columns("SOP7/保固").FillWeight = 20
         合約清單_dgv.Columns("SOP8/結案").FillWeight = 20
+        合約清單_dgv.PerformLayout()
         ' These casts, and the Bitmaps stored in the loop, need the query to return the SOP
         ' columns as an image or binary type so the grid creates DataGridViewImageColumns. Any
         ' other column type makes the cast throw.

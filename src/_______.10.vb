@@ -332,6 +332,7 @@ Partial Public Class 採購單歷史檔案
         已核准_dgv.Columns(17).Visible = False
         已核准_dgv.Columns(18).Visible = False
         已核准_dgv.Columns(19).Visible = False
+        已核准_dgv.PerformLayout()
 
     End Sub
 
@@ -375,6 +376,7 @@ Partial Public Class 採購單歷史檔案
         已作廢_dgv.Columns(14).Visible = False
         已作廢_dgv.Columns(15).Visible = False
         已作廢_dgv.Columns(16).Visible = False
+        已作廢_dgv.PerformLayout()
     End Sub
 
 #End Region

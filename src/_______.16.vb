@@ -163,6 +163,7 @@ Partial Public Class 樣品採購單編輯
         請購單_dgv.Columns(5).Visible = False
         請購單_dgv.Columns(6).Visible = False
         請購單_dgv.Columns(7).Visible = False
+        請購單_dgv.PerformLayout()
     End Sub
     ''' <summary>
     ''' Loads the order list, where only column 0 stays visible.
@@ -196,6 +197,7 @@ Partial Public Class 樣品採購單編輯
         採購單_dgv.Columns(13).Visible = False
         採購單_dgv.Columns(14).Visible = False
         採購單_dgv.Columns(15).Visible = False
+        採購單_dgv.PerformLayout()
     End Sub
     ''' <summary>
     ''' This repeats the total part of Set_明細清單 without touching prices or flags. The totals are

@@ -70,6 +70,7 @@ Partial Public Class 採購單驗收
         已核准_dgv.Columns(13).Visible = False
         已核准_dgv.Columns(14).Visible = False
         已核准_dgv.Columns(15).Visible = False
+        已核准_dgv.PerformLayout()
 
     End Sub
 

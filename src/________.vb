@@ -137,6 +137,7 @@ Partial Public Class 合約文件簽回存檔
             合約_dgv.Columns("其他文件").Visible = False
             合約_dgv.Columns("簽回檔圖庫").Visible = False
         End If
+        合約_dgv.PerformLayout()
 
     End Sub
 

@@ -182,6 +182,7 @@ Partial Public Class 合約報價單
         For i As Integer = 6 To 報價明細表1_dgv.Columns.Count - 1
             報價明細表1_dgv.Columns(i).Visible = (i = 6)
         Next
+        報價明細表1_dgv.PerformLayout()
         報價明細表_dgv_物料顯示()
         啟動運算 = True
         報價明細表_dgv_自動計算()
@@ -224,6 +225,7 @@ Partial Public Class 合約報價單
         報價明細表2_dgv.Columns(1).Visible = False
         報價明細表2_dgv.Columns(0).FillWeight = 30
         報價明細表2_dgv.Columns(3).FillWeight = 200
+        報價明細表2_dgv.PerformLayout()
     End Sub
 
     Private Sub Set_報價明細表_dgv_利潤表關閉()
@@ -377,6 +379,7 @@ Partial Public Class 合約報價單
         物料清單_dgv.Columns("群組碼").Visible = False
         物料清單_dgv.Columns("料號原則").Visible = False
         If 物料清單_dgv.Columns.Contains("圖檔") Then 物料清單_dgv.Columns("圖檔").Visible = False
+        物料清單_dgv.PerformLayout()
         物料清單_dgv.ReadOnly = True
     End Sub
 

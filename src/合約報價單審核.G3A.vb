@@ -206,6 +206,7 @@ Partial Public Class 合約報價單審核
             合約_dgv.BringToFront()
         End If
         If 合約_dgv.Columns.Contains("工程名稱_中") Then 合約_dgv.Columns("工程名稱_中").Visible = 放大
+        合約_dgv.PerformLayout()
     End Sub
     Private Sub 合約編號1_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 合約編號1_cb.SelectedIndexChanged, 工程期1_ch.SelectedIndexChanged
         PA = 關鍵字搜尋_tb.Text

@@ -39,6 +39,7 @@ Partial Public Class 合約文件簽回存檔
         For Each 欄 As String In {"工程名稱_中", "客戶名稱", "工程名稱_英", "報價簽回", "合約簽回", "請款簽回", "執行驗收", "驗收簽回", "開始保固", "保固簽回", "其他文件", "簽回檔圖庫"}
             If 合約_dgv.Columns.Contains(欄) Then 合約_dgv.Columns(欄).Visible = 放大
         Next
+        合約_dgv.PerformLayout()
     End Sub
 
 #Region "圖庫資料庫狀態視窗"

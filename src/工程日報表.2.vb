@@ -162,6 +162,7 @@ Partial Public Class 工程日報表
             清單_dgv.Columns(i).Visible = False
         Next
         清單_dgv.Columns(4).FillWeight = 250
+        清單_dgv.PerformLayout()
         頁數 = Math.Max(1, CInt(Math.Ceiling(清單_dgv.Rows.Count / 4)))
         頁數_lb.Text = "/ " & 頁數
         目前頁數_nud.Maximum = 頁數

@@ -388,6 +388,7 @@ Partial Public Class 工程項目BOM表
         物料清單_dgv.Columns(3).Visible = False
         物料清單_dgv.Columns(4).Visible = False
         物料清單_dgv.Columns(1).Visible = 詳細資料2_ch.Checked
+        物料清單_dgv.PerformLayout()
         If 物料清單_dgv.Columns.Contains("圖檔") Then
             CType(物料清單_dgv.Columns("圖檔"), DataGridViewImageColumn).ImageLayout = DataGridViewImageCellLayout.Zoom
         End If
@@ -494,6 +495,7 @@ Partial Public Class 工程項目BOM表
             物料規格_dgv.Columns(i).Visible = (i < 4 + 欄數)
             If i < 4 + 欄數 Then 物料規格_dgv.Columns(i).FillWeight = 640 / 欄數
         Next
+        物料規格_dgv.PerformLayout()
         物料規格_dgv.EditMode = DataGridViewEditMode.EditOnEnter
         For i = 0 To 11
             物料規格_dgv.Columns(i).ReadOnly = True
@@ -555,6 +557,7 @@ Partial Public Class 工程項目BOM表
         合約_dgv.Columns("合約編號").FillWeight = 160
         合約_dgv.Columns("工程").FillWeight = 300
         合約_dgv.Columns("工程").Visible = 放大
+        合約_dgv.PerformLayout()
     End Sub
 
     Private Sub 查詢_bt_Click(sender As Object, e As EventArgs) Handles 查詢_bt.Click
@@ -579,6 +582,7 @@ Partial Public Class 工程項目BOM表
             放大 = True
         End If
         If 合約_dgv.Columns.Contains("工程") Then 合約_dgv.Columns("工程").Visible = 放大
+        合約_dgv.PerformLayout()
         合約_dgv.BringToFront()
     End Sub
 
@@ -616,6 +620,7 @@ Partial Public Class 工程項目BOM表
             c.Visible = {"選擇", "排序", "ITEM", "DESCRIPTION", "UNIT", "QTY", "料號"}.Contains(c.Name)
         Next
         報價明細表_dgv.Columns("DESCRIPTION").FillWeight = 300
+        報價明細表_dgv.PerformLayout()
         選取主項_tb.Text = ""
     End Sub
 

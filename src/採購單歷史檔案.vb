@@ -24,6 +24,7 @@ Partial Public Class 採購單歷史檔案
             Dim 圖 As DataGridViewImageColumn = 明細_dgv.Columns("Image")
             圖.ImageLayout = DataGridViewImageCellLayout.Zoom
         End If
+        明細_dgv.PerformLayout()
         明細_dgv.ReadOnly = True
         For i As Integer = 0 To 明細_dgv.Rows.Count - 1
             Dim 抬頭(7) As String

@@ -70,6 +70,7 @@ Partial Public Class 請購單申請
         For c As Integer = 8 To 19
             請購明細_dgv.Columns(c).Visible = False
         Next
+        請購明細_dgv.PerformLayout()
         請購明細_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         If 請購明細_dgv.Columns.Count > 20 Then
             Dim 圖 As DataGridViewImageColumn = 請購明細_dgv.Columns("圖檔")
@@ -141,6 +142,7 @@ Partial Public Class 請購單申請
             物料規格_dgv.Columns(c).Visible = c <= Val(Mid(KKK2, 5)) + 3
             物料規格_dgv.Columns(c).ReadOnly = True
         Next
+        物料規格_dgv.PerformLayout()
         物料規格_dgv.Columns(2).ReadOnly = True
         物料規格_dgv.EditMode = DataGridViewEditMode.EditOnEnter
         For j As Integer = 0 To 物料規格_dgv.Rows.Count - 1

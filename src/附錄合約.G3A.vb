@@ -62,6 +62,7 @@ Partial Public Class 附錄合約
             合約_dgv.BringToFront()
         End If
         If 合約_dgv.Columns.Contains(欄) Then 合約_dgv.Columns(欄).Visible = 放大
+        合約_dgv.PerformLayout()
     End Sub
 
     Private Sub 合約_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 合約_dgv.CellClick
