@@ -297,6 +297,7 @@ Partial Public Class 合約請款單
             放大 = True
             合約_dgv.Columns.Item("工程名稱_中").Visible = True
         End If
+        合約_dgv.PerformLayout()
     End Sub
 
     ''' <summary>

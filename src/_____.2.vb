@@ -180,6 +180,7 @@ Partial Public Class 工程材料表
             放大 = True
             合約_dgv.Columns.Item("工程名稱_中").Visible = True
         End If
+        合約_dgv.PerformLayout()
         合約_dgv.BringToFront()
     End Sub
 

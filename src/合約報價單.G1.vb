@@ -842,6 +842,7 @@ Partial Public Class 合約報價單
         合約_dgv.Width += If(放大, 400, -400)
         If 合約_dgv.Visible Then 合約_dgv.BringToFront()
         If 合約_dgv.Columns.Contains("工程名稱_中") Then 合約_dgv.Columns("工程名稱_中").Visible = 放大
+        合約_dgv.PerformLayout()
     End Sub
 
     Private Sub 側邊欄切換(ByVal 顯示 As Panel, ByVal 選項 As CheckBox)

@@ -46,6 +46,7 @@ Partial Public Class 合約請款單
         For i As Integer = 0 To 合約附錄_dgv.Columns.Count - 1
             合約附錄_dgv.Columns(i).Visible = (i = 1 Or i = 3)
         Next
+        合約附錄_dgv.PerformLayout()
         合約附錄_dgv.Columns(3).DefaultCellStyle.Format = "#,##0"
     End Sub
 
