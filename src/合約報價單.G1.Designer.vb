@@ -633,43 +633,37 @@ Partial Class 合約報價單
         Me.物料_ch.Size = New System.Drawing.Size(59, 20)
         Me.物料_ch.TabIndex = 2003
         Me.物料_ch.Text = "           "
-        Me.存檔_tb.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.存檔_tb.Location = New System.Drawing.Point(1010, 1)
+        Me.存檔_tb.Location = New System.Drawing.Point(251, 38)
         Me.存檔_tb.Name = "存檔_tb"
         Me.存檔_tb.Size = New System.Drawing.Size(60, 24)
         Me.存檔_tb.TabIndex = 2004
         Me.存檔_tb.Text = "存檔"
         Me.存檔_tb.UseVisualStyleBackColor = True
-        Me.刪除合約_bt.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.刪除合約_bt.Location = New System.Drawing.Point(1073, 1)
+        Me.刪除合約_bt.Location = New System.Drawing.Point(314, 38)
         Me.刪除合約_bt.Name = "刪除合約_bt"
         Me.刪除合約_bt.Size = New System.Drawing.Size(75, 24)
         Me.刪除合約_bt.TabIndex = 2005
         Me.刪除合約_bt.Text = "刪除合約"
         Me.刪除合約_bt.UseVisualStyleBackColor = True
-        Me.合約改版_bt.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.合約改版_bt.Location = New System.Drawing.Point(1151, 1)
+        Me.合約改版_bt.Location = New System.Drawing.Point(392, 38)
         Me.合約改版_bt.Name = "合約改版_bt"
         Me.合約改版_bt.Size = New System.Drawing.Size(75, 24)
         Me.合約改版_bt.TabIndex = 2006
         Me.合約改版_bt.Text = "合約改版"
         Me.合約改版_bt.UseVisualStyleBackColor = True
-        Me.列印成EXCEL_bt.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.列印成EXCEL_bt.Location = New System.Drawing.Point(1229, 1)
+        Me.列印成EXCEL_bt.Location = New System.Drawing.Point(918, 5)
         Me.列印成EXCEL_bt.Name = "列印成EXCEL_bt"
         Me.列印成EXCEL_bt.Size = New System.Drawing.Size(100, 24)
         Me.列印成EXCEL_bt.TabIndex = 2007
         Me.列印成EXCEL_bt.Text = "列印成EXCEL"
         Me.列印成EXCEL_bt.UseVisualStyleBackColor = True
-        Me.查閱文件_bt.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.查閱文件_bt.Location = New System.Drawing.Point(1332, 1)
+        Me.查閱文件_bt.Location = New System.Drawing.Point(1021, 5)
         Me.查閱文件_bt.Name = "查閱文件_bt"
         Me.查閱文件_bt.Size = New System.Drawing.Size(75, 24)
         Me.查閱文件_bt.TabIndex = 2008
         Me.查閱文件_bt.Text = "查閱文件"
         Me.查閱文件_bt.UseVisualStyleBackColor = True
-        Me.彙總存檔_bt.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.彙總存檔_bt.Location = New System.Drawing.Point(1410, 1)
+        Me.彙總存檔_bt.Location = New System.Drawing.Point(1099, 5)
         Me.彙總存檔_bt.Name = "彙總存檔_bt"
         Me.彙總存檔_bt.Size = New System.Drawing.Size(75, 24)
         Me.彙總存檔_bt.TabIndex = 2009
@@ -2977,12 +2971,12 @@ Partial Class 合約報價單
         Me.Panel6.Controls.Add(Me.Label73)
         Me.Panel6.Controls.Add(Me.複製轉移_bt)
         Me.Controls.Add(Me.物料_ch)
-        Me.Controls.Add(Me.存檔_tb)
-        Me.Controls.Add(Me.刪除合約_bt)
-        Me.Controls.Add(Me.合約改版_bt)
-        Me.Controls.Add(Me.列印成EXCEL_bt)
-        Me.Controls.Add(Me.查閱文件_bt)
-        Me.Controls.Add(Me.彙總存檔_bt)
+        Me.建立合約資料_tc.Controls.Add(Me.存檔_tb)
+        Me.建立合約資料_tc.Controls.Add(Me.刪除合約_bt)
+        Me.建立合約資料_tc.Controls.Add(Me.合約改版_bt)
+        Me.建立合約資料_tc.Controls.Add(Me.列印成EXCEL_bt)
+        Me.建立合約資料_tc.Controls.Add(Me.查閱文件_bt)
+        Me.建立合約資料_tc.Controls.Add(Me.彙總存檔_bt)
     End Sub
 
 End Class
