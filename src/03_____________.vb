@@ -12,8 +12,7 @@ Partial Public Class 營運成本收支決算表
     Private Sub 月3_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月3_dgv.RowPostPaint
         ' Blue marks a change in column 1, whatever column 2 holds. Red marks a change in column 2
         ' within the same column-1 group.
-        Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
-        Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
+        Using myPen As Pen = New Pen(Drawing.Color.Blue, 2), myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no following row to compare with. Reading row e.RowIndex + 1 for it
         ' would fall outside the grid, so it never gets a separator.
         If e.RowIndex = 月3_dgv.Rows.Count - 1 Then
@@ -75,6 +74,7 @@ Partial Public Class 營運成本收支決算表
             Dim x As Integer = rowHeaderWidth + 月3_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 月3_dgv.HorizontalScrollingOffset
             e.Graphics.DrawLine(myPen, rowHeaderWidth, y, x, y)
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -82,8 +82,7 @@ Partial Public Class 營運成本收支決算表
     ''' column 2 change, recolour when both match.
     ''' </summary>
     Private Sub 月4_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月4_dgv.RowPostPaint
-        Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
-        Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
+        Using myPen As Pen = New Pen(Drawing.Color.Blue, 2), myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
         If e.RowIndex = 月4_dgv.Rows.Count - 1 Then
             Exit Sub
@@ -124,14 +123,14 @@ Partial Public Class 營運成本收支決算表
             Dim x As Integer = rowHeaderWidth + 月4_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 月4_dgv.HorizontalScrollingOffset
             e.Graphics.DrawLine(myPen, rowHeaderWidth, y, x, y)
         End If
+        End Using
     End Sub
 
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月5_dgv.
     ''' </summary>
     Private Sub 月5_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月5_dgv.RowPostPaint
-        Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
-        Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
+        Using myPen As Pen = New Pen(Drawing.Color.Blue, 2), myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
         If e.RowIndex = 月5_dgv.Rows.Count - 1 Then
             Exit Sub
@@ -172,14 +171,14 @@ Partial Public Class 營運成本收支決算表
             Dim x As Integer = rowHeaderWidth + 月5_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 月5_dgv.HorizontalScrollingOffset
             e.Graphics.DrawLine(myPen, rowHeaderWidth, y, x, y)
         End If
+        End Using
     End Sub
 
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月6_dgv.
     ''' </summary>
     Private Sub 月6_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月6_dgv.RowPostPaint
-        Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
-        Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
+        Using myPen As Pen = New Pen(Drawing.Color.Blue, 2), myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
         If e.RowIndex = 月6_dgv.Rows.Count - 1 Then
             Exit Sub
@@ -220,14 +219,14 @@ Partial Public Class 營運成本收支決算表
             Dim x As Integer = rowHeaderWidth + 月6_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 月6_dgv.HorizontalScrollingOffset
             e.Graphics.DrawLine(myPen, rowHeaderWidth, y, x, y)
         End If
+        End Using
     End Sub
 
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月7_dgv.
     ''' </summary>
     Private Sub 月7_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月7_dgv.RowPostPaint
-        Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
-        Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
+        Using myPen As Pen = New Pen(Drawing.Color.Blue, 2), myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
         If e.RowIndex = 月7_dgv.Rows.Count - 1 Then
             Exit Sub
@@ -268,14 +267,14 @@ Partial Public Class 營運成本收支決算表
             Dim x As Integer = rowHeaderWidth + 月7_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 月7_dgv.HorizontalScrollingOffset
             e.Graphics.DrawLine(myPen, rowHeaderWidth, y, x, y)
         End If
+        End Using
     End Sub
 
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月8_dgv.
     ''' </summary>
     Private Sub 月8_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月8_dgv.RowPostPaint
-        Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
-        Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
+        Using myPen As Pen = New Pen(Drawing.Color.Blue, 2), myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
         If e.RowIndex = 月8_dgv.Rows.Count - 1 Then
             Exit Sub
@@ -316,14 +315,14 @@ Partial Public Class 營運成本收支決算表
             Dim x As Integer = rowHeaderWidth + 月8_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 月8_dgv.HorizontalScrollingOffset
             e.Graphics.DrawLine(myPen, rowHeaderWidth, y, x, y)
         End If
+        End Using
     End Sub
 
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月9_dgv.
     ''' </summary>
     Private Sub 月9_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月9_dgv.RowPostPaint
-        Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
-        Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
+        Using myPen As Pen = New Pen(Drawing.Color.Blue, 2), myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
         If e.RowIndex = 月9_dgv.Rows.Count - 1 Then
             Exit Sub
@@ -364,14 +363,14 @@ Partial Public Class 營運成本收支決算表
             Dim x As Integer = rowHeaderWidth + 月9_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 月9_dgv.HorizontalScrollingOffset
             e.Graphics.DrawLine(myPen, rowHeaderWidth, y, x, y)
         End If
+        End Using
     End Sub
 
     ''' <summary>
     ''' Same rules as 月3_dgv_RowPostPaint, applied to 月10_dgv.
     ''' </summary>
     Private Sub 月10_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月10_dgv.RowPostPaint
-        Dim myPen As Pen = New Pen(Drawing.Color.Blue, 2)
-        Dim myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
+        Using myPen As Pen = New Pen(Drawing.Color.Blue, 2), myPen1 As Pen = New Pen(Drawing.Color.Red, 2)
         ' The last row has no successor to compare with, so it is skipped.
         If e.RowIndex = 月10_dgv.Rows.Count - 1 Then
             Exit Sub
@@ -412,6 +411,7 @@ Partial Public Class 營運成本收支決算表
             Dim x As Integer = rowHeaderWidth + 月10_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 月10_dgv.HorizontalScrollingOffset
             e.Graphics.DrawLine(myPen, rowHeaderWidth, y, x, y)
         End If
+        End Using
     End Sub
 
 End Class
