@@ -44,8 +44,11 @@ Partial Public Class 合約報價單
     Private Sub 數值1_tb_TextChanged(sender As Object, e As EventArgs) Handles 數值1_tb.TextChanged
         結果_tb.Text = 數值1_tb.Text
 
+        Dim 數值1 As Decimal
         If 數值1_tb.Text <> "" Then
-            NUD_01.Value = 數值1_tb.Text
+            If Decimal.TryParse(數值1_tb.Text, System.Globalization.NumberStyles.Any, System.Globalization.CultureInfo.CurrentCulture, 數值1) Then
+                NUD_01.Value = 數值1
+            End If
         Else
             NUD_01.Value = 0
         End If
@@ -73,12 +76,13 @@ Partial Public Class 合約報價單
     End Sub
     Private Sub 結果_tb_TextChanged(sender As Object, e As EventArgs) Handles 結果_tb.TextChanged
         ' Only numeric text is passed on to NUD_03.
+        Dim 結果 As Decimal
         If IsNumeric(結果_tb.Text) Then
-            If 結果_tb.Text <> "" Then
-                NUD_03.Value = 結果_tb.Text
-            Else
-                NUD_03.Value = 0
+            If Decimal.TryParse(結果_tb.Text, System.Globalization.NumberStyles.Any, System.Globalization.CultureInfo.CurrentCulture, 結果) Then
+                NUD_03.Value = 結果
             End If
+        ElseIf 結果_tb.Text = "" Then
+            NUD_03.Value = 0
         End If
     End Sub
     Private Sub 等於_bt_Click(sender As Object, e As EventArgs) Handles 等於_bt.Click
