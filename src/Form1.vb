@@ -147,9 +147,10 @@ Public Class 公司組織結構
     Private Sub 組織圖_tv_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles 組織圖_tv.AfterSelect
         Dim str2 As String
         ' Mid is 1-based, so this reads the 5th character of the node text. Department nodes are
-        ' told apart by 部 there. Any other text, including text shorter than 5 characters (Mid
-        ' then returns ""), is handled as a staff name.
+        ' told apart by 部 there; the top company node is handled the same way. Any other text,
+        ' including text shorter than 5 characters (Mid then returns ""), is handled as a staff name.
         str2 = Mid(e.Node.Text, 5, 1)
+        If e.Node.Parent Is Nothing Then str2 = "部"
 
         Select Case str2
             Case "部"
@@ -172,6 +173,7 @@ Public Class 公司組織結構
         Dim str2 As String
         ' Same test as the department tree, but 處 is expected at the 6th character.
         str2 = Mid(e.Node.Text, 6, 1)
+        If e.Node.Parent Is Nothing Then str2 = "處"
 
         Select Case str2
             Case "處"
@@ -192,6 +194,7 @@ Public Class 公司組織結構
         Dim str2 As String
         ' Here 課 is expected at the 7th character.
         str2 = Mid(e.Node.Text, 7, 1)
+        If e.Node.Parent Is Nothing Then str2 = "課"
 
         Select Case str2
             Case "課"
@@ -212,6 +215,7 @@ Public Class 公司組織結構
         Dim str2 As String
         ' Here 組 is expected at the 8th character.
         str2 = Mid(e.Node.Text, 8, 1)
+        If e.Node.Parent Is Nothing Then str2 = "組"
 
         Select Case str2
             Case "組"
