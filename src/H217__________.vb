@@ -363,6 +363,7 @@ Partial Public Class 樣品採購單歷史檔案
             總金額_tb.Text = Val(總金額_tb.Text) + 明細_dgv.Rows(i).Cells(表頭(27)).Value
         Next
         總金額_tb.Text = Format(Val(總金額_tb.Text), "#,##0")
+        總金額計算()
     End Sub
 
     Private Sub 已核准_dgv_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles 已核准_dgv.CellContentClick
@@ -425,8 +426,12 @@ Partial Public Class 樣品採購單歷史檔案
         Set_明細清單()
 
         '生成二維條碼 
+        Dim 舊圖1 As Image = QRCode_pb.Image
+        Dim 舊圖2 As Image = QRCode2_pb.Image
         QRCode_pb.Image = Nothing
         QRCode2_pb.Image = Nothing
+        If 舊圖1 IsNot Nothing Then 舊圖1.Dispose()
+        If 舊圖2 IsNot Nothing Then 舊圖2.Dispose()
         ' New bitmaps, sized to the picture boxes, keep earlier codes from being drawn over.
         QRCode_pb.Image = New Bitmap(QRCode_pb.Width, QRCode_pb.Height)
         QRCode2_pb.Image = New Bitmap(QRCode2_pb.Width, QRCode2_pb.Height)
@@ -439,6 +444,8 @@ Partial Public Class 樣品採購單歷史檔案
         QRCODE.Type = DotNetBarcode.Types.QRCode '表示QR'二維碼類型'條碼型態選擇(QR CODE)
         QRCODE.QRQuitZone = 0
         QRCODE.QRWriteBar(驗證碼1_tb.Text, 0, 0, 4, g2)
+        g.Dispose()
+        g2.Dispose()
         '畫出條碼之尺寸大小 
         QRCode_pb.SizeMode = PictureBoxSizeMode.Zoom
         QRCode2_pb.SizeMode = PictureBoxSizeMode.Zoom
