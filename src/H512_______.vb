@@ -734,7 +734,7 @@ Public Class 盤盈盤損審核
     End Sub
 
     Private Sub 清單_dgv_RowPostPaint(ByVal sender As Object, ByVal e As DataGridViewRowPostPaintEventArgs) Handles 清單_dgv.RowPostPaint
-        Dim LinePen As New Pen(Color.Blue, 2)
+        Using LinePen As New Pen(Color.Blue, 2)
         ' The last row has no next row to compare with, so it gets no separator.
         If e.RowIndex = (清單_dgv.Rows.Count - 1) Then Exit Sub
 
@@ -755,6 +755,7 @@ Public Class 盤盈盤損審核
         Else
             Exit Sub
         End If
+        End Using
     End Sub
 
     Private Sub 同級別全資料_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 同級別全資料_ch.CheckedChanged
