@@ -50,20 +50,19 @@ Partial Public Class HX_VALMELOR_ERP_SYS
 
         Dim width_count As Integer = auto_width / auto_pl_width
 
-        ' Number of entries per column. In VB, / returns a Double, and assigning it to an Integer
-        ' rounds to the nearest whole number (halves go to even) instead of truncating. A 300 px
-        ' panel gives 300 / 29 = 10.34, so 10 rows. A 310 px panel gives 10.69, so 11 rows, and
-        ' that last row starts at 290 and ends at 320, below the panel's bottom edge.
+        ' Number of entries per column. In VB, \ is integer division and drops any fraction, so
+        ' only whole rows are counted. A 300 px panel gives 300 \ 29 = 10 rows, and a 310 px
+        ' panel also gives 10 rows, the last starting at 261.
         Dim hight_count As Integer
 
 
         If 系統語言 = "繁體中文" Then
 
-            hight_count = auto_hei / pl_H
+            hight_count = auto_hei \ pl_H
         Else
 
 
-            hight_count = auto_hei / pl_H + 0
+            hight_count = auto_hei \ pl_H + 0
 
         End If
 
