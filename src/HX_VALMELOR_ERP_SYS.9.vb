@@ -206,8 +206,7 @@ Partial Public Class HX_VALMELOR_ERP_SYS
         ' 使用text檔直接抓取
         Dim liveStrPath As String = strAppPath & "\LIVE.txt" '欲寫入之txt路徑
 
-        ' Write failures are swallowed. The file may then be missing or empty, and the launch
-        ' below still goes ahead.
+        ' A write failure is reported and the launch below is skipped.
         Try
             Using fs As New IO.FileStream(liveStrPath, IO.FileMode.Append)  '追加
                 ' Encoding.Default is the system ANSI code page on .NET Framework.
@@ -219,6 +218,8 @@ Partial Public Class HX_VALMELOR_ERP_SYS
                 End Using
             End Using
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         Dim userStrPath As String = strAppPath & "\USER.txt" '欲寫入之txt路徑
@@ -233,6 +234,8 @@ Partial Public Class HX_VALMELOR_ERP_SYS
                 End Using
             End Using
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         ' The copy on the Desktop takes precedence over the one in the application folder.
