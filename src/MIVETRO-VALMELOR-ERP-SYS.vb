@@ -19,7 +19,7 @@ Partial Public Class 系統權限預設表
     ''' </summary>
     Private Sub 職稱_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 清單1_dgv.RowPostPaint
 
-        Dim pen As New Pen(Color.Blue, 2)
+        Using pen As New Pen(Color.Blue, 2)
 
         If e.RowIndex = 清單1_dgv.Rows.Count - 1 Then Exit Sub
 
@@ -49,6 +49,8 @@ Partial Public Class 系統權限預設表
             Next
 
         End If
+
+        End Using
 
     End Sub
 #End Region
