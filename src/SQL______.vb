@@ -14,7 +14,7 @@ Module SQL_跨介面共用
 
     Friend Sub SQL_倉儲明細表_備註修改_使用位置1()
         ConnOpen()
-        SQL1 = "UPDATE 倉儲明細表 SET 備註 = N'" & PA & "' WHERE (資料流水號 = N'" & PA1 & "')"
+        SQL1 = "UPDATE 倉儲明細表 SET 備註 = N'" & Replace(PA, "'", "''") & "' WHERE (資料流水號 = N'" & PA1 & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -122,7 +122,7 @@ Module SQL_跨介面共用
 
     Friend Sub SQL_供應商資料表_公司名_下拉用()
         ConnOpen()
-        SQL1 = "SELECT 公司名 FROM 供應商資料表 WHERE 供應商簡稱 LIKE N'%" & PA & "%' ORDER BY 公司名"
+        SQL1 = "SELECT 公司名 FROM 供應商資料表 WHERE 供應商簡稱 LIKE N'%" & Replace(PA, "'", "''") & "%' ORDER BY 公司名"
         CmdSet_For_dr()
     End Sub
 
@@ -216,7 +216,7 @@ Module SQL_跨介面共用
 
     Friend Sub SQL_倉儲明細表_備註修改()
         ConnOpen()
-        SQL1 = "UPDATE 倉儲明細表 SET 備註 = N'" & PA10 & "' WHERE (資料流水號 LIKE N'" & PA11 & "')"
+        SQL1 = "UPDATE 倉儲明細表 SET 備註 = N'" & Replace(PA10, "'", "''") & "' WHERE (資料流水號 LIKE N'" & PA11 & "')"
         CmdSet_For_dr()
     End Sub
     Friend Sub SQL_倉儲明細表_確認單據是否申請()
@@ -285,7 +285,7 @@ Module SQL_跨介面共用
 
     Friend Sub SQL_倉儲明細表_備註修改_使用位置()
         ConnOpen()
-        SQL1 = "UPDATE 倉儲明細表 SET 備註 = N'" & PA10 & "', 使用位置 = N'" & PA11 & "' WHERE (資料流水號 = N'" & PA12 & "')"
+        SQL1 = "UPDATE 倉儲明細表 SET 備註 = N'" & Replace(PA10, "'", "''") & "', 使用位置 = N'" & PA11 & "' WHERE (資料流水號 = N'" & PA12 & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -345,7 +345,7 @@ Module SQL_跨介面共用
 
     Friend Sub SQL_建築物料請購單申請_存檔()
         ConnOpen()
-        SQL1 = "UPDATE 請購單明細表 SET 備註 = N'" & PA1 & "', 數量 = N'" & NU1 & "', 單位 = N'" & PA2 & "', 用途 = N'" & PA3 & "'
+        SQL1 = "UPDATE 請購單明細表 SET 備註 = N'" & Replace(PA1, "'", "''") & "', 數量 = N'" & NU1 & "', 單位 = N'" & Replace(PA2, "'", "''") & "', 用途 = N'" & Replace(PA3, "'", "''") & "'
                    WHERE (請購單號 LIKE N'" & PA4 & "' AND 項次 LIKE N'" & PA5 & "')"
         CmdSet_For_dr()
     End Sub
@@ -659,7 +659,7 @@ Module SQL_跨介面共用
         SQL1 = "SELECT    物料編碼庫.群組碼 AS No, 物料編碼庫.料號原則 AS PN_Bagian, 物料編碼庫.原則說明 AS Pernyataan_Prinsip, 物料編碼庫.群組碼, 
                           物料編碼庫.料號原則, 物料編碼庫.單位 AS [" + 表頭(16) + "] " + 低網 + "
                 FROM      物料編碼庫 INNER JOIN 物料圖庫 ON 物料編碼庫.群組碼 = 物料圖庫.群組碼 AND 物料編碼庫.料號原則 = 物料圖庫.料號原則
-                WHERE     物料編碼庫.群組碼 LIKE N'%" & PA & "%' OR 物料編碼庫.料號原則 LIKE N'%" & PA & "%' OR 物料編碼庫.原則說明 LIKE N'%" & PA & "%'
+                WHERE     物料編碼庫.群組碼 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 物料編碼庫.料號原則 LIKE N'%" & Replace(PA, "'", "''") & "%' OR 物料編碼庫.原則說明 LIKE N'%" & Replace(PA, "'", "''") & "%'
                 ORDER BY  Pernyataan_Prinsip, PN_Bagian"
     End Sub
 

@@ -232,8 +232,10 @@ Public Class 請購Tests
                              Assert.Equal(2, f.請購明細_dgv.Rows.Count)
                              Assert.Equal("P9倉", f.指定倉庫_cb.Text)
                              f.請購明細_dgv.Rows(1).Cells(表頭(15)).Value = 9
+                             f.請購明細_dgv.Rows(1).Cells(表頭(14)).Value = "Bob's crew"
                              Assert.Equal("已存檔", 執行(Sub() f.存檔_bt.PerformClick()))
                              Assert.Contains("9", 查("SELECT 數量 FROM 請購單明細表 WHERE 請購單號 = N'PR-P9-E01' AND 項次 = N'02'"))
+                             Assert.Contains("Bob's crew", 查("SELECT 備註 FROM 請購單明細表 WHERE 請購單號 = N'PR-P9-E01' AND 項次 = N'02'"))
                              執行(Sub() 點列(f.請購明細_dgv, 1, "01"))
                              Assert.Equal("01", f.項次_tb.Text)
                              Assert.Equal("已刪除", 執行(Sub() f.刪除請購單上點選資料_bt.PerformClick()))
