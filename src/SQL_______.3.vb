@@ -2,6 +2,10 @@ Imports System.Data.SqlClient
 
 Module SQL_公司章程管理
 
+    Private Function SqlText(ByVal s As String) As String
+        Return Replace(s, "'", "''")
+    End Function
+
     Friend Sub SQL_聯絡函圖片最後一筆編號查詢()
         ConnOpen_工程圖庫SQL()
         SQL1 = "SELECT 項次 FROM 聯絡函圖片 WHERE 聯絡單號 LIKE '" & PA1 & "'  ORDER BY 項次 DESC"
@@ -11,7 +15,7 @@ Module SQL_公司章程管理
     Friend Sub SQL_聯絡函圖片入系統()
         ConnOpen_工程圖庫SQL()
         SQL1 = "INSERT INTO 聯絡函圖片 (聯絡單號, 項次, 圖片) SELECT N'" & PA1 & "', N'" & PA2 & "', 
-                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & PA3 & PA4 & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & SqlText(IO.Path.GetFileName(PA3 & PA4)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
     End Sub
 
@@ -83,16 +87,16 @@ Module SQL_公司章程管理
 
     Friend Sub SQL_部門聯絡函_修改聯絡事項()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 部門聯絡函 SET  聯絡部門 = N'" & PA2 & "', 執行部門 = N'" & PA3 & "', 聯絡人 = N'" & PA4 & "', 主題 = N'" & PA5 & "', 
-                                           聯絡事項 = N'" & PA6 & "' 
-                WHERE (聯絡函單號 LIKE '" & PA1 & "')"
+        SQL1 = "UPDATE 部門聯絡函 SET  聯絡部門 = N'" & SqlText(PA2) & "', 執行部門 = N'" & SqlText(PA3) & "', 聯絡人 = N'" & SqlText(PA4) & "', 主題 = N'" & SqlText(PA5) & "', 
+                                           聯絡事項 = N'" & SqlText(PA6) & "' 
+                WHERE (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
         CmdSet_For_dr()
 
     End Sub
 
     Friend Sub SQL_部門聯絡函_修改存檔()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 部門聯絡函 SET  聯絡部門 = N'" & PA2 & "', 聯絡人 = N'" & PA4 & "', 主題 = N'" & PA5 & "', 聯絡事項 = N'" & PA6 & "' WHERE (聯絡函單號 LIKE '" & PA1 & "')"
+        SQL1 = "UPDATE 部門聯絡函 SET  聯絡部門 = N'" & SqlText(PA2) & "', 聯絡人 = N'" & SqlText(PA4) & "', 主題 = N'" & SqlText(PA5) & "', 聯絡事項 = N'" & SqlText(PA6) & "' WHERE (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
         CmdSet_For_dr()
 
     End Sub
@@ -122,7 +126,7 @@ Module SQL_公司章程管理
 
     Friend Sub SQL_部門聯絡函一覽表_擬辦存檔()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE  部門聯絡函 SET  擬辦 = N'" & PA2 & "', 執行部門 = N'" & PA3 & "', 執行人 = N'" & PA4 & "' WHERE  (聯絡函單號 LIKE '" & PA1 & "')"
+        SQL1 = "UPDATE  部門聯絡函 SET  擬辦 = N'" & SqlText(PA2) & "', 執行部門 = N'" & SqlText(PA3) & "', 執行人 = N'" & SqlText(PA4) & "' WHERE  (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -135,28 +139,28 @@ Module SQL_公司章程管理
 
     Friend Sub SQL_部門聯絡函部門主管審核_外發審核()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 部門聯絡函 SET  審核人 = N'" & gUserName & "', 審核日期 = N'" & DTP & "', 建議 = N'" & PA2 & "' WHERE (聯絡函單號 LIKE '" & PA1 & "')"
+        SQL1 = "UPDATE 部門聯絡函 SET  審核人 = N'" & gUserName & "', 審核日期 = N'" & DTP & "', 建議 = N'" & SqlText(PA2) & "' WHERE (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
         CmdSet_For_dr()
 
     End Sub
 
     Friend Sub SQL_部門聯絡函部門主管審核_外發未准()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 部門聯絡函 SET  審核人 = N'作廢-" & gUserName & "', 審核日期 = N'" & DTP & "', 建議 = N'" & PA2 & "' WHERE (聯絡函單號 LIKE '" & PA1 & "')"
+        SQL1 = "UPDATE 部門聯絡函 SET  審核人 = N'作廢-" & gUserName & "', 審核日期 = N'" & DTP & "', 建議 = N'" & SqlText(PA2) & "' WHERE (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
         CmdSet_For_dr()
 
     End Sub
 
     Friend Sub SQL_部門聯絡函部門主管審核_接收確認()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE  部門聯絡函 SET  接收核准 = N'" & gUserName & "', 接收日期 = N'" & DTP & "', 擬辦 = N'" & PA2 & "', 執行部門 = N'" & PA3 & "', 執行人 = N'" & PA4 & "'
-                WHERE  (聯絡函單號 LIKE '" & PA1 & "')"
+        SQL1 = "UPDATE  部門聯絡函 SET  接收核准 = N'" & gUserName & "', 接收日期 = N'" & DTP & "', 擬辦 = N'" & SqlText(PA2) & "', 執行部門 = N'" & SqlText(PA3) & "', 執行人 = N'" & SqlText(PA4) & "'
+                WHERE  (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_部門聯絡函部門主管審核_無法執行()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 部門聯絡函 SET  接收核准 = N'作廢-" & gUserName & "', 接收日期 = N'" & DTP & "', 擬辦 = N'" & PA2 & "' WHERE (聯絡函單號 LIKE '" & PA1 & "')"
+        SQL1 = "UPDATE 部門聯絡函 SET  接收核准 = N'作廢-" & gUserName & "', 接收日期 = N'" & DTP & "', 擬辦 = N'" & SqlText(PA2) & "' WHERE (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -204,17 +208,17 @@ Module SQL_公司章程管理
     Friend Sub SQL_會議記錄新增()
         ConnOpen_管理SQL()
         SQL1 = "INSERT INTO  會議記錄控制表 (會議編號, 時間, 地點, 會議項目, 細項說明, 執行時間, 執行情況, 預計完成, 備註, 已完成, 長期執行, 圖片庫) 
-                VALUES (N'" & PA1 & "', N'" & PA2 & "', N'" & PA3 & "', N'" & PA4 & "', N'" & PA5 & "', N'" & PA6 & "', N'" & PA7 & "', N'" & PA8 & "', 
-                        N'" & PA9 & "', N'" & BL1 & "', N'" & BL2 & "', N'" & PA10 & "')"
+                VALUES (N'" & SqlText(PA1) & "', N'" & SqlText(PA2) & "', N'" & SqlText(PA3) & "', N'" & SqlText(PA4) & "', N'" & SqlText(PA5) & "', N'" & SqlText(PA6) & "', N'" & SqlText(PA7) & "', N'" & SqlText(PA8) & "', 
+                        N'" & SqlText(PA9) & "', N'" & BL1 & "', N'" & BL2 & "', N'" & SqlText(PA10) & "')"
         CmdSet_For_dr()
 
     End Sub
 
     Friend Sub SQL_會議記錄修改()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 會議記錄控制表 SET 時間 = N'" & PA2 & "', 地點 = N'" & PA3 & "', 會議項目 = N'" & PA4 & "', 細項說明 = N'" & PA5 & "', 執行時間 = N'" & PA6 & "', 
-                                          執行情況 = N'" & PA7 & "', 預計完成 = N'" & PA8 & "', 備註 = N'" & PA9 & "', 已完成 = N'" & BL1 & "', 長期執行 = N'" & BL2 & "'
-                WHERE (會議編號 LIKE '" & PA1 & "')"
+        SQL1 = "UPDATE 會議記錄控制表 SET 時間 = N'" & SqlText(PA2) & "', 地點 = N'" & SqlText(PA3) & "', 會議項目 = N'" & SqlText(PA4) & "', 細項說明 = N'" & SqlText(PA5) & "', 執行時間 = N'" & SqlText(PA6) & "', 
+                                          執行情況 = N'" & SqlText(PA7) & "', 預計完成 = N'" & SqlText(PA8) & "', 備註 = N'" & SqlText(PA9) & "', 已完成 = N'" & BL1 & "', 長期執行 = N'" & BL2 & "'
+                WHERE (會議編號 LIKE '" & SqlText(PA1) & "')"
         CmdSet_For_dr()
 
     End Sub
@@ -298,7 +302,7 @@ Module SQL_公司章程管理
     Friend Sub SQL_會議圖片入系統()
         ConnOpen_工程圖庫SQL()
         SQL1 = "INSERT INTO 會議記錄圖片 (會議編號, 項次, 圖片) SELECT N'" & PA1 & "', N'" & PA2 & "', 
-                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & 會議記錄.檔案名稱_tb.Text & 會議記錄.副檔名_tb.Text & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & SqlText(IO.Path.GetFileName(會議記錄.檔案名稱_tb.Text & 會議記錄.副檔名_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
     End Sub
 
