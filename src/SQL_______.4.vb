@@ -1,4 +1,22 @@
 Module SQL_工程系統管理
+    ''' <summary>
+    ''' 將單引號加倍，供組入 SQL 字串常值
+    ''' </summary>
+    Private Function SQL字串(ByVal 值 As String) As String
+        Return 值.Replace("'", "''")
+    End Function
+    ''' <summary>
+    ''' 組入 LIKE 比對時，將萬用字元視為一般字元
+    ''' </summary>
+    Private Function SQL比對(ByVal 值 As String) As String
+        Return SQL字串(值).Replace("[", "[[]").Replace("%", "[%]").Replace("_", "[_]")
+    End Function
+    ''' <summary>
+    ''' 只取檔名部分，供組入上傳資料夾路徑
+    ''' </summary>
+    Private Function 上傳檔名(ByVal 檔名 As String) As String
+        Return SQL字串(IO.Path.GetFileName(檔名))
+    End Function
 #Region "工程圖片/文件庫管理"
     ''' <summary>
     ''' 工程圖片庫總表查詢，查詢工程圖片資料庫管理表中的所有資料
@@ -21,7 +39,7 @@ Module SQL_工程系統管理
     ''' </summary>
     Friend Sub SQL_工程圖片資料庫管理查詢1()
         Call ConnOpen_工程SQL
-        SQL1 = "SELECT 工程圖片資料庫, 是否可用 FROM 工程圖片資料庫管理 WHERE 工程圖片資料庫 LIKE N'" & 系統通用變數管理.圖片資料庫名稱_tb.Text & "'"
+        SQL1 = "SELECT 工程圖片資料庫, 是否可用 FROM 工程圖片資料庫管理 WHERE 工程圖片資料庫 LIKE N'" & SQL字串(系統通用變數管理.圖片資料庫名稱_tb.Text) & "'"
         Call CmdSet_For_dr()
     End Sub
     ''' <summary>
@@ -37,7 +55,7 @@ Module SQL_工程系統管理
     ''' </summary>
     Friend Sub SQL_工程圖片資料庫管理查詢新增()
         Call ConnOpen_工程SQL
-        SQL1 = "INSERT INTO 工程圖片資料庫管理 (工程圖片資料庫, 是否可用) VALUES ('" & 系統通用變數管理.圖片資料庫名稱_tb.Text & "','" & 系統通用變數管理.是否可用_ch.Checked & "')"
+        SQL1 = "INSERT INTO 工程圖片資料庫管理 (工程圖片資料庫, 是否可用) VALUES ('" & SQL字串(系統通用變數管理.圖片資料庫名稱_tb.Text) & "','" & 系統通用變數管理.是否可用_ch.Checked & "')"
         Call CmdSet_For_dr()
     End Sub
     ''' <summary>
@@ -99,7 +117,7 @@ Module SQL_工程系統管理
     ''' </summary>
     Friend Sub SQL_合約工程文檔_版本號查詢()
         Call ConnOpen_工程SQL
-        SQL1 = "SELECT TOP (1) 版次 FROM 合約文檔控制表 WHERE 文件號 LIKE N'" & 合約文件圖庫管理.文件號_tb.Text & "' ORDER BY 版次 DESC"
+        SQL1 = "SELECT TOP (1) 版次 FROM 合約文檔控制表 WHERE 文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "' ORDER BY 版次 DESC"
         Call CmdSet_For_DR()
     End Sub
     ''' <summary>
@@ -116,8 +134,8 @@ Module SQL_工程系統管理
     Friend Sub SQL_合約工程文檔控制表_新增()
         Call ConnOpen_工程SQL()
         SQL1 = "INSERT INTO 合約文檔控制表 ( 合約號, 文件號, 文檔類型, 檔案名稱, 副檔名, 版次, 上傳日期, 上傳人員, 圖庫) 
-                VALUES (N'" & 合約文件圖庫管理.合約號_tb.Text & "', N'" & 合約文件圖庫管理.文件號_tb.Text & "', N'" & 合約文件圖庫管理.文檔類型_cb.Text & "', 
-                        N'" & 合約文件圖庫管理.檔案名稱_tb.Text & "', N'" & 合約文件圖庫管理.副檔名_tb.Text & "', N'" & 合約文件圖庫管理.版本_tb.Text & "', 
+                VALUES (N'" & SQL字串(合約文件圖庫管理.合約號_tb.Text) & "', N'" & SQL字串(合約文件圖庫管理.文件號_tb.Text) & "', N'" & SQL字串(合約文件圖庫管理.文檔類型_cb.Text) & "', 
+                        N'" & SQL字串(合約文件圖庫管理.檔案名稱_tb.Text) & "', N'" & SQL字串(合約文件圖庫管理.副檔名_tb.Text) & "', N'" & SQL字串(合約文件圖庫管理.版本_tb.Text) & "', 
                         N'" & 合約文件圖庫管理.上傳日期_dtp.Text & "', N'" & gUserName & "', '" & 圖片庫 & "')"
         Call CmdSet_For_dr()
     End Sub
@@ -135,7 +153,7 @@ Module SQL_工程系統管理
     Friend Sub SQL_合約工程文檔_檔案說明新增1()
         Call ConnOpen_工程SQL
         SQL1 = "INSERT INTO 合約文檔說明 (合約號, 文件號, 語言, 文檔說明) 
-                VALUES (N'" & 合約文件圖庫管理.合約號_tb.Text & "', N'" & 合約文件圖庫管理.文件號_tb.Text & "', N'繁體中文',  N'" & 合約文件圖庫管理.文檔說明1_tb.Text & "')"
+                VALUES (N'" & SQL字串(合約文件圖庫管理.合約號_tb.Text) & "', N'" & SQL字串(合約文件圖庫管理.文件號_tb.Text) & "', N'繁體中文',  N'" & SQL字串(合約文件圖庫管理.文檔說明1_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     ''' <summary>
@@ -144,7 +162,7 @@ Module SQL_工程系統管理
     Friend Sub SQL_合約工程文檔_檔案說明新增2()
         Call ConnOpen_工程SQL
         SQL1 = "INSERT INTO 合約文檔說明 (合約號, 文件號, 語言, 文檔說明) 
-                VALUES (N'" & 合約文件圖庫管理.合約號_tb.Text & "', N'" & 合約文件圖庫管理.文件號_tb.Text & "', N'English',  N'" & 合約文件圖庫管理.文檔說明2_tb.Text & "')"
+                VALUES (N'" & SQL字串(合約文件圖庫管理.合約號_tb.Text) & "', N'" & SQL字串(合約文件圖庫管理.文件號_tb.Text) & "', N'English',  N'" & SQL字串(合約文件圖庫管理.文檔說明2_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     ''' <summary>
@@ -153,7 +171,7 @@ Module SQL_工程系統管理
     Friend Sub SQL_合約工程文檔_檔案說明新增3()
         Call ConnOpen_工程SQL
         SQL1 = "INSERT INTO 合約文檔說明 (合約號, 文件號, 語言, 文檔說明) 
-                VALUES (N'" & 合約文件圖庫管理.合約號_tb.Text & "', N'" & 合約文件圖庫管理.文件號_tb.Text & "', N'Indonesian',  N'" & 合約文件圖庫管理.文檔說明3_tb.Text & "')"
+                VALUES (N'" & SQL字串(合約文件圖庫管理.合約號_tb.Text) & "', N'" & SQL字串(合約文件圖庫管理.文件號_tb.Text) & "', N'Indonesian',  N'" & SQL字串(合約文件圖庫管理.文檔說明3_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     ''' <summary>
@@ -161,8 +179,8 @@ Module SQL_工程系統管理
     ''' </summary>
     Friend Sub SQL_合約工程文檔控制表_修改()
         Call ConnOpen_工程SQL()
-        SQL1 = "UPDATE 合約文檔控制表 SET 文檔類型 = N'" & 合約文件圖庫管理.文檔類型_cb.Text & "', 檔案名稱 = N'" & 合約文件圖庫管理.檔案名稱_tb.Text & "',
-                                          副檔名 = N'" & 合約文件圖庫管理.副檔名_tb.Text & "', 上傳日期 = N'" & 合約文件圖庫管理.上傳日期_dtp.Text & "',
+        SQL1 = "UPDATE 合約文檔控制表 SET 文檔類型 = N'" & SQL字串(合約文件圖庫管理.文檔類型_cb.Text) & "', 檔案名稱 = N'" & SQL字串(合約文件圖庫管理.檔案名稱_tb.Text) & "',
+                                          副檔名 = N'" & SQL字串(合約文件圖庫管理.副檔名_tb.Text) & "', 上傳日期 = N'" & 合約文件圖庫管理.上傳日期_dtp.Text & "',
                                           上傳人員 = N'" & gUserName & "'
                 WHERE (合約號 LIKE N'" & 合約文件圖庫管理.合約號_tb.Text & "') AND (文件號 LIKE N'" & 合約文件圖庫管理.文件號_tb.Text & "') AND 
                       (版次 LIKE N'" & 合約文件圖庫管理.版本_tb.Text & "')"
@@ -212,12 +230,12 @@ Module SQL_工程系統管理
         Call ConnOpen_工程圖庫SQL()
         SQL1 = "INSERT INTO 合約文檔 (合約號, 文件號, 版次, 文檔) 
                 SELECT N'" & 合約文件圖庫管理.合約號_tb.Text & "', N'" & 合約文件圖庫管理.文件號_tb.Text & "', N'" & 合約文件圖庫管理.版本_tb.Text & "', 
-                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & 合約文件圖庫管理.檔案名稱_tb.Text & 合約文件圖庫管理.副檔名_tb.Text & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & 上傳檔名(合約文件圖庫管理.檔案名稱_tb.Text & 合約文件圖庫管理.副檔名_tb.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         Call CmdSet_For_dr()
     End Sub
     Friend Sub SQL_合約工程文檔_文檔修改()
         Call ConnOpen_工程圖庫SQL()
-        SQL1 = "UPDATE 合約文檔 SET 文檔 = BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & 合約文件圖庫管理.檔案名稱_tb.Text & 合約文件圖庫管理.副檔名_tb.Text & "', 
+        SQL1 = "UPDATE 合約文檔 SET 文檔 = BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & 上傳檔名(合約文件圖庫管理.檔案名稱_tb.Text & 合約文件圖庫管理.副檔名_tb.Text) & "', 
                                            SINGLE_BLOB) AS EMPLOYEEPICTURE
                 WHERE (合約號 LIKE N'" & 合約文件圖庫管理.合約號_tb.Text & "') AND (文件號 LIKE N'" & 合約文件圖庫管理.文件號_tb.Text & "') AND 
                       (版次 LIKE N'" & 合約文件圖庫管理.版本_tb.Text & "')"
@@ -229,7 +247,7 @@ Module SQL_工程系統管理
     Friend Sub SQL_合約工程文檔控制表()
         Call ConnOpen_工程SQL
         SQL1 = "SELECT 文件號, 文檔類型, 檔案名稱, 副檔名, 版次, 上傳日期, 上傳人員, 圖庫 FROM 合約文檔控制表 
-                WHERE 合約號 LIKE N'" & 合約文件圖庫管理.合約號_tb.Text & "' ORDER BY 文件號 DESC, 版次 DESC"
+                WHERE 合約號 LIKE N'" & SQL字串(合約文件圖庫管理.合約號_tb.Text) & "' ORDER BY 文件號 DESC, 版次 DESC"
         Call CmdSet_For_DGV()
     End Sub
     ''' <summary>
@@ -287,8 +305,8 @@ Module SQL_工程系統管理
     Friend Sub SQL_合約工程文檔控制表_刪除()
         Call ConnOpen_工程SQL()
         SQL1 = "DELETE 合約文檔控制表 
-                WHERE (合約號 LIKE N'" & 合約文件圖庫管理.合約號_tb.Text & "') AND (文件號 LIKE N'" & 合約文件圖庫管理.文件號_tb.Text & "') AND 
-                      (版次 LIKE N'" & 合約文件圖庫管理.版本_tb.Text & "')"
+                WHERE (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "') AND 
+                      (版次 LIKE N'" & SQL比對(合約文件圖庫管理.版本_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
     ''' <summary>
@@ -307,7 +325,7 @@ Module SQL_工程系統管理
     Friend Sub SQL_合約工程文檔說明_刪除()
         Call ConnOpen_工程SQL
         SQL1 = "DELETE  合約文檔說明
-                WHERE     (合約號 LIKE N'" & 合約文件圖庫管理.合約號_tb.Text & "') AND (文件號 LIKE N'" & 合約文件圖庫管理.文件號_tb.Text & "')"
+                WHERE     (合約號 LIKE N'" & SQL比對(合約文件圖庫管理.合約號_tb.Text) & "') AND (文件號 LIKE N'" & SQL比對(合約文件圖庫管理.文件號_tb.Text) & "')"
         Call CmdSet_For_dr()
     End Sub
 #End Region
@@ -447,7 +465,7 @@ Module SQL_工程系統管理
     ''' 工程進度表最後一筆排序
     ''' </summary>
     Friend Sub SQL_工程進度表_最後一筆排序()
-        Call ConnOpen()
+        Call ConnOpen_工程SQL()
         SQL1 = "SELECT TOP (1) 排序 FROM 工程進度表 WHERE 合約編號 LIKE N'" & PA & "' ORDER BY 排序 DESC"
         Call CmdSet_For_dr()
     End Sub
@@ -711,7 +729,7 @@ Module SQL_工程系統管理
     Friend Sub SQL_工程日報圖片入系統()
         Call ConnOpen_工程圖庫SQL()
         SQL1 = "INSERT INTO 工程日報圖庫 (文件號, 工作內容, 圖片號, 圖片) SELECT N'" & PA1 & "', N'" & PA2 & "', N'" & PA3 & "', 
-                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & 工程日報表.檔案名稱_tb.Text & 工程日報表.副檔名_tb.Text & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & 上傳檔名(工程日報表.檔案名稱_tb.Text & 工程日報表.副檔名_tb.Text) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         Call CmdSet_For_dr()
     End Sub
     ''' <summary>
