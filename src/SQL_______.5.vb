@@ -62,7 +62,7 @@ Module SQL_登入與主程式
         SQL1 = "SELECT      請購單控制表.請購單號 AS [NO.], 請購單控制表.需求日期 AS [需求 / Need], 請購單控制表.合約號, 
                             合約控制表.工程名稱_中, 合約控制表.工程名稱_英
                 FROM        請購單控制表 INNER JOIN 使用者權限管理表 ON 請購單控制表.申請人 = 使用者權限管理表.姓名 INNER JOIN
-                           (SELECT  姓名, 帳號, 職稱, 時效, 授權  FROM  系統跨部門權限表  WHERE  (姓名 LIKE N'陳大文') AND (授權 = 1)) AS QQQ ON 
+                           (SELECT  姓名, 帳號, 職稱, 時效, 授權  FROM  系統跨部門權限表  WHERE  (姓名 LIKE N'" & Replace(gUserName, "'", "''") & "') AND (授權 = 1)) AS QQQ ON 
                             使用者權限管理表.職稱 = QQQ.職稱 INNER JOIN 合約控制表 ON 請購單控制表.合約號 = 合約控制表.合約編號
                 WHERE      (請購單控制表.核准人 LIKE N'')
                 ORDER BY    [NO.] DESC"

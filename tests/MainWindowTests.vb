@@ -16,10 +16,14 @@ Public Class MainWindowTests
                          Dim 主 = 以管理員登入()
                          主.更新_bt.PerformClick()
                          Dim 原筆數 = 主.聯絡函_未審_dgv.Rows.Count
+                         Dim 請購原筆數 = 主.請購單_dgv.Rows.Count
+                         Dim 合約 = "MW-" & Guid.NewGuid().ToString("N").Substring(0, 8)
+                         測試環境.管理員執行("MIVETRO-GPS-ERP-SYS", $"INSERT INTO 合約控制表 (合約編號, 工程名稱_中) VALUES (N'{合約}', N'測試'); INSERT INTO 請購單控制表 (請購單號, 合約號, 申請人, 核准人) VALUES (N'PR{合約}', N'{合約}', N'系統管理員', N'')")
                          測試環境.管理員執行("MIVETRO-VALMELOR-MSN", "INSERT INTO 部門聯絡函 (聯絡函單號, 申請部門, 申請人, 主題, 聯絡事項, 審核人) VALUES (N'MT-" & Guid.NewGuid().ToString("N").Substring(0, 8) & "', N'管理部', N'系統管理員', N'測試', N'測試事項', N'')")
                          主.更新_bt.PerformClick()
                          處理訊息()
                          Assert.Equal(原筆數 + 1, 主.聯絡函_未審_dgv.Rows.Count)
+                         Assert.Equal(請購原筆數 + 1, 主.請購單_dgv.Rows.Count)
                          Dim 節點 = 主.代辦事項_tv.Nodes(0)
                          Assert.EndsWith(CStr(原筆數 + 1), 節點.Text)
                          主.代辦事項_tv.SelectedNode = 節點
