@@ -18,6 +18,7 @@ Module SQL_連線狀態模組1
     ''' </summary>
     Public Function ConnectTest1(ByVal varServerIP As String, Optional ByVal varTimeout As Decimal = 1.5) As Boolean
 
+        RemoveHandler BgWorker1.DoWork, AddressOf BgWorker1_DoWork
         AddHandler BgWorker1.DoWork, AddressOf BgWorker1_DoWork
         If BgWorker1.CancellationPending Then BgWorker1.CancelAsync()
 
@@ -71,9 +72,9 @@ Module SQL_連線狀態模組1
         Try
             Connect1.Open()
             Connect1.Close()
+            bConnect = True
         Catch ex As Exception
         Finally
-            bConnect = True
         End Try
 
     End Function
@@ -88,6 +89,7 @@ Module SQL_連線狀態模組2
 
     Public Function ConnectTest2(ByVal varServerIP As String, Optional ByVal varTimeout As Decimal = 1.5) As Boolean
 
+        RemoveHandler BgWorker2.DoWork, AddressOf BgWorker2_DoWork
         AddHandler BgWorker2.DoWork, AddressOf BgWorker2_DoWork
         If BgWorker2.CancellationPending Then BgWorker2.CancelAsync()
 
@@ -130,9 +132,9 @@ Module SQL_連線狀態模組2
         Try
             Connect1.Open()
             Connect1.Close()
+            bConnect = True
         Catch ex As Exception
         Finally
-            bConnect = True
         End Try
 
     End Function
@@ -147,6 +149,7 @@ Module SQL_連線狀態模組3
 
     Public Function ConnectTest3(ByVal varServerIP As String, Optional ByVal varTimeout As Decimal = 1.5) As Boolean
 
+        RemoveHandler BgWorker3.DoWork, AddressOf BgWorker3_DoWork
         AddHandler BgWorker3.DoWork, AddressOf BgWorker3_DoWork
         If BgWorker3.CancellationPending Then BgWorker3.CancelAsync()
 
@@ -189,9 +192,9 @@ Module SQL_連線狀態模組3
         Try
             Connect1.Open()
             Connect1.Close()
+            bConnect = True
         Catch ex As Exception
         Finally
-            bConnect = True
         End Try
 
     End Function
