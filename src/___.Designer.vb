@@ -79,7 +79,7 @@ Partial Class 計算機
         '
         '清除_bt
         '
-        Me.清除_bt.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.清除_bt.DialogResult = System.Windows.Forms.DialogResult.None
         Me.清除_bt.Font = New System.Drawing.Font("微軟正黑體", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(136, Byte))
         Me.清除_bt.Location = New System.Drawing.Point(122, 270)
         Me.清除_bt.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
