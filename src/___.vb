@@ -196,8 +196,8 @@ Public Class 計算機
                 Me.ActiveControl = Me.等於_bt
 
             Case Keys.Return
-                Me.ActiveControl = Me.倒退_bt
-                倒退_bt.PerformClick()
+                Me.ActiveControl = Me.等於_bt
+                等於_bt.PerformClick()
                 Me.ActiveControl = Me.等於_bt
 
         End Select
@@ -419,7 +419,7 @@ Public Class 計算機
         ' fractional value shows four decimals and a whole one shows group separators: 1234.5
         ' displays as 1,234.5000 and 1234 as 1,234.
         If 數值1_tb.Text = "" Then
-        ElseIf 數值1_tb.Text - Int(數值1_tb.Text) <> 0 Then
+        ElseIf Val(數值1_tb.Text) - Int(Val(數值1_tb.Text)) <> 0 Then
             結果_tb.Text = Format(Val(結果_tb.Text), "#,##0.0000")
         Else
             結果_tb.Text = Format(Val(結果_tb.Text), "#,##0")
@@ -485,9 +485,9 @@ Public Class 計算機
             End If
 
         Else
-            ' CInt rounds to the nearest whole number with halves going to even, so 2.5 gives 2
-            ' and 3.5 gives 4. A value outside the Integer range throws OverflowException.
-            PA30 = CInt(結果_tb.Text)
+            ' CLng rounds to the nearest whole number with halves going to even, so 2.5 gives 2
+            ' and 3.5 gives 4. A value outside the Long range throws OverflowException.
+            PA30 = CLng(結果_tb.Text)
             Me.Close()
         End If
     End Sub
