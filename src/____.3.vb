@@ -23,7 +23,7 @@ Public Class 測試介面
 
     Private Sub 測試介面_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' Rebuilds the page so the iframe follows WB1's anchored size.
-        Call 播放YT()
+        If YT網址_tb.Text.Contains("=") Then Call 播放YT()
     End Sub
 
     Private Sub 執行_bt_Click_1(sender As Object, e As EventArgs) Handles 執行_bt.Click
