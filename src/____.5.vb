@@ -149,15 +149,6 @@ Public Class 匯率管理
         Call Set_歷史匯率清單()
         Call Set_grid()
         Call Set_日期()
-        買進匯率_tb.Text = ""
-        賣出匯率_tb.Text = ""
-        中心匯率_tb.Text = ""
-        買進美金_tb.Text = ""
-        賣出美金_tb.Text = ""
-        美金匯率_tb.Text = ""
-        買進印尼_tb.Text = ""
-        賣出印尼_tb.Text = ""
-        印尼盾_tb.Text = ""
 
     End Sub
 

@@ -36,9 +36,11 @@ Public Class 財務Tests
     Public Sub 匯率管理_修改後以買賣匯率算中心匯率存檔_必填未填警告()
         UiThread.Run(Sub()
                          Dim 主 = 以管理員登入()
+                         管理員執行(庫, "DELETE FROM 當前匯率; INSERT INTO 當前匯率 (幣別, 匯率, 排序) VALUES (N'人民幣', 4.3, N'1'), (N'美金', 30, N'2'), (N'印尼盾', 0.002, N'3')")
                          Try
                              Assert.Null(取訊息(Sub() 主.匯率管理_tsm.PerformClick()))
                              Dim f = 表單.匯率管理
+                             Assert.Equal("4.3", f.中心匯率_tb.Text)
                              f.修改_bt.PerformClick()
                              Assert.True(f.儲存修改_bt.Enabled)
                              Assert.Equal("請輸入人民幣買進、賣出匯率與印尼盾匯率", 取訊息(Sub() f.儲存修改_bt.PerformClick()))
