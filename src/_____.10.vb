@@ -689,9 +689,9 @@ Partial Public Class 合約報價單
     End Sub
 
     Private Sub 倒退_bt_Click(sender As Object, e As EventArgs) Handles 倒退_bt.Click
-        ' Drops the last digit by integer division, e.g. 123 becomes 12.
+        ' Drops the last typed character, e.g. 123 becomes 12.
         If 數值2_tb.Text <> "" Then
-            數值2_tb.Text = Int(Val(數值2_tb.Text) / 10)
+            數值2_tb.Text = Strings.Left(數值2_tb.Text, Len(數值2_tb.Text) - 1)
 
         ElseIf 數值2_tb.Text = "" And 數值1_tb.Text <> "" Then
             Dim w As Integer
