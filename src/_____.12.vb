@@ -239,11 +239,10 @@ Partial Public Class 合約報價單
                     全域變數.BL1 = True
                     SQL_合約停用()
                 End If
-                ' ARG1, ARG2 and PA2 hold indexes 0 to 20, so at most 21 linked summary rows fit;
-                ' a 22nd raises IndexOutOfRangeException.
-                Dim ARG1(20), ARG2(20) As Integer
+                ' ARG1, ARG2 and PA2 have a slot for every summary row, so every linked row fits.
+                Dim ARG1(報價總表_dgv.Rows.Count), ARG2(報價總表_dgv.Rows.Count) As Integer
                 Dim COU1 As Integer
-                Dim PA2(20) As String
+                Dim PA2(報價總表_dgv.Rows.Count) As String
                 COU1 = 0
                 合約 = 全域變數.PA1
                 Dim 加 As String
