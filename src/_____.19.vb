@@ -87,6 +87,7 @@ Public Class 開發模板庫
 
         G3 = New Pen(Color.DarkGray, 1.0!)
         If e.RowIndex = 工程進度表_dgv.Rows.Count Then
+            G3.Dispose()
             Exit Sub
         End If
         If e.RowIndex <= 工程進度表_dgv.Rows.Count Then
@@ -161,6 +162,7 @@ Public Class 開發模板庫
             End If
         Else
         End If
+        G3.Dispose()
 
     End Sub
 
@@ -315,15 +317,15 @@ Public Class 開發模板庫
         fp = Application.StartupPath
         If IO.File.Exists("ch.txt") = True Then
             等待翻譯_tim.Enabled = False
-            readline = My.Computer.FileSystem.OpenTextFileReader(fp & "\" & "ch.txt")
+            readline = My.Computer.FileSystem.OpenTextFileReader("ch.txt")
             strLine = readline.ReadLine
             中文_tb.Text = strLine
             readline.Close()
-            readline = My.Computer.FileSystem.OpenTextFileReader(fp & "\" & "en.txt")
+            readline = My.Computer.FileSystem.OpenTextFileReader("en.txt")
             strLine = readline.ReadLine
             英文_tb.Text = strLine
             readline.Close()
-            readline = My.Computer.FileSystem.OpenTextFileReader(fp & "\" & "in.txt")
+            readline = My.Computer.FileSystem.OpenTextFileReader("in.txt")
             strLine = readline.ReadLine
             印尼文_tb.Text = strLine
             readline.Close()
