@@ -388,9 +388,9 @@ Partial Public Class 採購單編輯
 
             ElseIf (明細_dgv.Rows(Q).Cells("OUP").Value <> 0) And (明細_dgv.Rows(Q).Cells(表頭(26)).Value <> 0) Then
                 [OUT] = 明細_dgv.Rows(Q).Cells(表頭(26)).Value - 明細_dgv.Rows(Q).Cells("OUP").Value '這邊在抓不到資料會出問題'此公式為公告價格減掉本來價格結果為新的增加數量'
-                ' The change is taken relative to the new price, not OUP: new 110 and OUP 100 give
-                ' 10 / 110 * 100 = 9.09, shown as "9 % ↗".
-                PERUP = [OUT] / 明細_dgv.Rows(Q).Cells(表頭(26)).Value * 100 '計算增加趴數'
+                ' The change is taken relative to OUP: new 110 and OUP 100 give
+                ' 10 / 100 * 100 = 10, shown as "10 % ↗".
+                PERUP = [OUT] / 明細_dgv.Rows(Q).Cells("OUP").Value * 100 '計算增加趴數'
 
                 If PERUP > 0 Then
                     明細_dgv.Rows(Q).Cells("SP%").Value = CStr(CInt(PERUP)) & " % ↗"
