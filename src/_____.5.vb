@@ -214,11 +214,13 @@ Partial Public Class 合約報價單
         逾期_英_bt.Text = "0.0005% (null point null null null five percent)"
         ' Lists are reloaded before SelectedIndex = 0, so an empty contract-type list throws here
         ' too.
+        Dim 原合約種類 As String = 合約種類_cb.Text
         Set_合約清單()
         合約種類下拉清單讀取()
         客戶名稱下拉清單讀取()
         我司負責人下拉清單讀取()
-        合約種類_cb.SelectedIndex = 0
+        Dim 原位置 As Integer = 合約種類_cb.FindStringExact(原合約種類)
+        合約種類_cb.SelectedIndex = If(原位置 >= 0, 原位置, 0)
         第1期_dgv.DataSource = Nothing
         ds7.Clear()
         第2期_dgv.DataSource = Nothing
