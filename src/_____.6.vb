@@ -334,7 +334,7 @@ Partial Public Class 合約報價單
                 i2 = dr("圖檔")
                 i1 = New MemoryStream(i2)
                 物料圖_pb.Image = Bitmap.FromStream(i1)
-                物料圖1_pb.Image = Bitmap.FromStream(i1)
+                物料圖1_pb.Image = Bitmap.FromStream(New MemoryStream(i2))
             End While
 
             conn.Close()
