@@ -149,10 +149,10 @@ Partial Public Class 合約報價單
             找到 = False
         Next
         If 找到 = False Then
-            ' Fallback to the last clicked detail row, clamped to the last row. Row 0 is not
-            ' reselected by this fallback, because only values above 0 set CurrentCell.
+            ' Fallback to the last clicked detail row, clamped to the last row. Any value from 0
+            ' upward sets CurrentCell, so row 0 is reselected too.
             If DGV位置2.Value >= 報價明細表_dgv.Rows.Count Then DGV位置2.Value = 報價明細表_dgv.Rows.Count - 1
-            If DGV位置2.Value > 0 Then 報價明細表_dgv.CurrentCell = 報價明細表_dgv.Rows(DGV位置2.Value).Cells(1)
+            If DGV位置2.Value >= 0 Then 報價明細表_dgv.CurrentCell = 報價明細表_dgv.Rows(DGV位置2.Value).Cells(1)
         End If
     End Sub
     Private Sub 報價明細表_dgv_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles 報價明細表_dgv.CellDoubleClick
