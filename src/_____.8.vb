@@ -51,10 +51,10 @@ Partial Public Class 合約報價單
             Else
 
                 If IsDBNull(報價總表_dgv.Rows(LineCount_INT).Cells("QTY").Value) Then 報價總表_dgv.Rows(LineCount_INT).Cells("QTY").Value = 0
-                ' QTY and UNIT PRICE are each rounded by CLng before multiplying. For example, 3 ×
-                ' 12.6 becomes 3 × 13 = 39.
+                ' QTY and UNIT PRICE are multiplied as Double without rounding either factor. For
+                ' example, 3 × 12.6 gives 37.8.
                 If IsDBNull(報價總表_dgv.Rows(LineCount_INT).Cells("UNIT PRICE" & 幣別).Value) Then 報價總表_dgv.Rows(LineCount_INT).Cells("UNIT PRICE" & 幣別).Value = 0
-                報價總表_dgv.Rows(LineCount_INT).Cells("AMOUNT" & 幣別).Value = CLng(報價總表_dgv.Rows(LineCount_INT).Cells("QTY").Value) * CLng(報價總表_dgv.Rows(LineCount_INT).Cells("UNIT PRICE" & 幣別).Value)
+                報價總表_dgv.Rows(LineCount_INT).Cells("AMOUNT" & 幣別).Value = CDbl(報價總表_dgv.Rows(LineCount_INT).Cells("QTY").Value) * CDbl(報價總表_dgv.Rows(LineCount_INT).Cells("UNIT PRICE" & 幣別).Value)
 
             End If
 
