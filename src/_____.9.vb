@@ -84,13 +84,13 @@ Partial Public Class 合約報價單
     End Sub
 
 
-    Private Sub 第1期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第1期_dgv.CellEnter
+    Private Sub 第1期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第1期_dgv.CellEnter, 第1期_dgv.CellEndEdit
 
-        ' This is an Integer, so the running total is rounded to a whole number after each
-        ' addition. Detail percentages of 2.5 and 2.5 add up to 4 here, not 5.
-        Dim SUM比例 As Integer
-        ' CellEnter fires for the cell being entered, so only that row's 比例 is checked for a
-        ' number. The loop below still adds 比例 from every row.
+        ' This is a Decimal, so fractional detail percentages are added exactly. Detail
+        ' percentages of 2.5 and 2.5 add up to 5.
+        Dim SUM比例 As Decimal
+        ' CellEndEdit fires for the row just edited and CellEnter for the row entered, so only
+        ' that row's 比例 is checked for a number. The loop below still adds 比例 from every row.
         If Not IsNumeric(第1期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then
                 MsgBox("欄位輸入必須為數值!!")
@@ -107,7 +107,7 @@ Partial Public Class 合約報價單
         Next
 
         ' A phase's detail percentages may not add up to more than that phase's share in 工程款1_nud.
-        ' When they do, only the entered row is reset to 0.
+        ' When they do, only that row is reset to 0, after an edit the row just edited.
         If SUM比例 > 工程款1_nud.Value Then
             If 系統語言 = "繁體中文" Then
                 MsgBox("第一期的細項比例不可大於 " & Format(工程款1_nud.Value, "#,##0.00") & " % !!")
@@ -121,7 +121,7 @@ Partial Public Class 合約報價單
             ' Each row gets its slice of the phase amount. With a 30% share, a phase amount of
             ' 3,000,000 and a row 比例 of 10, the row gets 10 × 3,000,000 / 30 = 1,000,000.
             For i As Integer = 0 To 第1期_dgv.Rows.Count - 1
-                第1期_dgv.Rows(i).Cells("金額").Value = 第1期_dgv.Rows(i).Cells("比例").Value * 金額1_und.Value / 工程款1_nud.Value
+                第1期_dgv.Rows(i).Cells("金額").Value = If(工程款1_nud.Value = 0, 0, 第1期_dgv.Rows(i).Cells("比例").Value * 金額1_und.Value / 工程款1_nud.Value)
             Next
 
         End If
@@ -131,9 +131,9 @@ Partial Public Class 合約報價單
     ''' <summary>
     ''' Same rules as phase 1, using 工程款2_nud and 金額2_und.
     ''' </summary>
-    Private Sub 第2期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第2期_dgv.CellEnter
+    Private Sub 第2期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第2期_dgv.CellEnter, 第2期_dgv.CellEndEdit
 
-        Dim SUM比例 As Integer
+        Dim SUM比例 As Decimal
         If Not IsNumeric(第2期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then
                 MsgBox("欄位輸入必須為數值!!")
@@ -160,7 +160,7 @@ Partial Public Class 合約報價單
         Else
 
             For i As Integer = 0 To 第2期_dgv.Rows.Count - 1
-                第2期_dgv.Rows(i).Cells("金額").Value = 第2期_dgv.Rows(i).Cells("比例").Value * 金額2_und.Value / 工程款2_nud.Value
+                第2期_dgv.Rows(i).Cells("金額").Value = If(工程款2_nud.Value = 0, 0, 第2期_dgv.Rows(i).Cells("比例").Value * 金額2_und.Value / 工程款2_nud.Value)
             Next
 
         End If
@@ -170,9 +170,9 @@ Partial Public Class 合約報價單
     ''' <summary>
     ''' Same rules as phase 1, using 工程款3_nud and 金額3_und.
     ''' </summary>
-    Private Sub 第3期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第3期_dgv.CellEnter
+    Private Sub 第3期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第3期_dgv.CellEnter, 第3期_dgv.CellEndEdit
 
-        Dim SUM比例 As Integer
+        Dim SUM比例 As Decimal
         If Not IsNumeric(第3期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then
                 MsgBox("欄位輸入必須為數值!!")
@@ -199,7 +199,7 @@ Partial Public Class 合約報價單
         Else
 
             For i As Integer = 0 To 第3期_dgv.Rows.Count - 1
-                第3期_dgv.Rows(i).Cells("金額").Value = 第3期_dgv.Rows(i).Cells("比例").Value * 金額3_und.Value / 工程款3_nud.Value
+                第3期_dgv.Rows(i).Cells("金額").Value = If(工程款3_nud.Value = 0, 0, 第3期_dgv.Rows(i).Cells("比例").Value * 金額3_und.Value / 工程款3_nud.Value)
             Next
 
         End If
@@ -209,9 +209,9 @@ Partial Public Class 合約報價單
     ''' <summary>
     ''' Same rules as phase 1, using 工程款4_nud and 金額4_und.
     ''' </summary>
-    Private Sub 第4期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第4期_dgv.CellEnter
+    Private Sub 第4期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第4期_dgv.CellEnter, 第4期_dgv.CellEndEdit
 
-        Dim SUM比例 As Integer
+        Dim SUM比例 As Decimal
         If Not IsNumeric(第4期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then
                 MsgBox("欄位輸入必須為數值!!")
@@ -237,7 +237,7 @@ Partial Public Class 合約報價單
         Else
 
             For i As Integer = 0 To 第4期_dgv.Rows.Count - 1
-                第4期_dgv.Rows(i).Cells("金額").Value = 第4期_dgv.Rows(i).Cells("比例").Value * 金額4_und.Value / 工程款4_nud.Value
+                第4期_dgv.Rows(i).Cells("金額").Value = If(工程款4_nud.Value = 0, 0, 第4期_dgv.Rows(i).Cells("比例").Value * 金額4_und.Value / 工程款4_nud.Value)
             Next
         End If
 
@@ -247,9 +247,9 @@ Partial Public Class 合約報價單
     ''' <summary>
     ''' Same rules as phase 1, using 工程款5_nud and 金額5_und.
     ''' </summary>
-    Private Sub 第5期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第5期_dgv.CellEnter
+    Private Sub 第5期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第5期_dgv.CellEnter, 第5期_dgv.CellEndEdit
 
-        Dim SUM比例 As Integer
+        Dim SUM比例 As Decimal
         If Not IsNumeric(第5期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then
                 MsgBox("欄位輸入必須為數值!!")
@@ -275,7 +275,7 @@ Partial Public Class 合約報價單
         Else
 
             For i As Integer = 0 To 第5期_dgv.Rows.Count - 1
-                第5期_dgv.Rows(i).Cells("金額").Value = 第5期_dgv.Rows(i).Cells("比例").Value * 金額5_und.Value / 工程款5_nud.Value
+                第5期_dgv.Rows(i).Cells("金額").Value = If(工程款5_nud.Value = 0, 0, 第5期_dgv.Rows(i).Cells("比例").Value * 金額5_und.Value / 工程款5_nud.Value)
             Next
         End If
 
@@ -289,7 +289,7 @@ Partial Public Class 合約報價單
         If e.RowIndex = -1 Then
             Exit Sub
         End If
-        明細選項_bt.Text = 第1期_dgv.Item("細項", e.RowIndex).Value.ToString
+        明細選項_bt.Text = Convert.ToString(第1期_dgv.Item("細項", e.RowIndex).Value)
         明細選項_bt.Text = Format(Val(明細選項_bt.Text), "#,##0")
     End Sub
 
@@ -297,7 +297,7 @@ Partial Public Class 合約報價單
         If e.RowIndex = -1 Then
             Exit Sub
         End If
-        明細選項_bt.Text = 第2期_dgv.Item("細項", e.RowIndex).Value.ToString
+        明細選項_bt.Text = Convert.ToString(第2期_dgv.Item("細項", e.RowIndex).Value)
         明細選項_bt.Text = Format(Val(明細選項_bt.Text), "#,##0")
     End Sub
 
@@ -305,7 +305,7 @@ Partial Public Class 合約報價單
         If e.RowIndex = -1 Then
             Exit Sub
         End If
-        明細選項_bt.Text = 第3期_dgv.Item("細項", e.RowIndex).Value.ToString
+        明細選項_bt.Text = Convert.ToString(第3期_dgv.Item("細項", e.RowIndex).Value)
         明細選項_bt.Text = Format(Val(明細選項_bt.Text), "#,##0")
     End Sub
 
@@ -313,7 +313,7 @@ Partial Public Class 合約報價單
         If e.RowIndex = -1 Then
             Exit Sub
         End If
-        明細選項_bt.Text = 第4期_dgv.Item("細項", e.RowIndex).Value.ToString
+        明細選項_bt.Text = Convert.ToString(第4期_dgv.Item("細項", e.RowIndex).Value)
         明細選項_bt.Text = Format(Val(明細選項_bt.Text), "#,##0")
     End Sub
 
@@ -321,7 +321,7 @@ Partial Public Class 合約報價單
         If e.RowIndex = -1 Then
             Exit Sub
         End If
-        明細選項_bt.Text = 第5期_dgv.Item("細項", e.RowIndex).Value.ToString
+        明細選項_bt.Text = Convert.ToString(第5期_dgv.Item("細項", e.RowIndex).Value)
         明細選項_bt.Text = Format(Val(明細選項_bt.Text), "#,##0")
     End Sub
 
