@@ -227,7 +227,7 @@ Public Class 安培容量計算
             ' 0.82 gives "24.6".
             If IsNumeric(表定安培容量_tb.Text) And IsNumeric(修正係數_tb.Text) Then
                 If 修正係數_tb.Text = "0" Then
-                    表定安培容量_tb.Text = 安培容量_tb.Text
+                    安培容量_tb.Text = 表定安培容量_tb.Text
                 Else
                     安培容量_tb.Text = Format(CInt(表定安培容量_tb.Text) * 修正係數_tb.Text, "#,##0.0")
                 End If
@@ -245,7 +245,7 @@ Public Class 安培容量計算
         If 正向計算_ch.Checked Then
             If IsNumeric(表定安培容量_tb.Text) And IsNumeric(修正係數_tb.Text) Then
                 If 修正係數_tb.Text = "0" Then
-                    表定安培容量_tb.Text = 安培容量_tb.Text
+                    安培容量_tb.Text = 表定安培容量_tb.Text
                 Else
                     安培容量_tb.Text = Format(CInt(表定安培容量_tb.Text) * 修正係數_tb.Text, "#,##0.0")
                 End If
@@ -307,6 +307,9 @@ Public Class 安培容量計算
     Private Sub 安培容量反推()
         If 安培容量_tb.Text = "" Then
             安培容量_tb.Text = "0"
+        End If
+        If Not IsNumeric(安培容量_tb.Text) Then
+            Exit Sub
         End If
         If 修正係數_tb.Text = "0" Then
             表定安培容量_tb.Text = 安培容量_tb.Text
@@ -486,9 +489,9 @@ Public Class 安培容量計算
         If 正向計算1_ch.Checked Then
 
         Else
-            If 修正係數1_tb.Text <> "" And 安培容量1_tb.Text <> "" Then
+            If 修正係數1_tb.Text <> "" And IsNumeric(安培容量1_tb.Text) Then
                 表定安培容量1_tb.Text = Format(CInt(安培容量1_tb.Text) / 修正係數1_tb.Text, "#,##0.00")
-            Else
+            ElseIf 修正係數1_tb.Text = "" Or 安培容量1_tb.Text = "" Then
                 安培容量1_tb.Text = "0"
             End If
         End If
