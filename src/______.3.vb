@@ -102,8 +102,8 @@ Partial Public Class 物料轉倉申請
             ' cell is overwritten with the built spec text. The read must stay before that write.
             PA3 = 出庫明細_dgv.Rows(index_1).Cells(表頭(13)).Value '物料細項
             SQL_規格庫抬頭讀取()
-            ' AAA1–AAA8 are not cleared. If no header row is found, the labels from the previous
-            ' detail row are used.
+            ' AAA1–AAA8 are cleared when no header row is found, so labels from the previous
+            ' detail row are not used.
             If dr.Read() Then
                 AAA1 = dr.Item("A1")
                 AAA2 = dr.Item("A2")
@@ -113,6 +113,15 @@ Partial Public Class 物料轉倉申請
                 AAA6 = dr.Item("A6")
                 AAA7 = dr.Item("A7")
                 AAA8 = dr.Item("A8")
+            Else
+                AAA1 = ""
+                AAA2 = ""
+                AAA3 = ""
+                AAA4 = ""
+                AAA5 = ""
+                AAA6 = ""
+                AAA7 = ""
+                AAA8 = ""
             End If
             ' conn is closed after the reader is used so the next SQL_ helper in this loop starts
             ' from a closed connection.
