@@ -444,6 +444,7 @@ Partial Public Class 物料轉倉申請
         If msgbox1 = MsgBoxResult.Ok Then
             ' PA1 is set before each shared SQL call, because those calls take no arguments.
             PA1 = 倉儲單號_tb.Text
+            Call SQL_跨介面共用.SQL_倉儲明細執行單號_刪除()
             Call SQL_跨介面共用.SQL_倉儲明細表_刪除()
             conn.Close()
             MsgBox(對話框(9))
@@ -519,7 +520,7 @@ Partial Public Class 物料轉倉申請
     End Sub
 
     Private Sub 庫存_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 庫存_dgv.RowPostPaint
-        Dim lineColor As New Pen(Color.Blue, 2)
+        Using lineColor As New Pen(Color.Blue, 2)
         ' The last row has no following row to compare with, so it is skipped to avoid reading
         ' past the end.
         If e.RowIndex = 庫存_dgv.Rows.Count - 1 Then
@@ -540,6 +541,7 @@ Partial Public Class 物料轉倉申請
                 e.Graphics.DrawLine(lineColor, RowHeadersWidth, y, x, y)
             End If
         End If
+        End Using
     End Sub
 
 End Class
