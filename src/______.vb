@@ -253,8 +253,7 @@ Public Class 合約執行進度
 
     ''' <summary>
     ''' Builds the client list: a blank first item, every 甲方1 name, then the 甲方2 names not already
-    ''' in 甲方1. Duplicates inside either source are kept. k1 holds 200 names, so a larger combined
-    ''' list throws IndexOutOfRangeException.
+    ''' in 甲方1. Duplicates inside either source are kept. k1 is sized to hold both sources.
     ''' </summary>
     Private Sub 甲方_cb_下拉表單資料載入()
         Set_甲方1()
@@ -264,7 +263,7 @@ Public Class 合約執行進度
         Dim List As Integer
         List = 0
         甲方_cb.Items.Add("")
-        Dim k1(199) As String
+        Dim k1(甲方1_dgv.Rows.Count + 甲方2_dgv.Rows.Count) As String
         For k = 0 To 甲方1_dgv.Rows.Count - 1
             k1(List) = 甲方1_dgv.Rows(k).Cells(0).Value.ToString
             List = List + 1
@@ -377,7 +376,9 @@ Public Class 合約執行進度
     Private Sub 語轉扭_bt_Click(sender As Object, e As EventArgs) Handles 語轉扭_bt.Click
         介面 = "H101"
         語言轉換讀取()
+        PA = 甲方_cb.Text
         Set_清單()
+        PA = ""
     End Sub
 
     ''' <summary>
@@ -441,15 +442,16 @@ Public Class 合約執行進度
             SOP1_P.Image = My.Resources._1_123
             SOP2_P.Image = My.Resources._1_123
         End If
-        ' Same rules as the loop in Set_清單, except there is no _1_122 branch here. For ratio zero
-        ' with a non-zero payment, or ratio set with empty 表頭(152), the header light keeps the
-        ' image from the previous click.
+        ' Same rules as the loop in Set_清單. For ratio set with empty 表頭(152), the header light
+        ' keeps the image from the previous click.
         If 合約清單_dgv.Rows(e.RowIndex).Cells("第一期比例").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("預付款").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP3_P.Image = My.Resources._1_125
         ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第一期比例").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("預付款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP3_P.Image = My.Resources._1_123
         ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第一期比例").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("預付款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP3_P.Image = My.Resources._1_124
+        ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第一期比例").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("預付款").Value.ToString <> "0.0000" Then
+            SOP3_P.Image = My.Resources._1_122
         End If
         If 合約清單_dgv.Rows(e.RowIndex).Cells("第二期比例").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("到貨款").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP4_P.Image = My.Resources._1_125
@@ -457,6 +459,8 @@ Public Class 合約執行進度
             SOP4_P.Image = My.Resources._1_123
         ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第二期比例").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("到貨款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP4_P.Image = My.Resources._1_124
+        ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第二期比例").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("到貨款").Value.ToString <> "0.0000" Then
+            SOP4_P.Image = My.Resources._1_122
         End If
         If 合約清單_dgv.Rows(e.RowIndex).Cells("第三期比例").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("施工款").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP5_P.Image = My.Resources._1_125
@@ -464,6 +468,8 @@ Public Class 合約執行進度
             SOP5_P.Image = My.Resources._1_123
         ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第三期比例").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("施工款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP5_P.Image = My.Resources._1_124
+        ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第三期比例").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("施工款").Value.ToString <> "0.0000" Then
+            SOP5_P.Image = My.Resources._1_122
         End If
         If 合約清單_dgv.Rows(e.RowIndex).Cells("第四期比例").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("驗收款").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP6_P.Image = My.Resources._1_125
@@ -471,6 +477,8 @@ Public Class 合約執行進度
             SOP6_P.Image = My.Resources._1_123
         ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第四期比例").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("驗收款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP6_P.Image = My.Resources._1_124
+        ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第四期比例").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("驗收款").Value.ToString <> "0.0000" Then
+            SOP6_P.Image = My.Resources._1_122
         End If
         If 合約清單_dgv.Rows(e.RowIndex).Cells("第五期比例").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("保留款").Value.ToString <> "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP7_P.Image = My.Resources._1_125
@@ -478,6 +486,8 @@ Public Class 合約執行進度
             SOP7_P.Image = My.Resources._1_123
         ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第五期比例").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("保留款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP7_P.Image = My.Resources._1_124
+        ElseIf 合約清單_dgv.Rows(e.RowIndex).Cells("第五期比例").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("保留款").Value.ToString <> "0.0000" Then
+            SOP7_P.Image = My.Resources._1_122
         End If
         If 合約清單_dgv.Rows(e.RowIndex).Cells("預付款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("到貨款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("施工款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("驗收款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells("保留款").Value.ToString = "0.0000" And 合約清單_dgv.Rows(e.RowIndex).Cells(表頭(152)).Value.ToString <> "" Then
             SOP8_P.Image = My.Resources._1_123
@@ -490,7 +500,7 @@ Public Class 合約執行進度
 
     ''' <summary>
     ''' PA is set only for this one Set_清單 call. Later refreshes from the language button or after
-    ''' editing show every client even though the combo still shows a selection.
+    ''' editing set it again from the combo for their own call.
     ''' </summary>
     Private Sub 甲方_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 甲方_cb.SelectedIndexChanged
         PA = 甲方_cb.Text
@@ -525,6 +535,8 @@ Public Class 合約執行進度
         PA19 = ""
         PA20 = ""
         PA21 = ""
+        PA = 甲方_cb.Text
         Set_清單()
+        PA = ""
     End Sub
 End Class
