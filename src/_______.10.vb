@@ -65,13 +65,13 @@ Partial Public Class 採購單歷史檔案
         For i As Integer = 0 To 明細1_dgv.Rows.Count - 1 '數量
 
 
-            ' Item numbers are two digits: 1 to 9 get a leading zero ("01" to "09"), and 10 to 99
-            ' are written as is. The count starts from "00", so the first row is "01".
+            ' Item numbers are at least two digits: 1 to 9 get a leading zero ("01" to "09"), and 10
+            ' and above are written as is. The count starts from "00", so the first row is "01".
             NUM1 = Double.Parse(新項次) + 1
 
             If NUM1 < 10 Then
                 新項次 = "0" & NUM1
-            ElseIf NUM1 > 9 And NUM1 < 100 Then
+            ElseIf NUM1 > 9 Then
                 新項次 = NUM1
             End If
 
