@@ -53,10 +53,10 @@ Partial Public Class 樣品採購單編輯
         xlSheet.Cells(9, 5) = "TEMPAT PEMAKAIAN : "
         xlSheet.Cells(9, 7) = 使用地點_tb.Text
 
-        ' N is an Integer, so each running sum of the line totals is stored as a whole number.
-        Dim N As Integer = 0
-        ' With no grid rows N1 keeps its previous value, 0 on first use, so the totals start at
-        ' row 2.
+        ' N is a Decimal, so each running sum of the line totals keeps its fractional amounts.
+        Dim N As Decimal = 0
+        ' With no grid rows N1 stays on the header row 10, so the totals start at row 12.
+        N1 = 10
         For i = 0 To 明細_dgv.Rows.Count - 1
             xlSheet.Cells(i + 11, 1) = 明細_dgv.Rows(i).Cells(全域變數.表頭(11)).Value
             xlSheet.Cells(i + 11, 2) = 明細_dgv.Rows(i).Cells(全域變數.表頭(12)).Value
