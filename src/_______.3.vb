@@ -64,7 +64,9 @@ Partial Public Class 合約報價單審核
             ' subtotal.
             If 報價總表_dgv.Rows(i).Cells("ITEM").Value.ToString <> "*" And 報價總表_dgv.Rows(i).Cells("ITEM").Value.ToString <> "@" And 報價總表_dgv.Rows(i).Cells("ITEM").Value.ToString <> "^" Then
                 '"*"不加計，直接是小計單行，"@"不加計，因為不顯示在總表
-                管理費小計 += 報價總表_dgv.Rows(i).Cells("AMOUNT (RP)").Value
+                If Not IsDBNull(報價總表_dgv.Rows(i).Cells("AMOUNT (RP)").Value) Then
+                    管理費小計 += 報價總表_dgv.Rows(i).Cells("AMOUNT (RP)").Value
+                End If
             End If
 
             '下方處理管費率
@@ -95,7 +97,9 @@ Partial Public Class 合約報價單審核
             ' The subtotal is also a running sum. The Total, tax and Grand Total rows must sit
             ' below the rows they cover. A tax row placed after Grand Total is not added to it.
             If 報價總表_dgv.Rows(i).Cells("ITEM").Value.ToString <> "*" And 報價總表_dgv.Rows(i).Cells("ITEM").Value.ToString <> "@" Then
-                subtotal += 報價總表_dgv.Rows(i).Cells("AMOUNT (RP)").Value
+                If Not IsDBNull(報價總表_dgv.Rows(i).Cells("AMOUNT (RP)").Value) Then
+                    subtotal += 報價總表_dgv.Rows(i).Cells("AMOUNT (RP)").Value
+                End If
                 '"*"不加計，直接是小計單行，"@"不加計，因為不顯示在總表
             End If
 
