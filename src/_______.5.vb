@@ -2,7 +2,7 @@ Partial Public Class 合約報價單審核
     Inherits System.Windows.Forms.Form
 
     Private Sub 報價明細表_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 報價明細表_dgv.MouseUp
-        If 報價明細表_dgv.SelectedCells.Count = 1 Then 已超出 = False
+        If 報價明細表_dgv.SelectedCells.Count = 1 OrElse (ModifierKeys And (Keys.Control Or Keys.Shift)) = Keys.None Then 已超出 = False
 
         If 報價明細表_dgv.SelectedCells.Count > 0 Then
             ' Only the column of SelectedCells(0) is checked. Once it passes, every selected cell
@@ -43,11 +43,11 @@ Partial Public Class 合約報價單審核
     End Sub
 
     ''' <summary>
-    ''' Runs on CellEnter, so it validates the 比例 cell of the row being entered, not the cell just
+    ''' Runs on CellEnter and CellEndEdit, so it validates the 比例 cell of the row entered or just
     ''' edited. Only that row is reset on bad input. The other rows keep their values.
     ''' </summary>
-    Private Sub 第1期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第1期_dgv.CellEnter
-        Dim 比例數 As Integer
+    Private Sub 第1期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第1期_dgv.CellEnter, 第1期_dgv.CellEndEdit
+        Dim 比例數 As Decimal
 
         If Not IsNumeric(第1期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then
@@ -58,10 +58,10 @@ Partial Public Class 合約報價單審核
             第1期_dgv.Rows(e.RowIndex).Cells("比例").Value = "0"
             第1期_dgv.Rows(e.RowIndex).Cells("金額").Value = "0"
         Else
-            ' 比例數 is an Integer, so the running sum is rounded at each step. For example, three
-            ' rows of 0.4 each round back to 0, so the limit check only sees whole percentages.
+            ' 比例數 is a Decimal, so the running sum keeps fractions. For example, three rows of
+            ' 0.4 each add up to 1.2, so the limit check sees the exact percentages.
             For i = 0 To 第1期_dgv.Rows.Count - 1
-                比例數 += 第1期_dgv.Rows(i).Cells("比例").Value
+                If IsNumeric(第1期_dgv.Rows(i).Cells("比例").Value) Then 比例數 += 第1期_dgv.Rows(i).Cells("比例").Value
             Next
             ' The detail rows of a stage may not add up to more than that stage's own percentage
             ' in 工程款1_nud.
@@ -79,7 +79,7 @@ Partial Public Class 合約報價單審核
                 ' Each row's amount is its share of the stage amount. With 工程款1_nud = 30, 金額1_und
                 ' = 3,000,000 and a row 比例 of 10, the row gets 10 × 3,000,000 / 30 = 1,000,000.
                 For i = 0 To 第1期_dgv.Rows.Count - 1
-                    第1期_dgv.Rows(i).Cells("金額").Value = (第1期_dgv.Rows(i).Cells("比例").Value * 金額1_und.Value) / 工程款1_nud.Value
+                    第1期_dgv.Rows(i).Cells("金額").Value = If(工程款1_nud.Value = 0, "0", (第1期_dgv.Rows(i).Cells("比例").Value * 金額1_und.Value) / 工程款1_nud.Value)
                 Next
             End If
 
@@ -89,8 +89,8 @@ Partial Public Class 合約報價單審核
     ''' <summary>
     ''' Same checks as stage 1, against 工程款2_nud and 金額2_und.
     ''' </summary>
-    Private Sub 第2期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第2期_dgv.CellEnter
-        Dim 比例數 As Integer
+    Private Sub 第2期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第2期_dgv.CellEnter, 第2期_dgv.CellEndEdit
+        Dim 比例數 As Decimal
 
         If Not IsNumeric(第2期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then
@@ -102,7 +102,7 @@ Partial Public Class 合約報價單審核
             第2期_dgv.Rows(e.RowIndex).Cells("金額").Value = "0"
         Else
             For i = 0 To 第2期_dgv.Rows.Count - 1
-                比例數 += 第2期_dgv.Rows(i).Cells("比例").Value
+                If IsNumeric(第2期_dgv.Rows(i).Cells("比例").Value) Then 比例數 += 第2期_dgv.Rows(i).Cells("比例").Value
             Next
             If 比例數 > 工程款2_nud.Value Then
 
@@ -116,7 +116,7 @@ Partial Public Class 合約報價單審核
                 第2期_dgv.Rows(e.RowIndex).Cells("金額").Value = "0"
             Else
                 For i = 0 To 第2期_dgv.Rows.Count - 1
-                    第2期_dgv.Rows(i).Cells("金額").Value = (第2期_dgv.Rows(i).Cells("比例").Value * 金額2_und.Value) / 工程款2_nud.Value
+                    第2期_dgv.Rows(i).Cells("金額").Value = If(工程款2_nud.Value = 0, "0", (第2期_dgv.Rows(i).Cells("比例").Value * 金額2_und.Value) / 工程款2_nud.Value)
                 Next
             End If
 
@@ -126,8 +126,8 @@ Partial Public Class 合約報價單審核
     ''' <summary>
     ''' Same checks as stage 1, against 工程款3_nud and 金額3_und.
     ''' </summary>
-    Private Sub 第3期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第3期_dgv.CellEnter
-        Dim 比例數 As Integer
+    Private Sub 第3期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第3期_dgv.CellEnter, 第3期_dgv.CellEndEdit
+        Dim 比例數 As Decimal
 
         If Not IsNumeric(第3期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then
@@ -139,7 +139,7 @@ Partial Public Class 合約報價單審核
             第3期_dgv.Rows(e.RowIndex).Cells("金額").Value = "0"
         Else
             For i = 0 To 第3期_dgv.Rows.Count - 1
-                比例數 += 第3期_dgv.Rows(i).Cells("比例").Value
+                If IsNumeric(第3期_dgv.Rows(i).Cells("比例").Value) Then 比例數 += 第3期_dgv.Rows(i).Cells("比例").Value
             Next
             If 比例數 > 工程款3_nud.Value Then
 
@@ -153,7 +153,7 @@ Partial Public Class 合約報價單審核
                 第3期_dgv.Rows(e.RowIndex).Cells("金額").Value = "0"
             Else
                 For i = 0 To 第3期_dgv.Rows.Count - 1
-                    第3期_dgv.Rows(i).Cells("金額").Value = (第3期_dgv.Rows(i).Cells("比例").Value * 金額3_und.Value) / 工程款3_nud.Value
+                    第3期_dgv.Rows(i).Cells("金額").Value = If(工程款3_nud.Value = 0, "0", (第3期_dgv.Rows(i).Cells("比例").Value * 金額3_und.Value) / 工程款3_nud.Value)
                 Next
             End If
         End If
@@ -162,8 +162,8 @@ Partial Public Class 合約報價單審核
     ''' <summary>
     ''' Same checks as stage 1, against 工程款4_nud and 金額4_und.
     ''' </summary>
-    Private Sub 第4期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第4期_dgv.CellEnter
-        Dim 比例數 As Integer
+    Private Sub 第4期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第4期_dgv.CellEnter, 第4期_dgv.CellEndEdit
+        Dim 比例數 As Decimal
 
         If Not IsNumeric(第4期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then
@@ -175,7 +175,7 @@ Partial Public Class 合約報價單審核
             第4期_dgv.Rows(e.RowIndex).Cells("金額").Value = "0"
         Else
             For i = 0 To 第4期_dgv.Rows.Count - 1
-                比例數 += 第4期_dgv.Rows(i).Cells("比例").Value
+                If IsNumeric(第4期_dgv.Rows(i).Cells("比例").Value) Then 比例數 += 第4期_dgv.Rows(i).Cells("比例").Value
             Next
             If 比例數 > 工程款4_nud.Value Then
 
@@ -189,7 +189,7 @@ Partial Public Class 合約報價單審核
                 第4期_dgv.Rows(e.RowIndex).Cells("金額").Value = "0"
             Else
                 For i = 0 To 第4期_dgv.Rows.Count - 1
-                    第4期_dgv.Rows(i).Cells("金額").Value = (第4期_dgv.Rows(i).Cells("比例").Value * 金額4_und.Value) / 工程款4_nud.Value
+                    第4期_dgv.Rows(i).Cells("金額").Value = If(工程款4_nud.Value = 0, "0", (第4期_dgv.Rows(i).Cells("比例").Value * 金額4_und.Value) / 工程款4_nud.Value)
                 Next
             End If
         End If
@@ -198,8 +198,8 @@ Partial Public Class 合約報價單審核
     ''' <summary>
     ''' Same checks as stage 1, against 工程款5_nud and 金額5_und.
     ''' </summary>
-    Private Sub 第5期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第5期_dgv.CellEnter
-        Dim 比例數 As Integer
+    Private Sub 第5期_dgv_CellContentCl(sender As Object, e As DataGridViewCellEventArgs) Handles 第5期_dgv.CellEnter, 第5期_dgv.CellEndEdit
+        Dim 比例數 As Decimal
 
         If Not IsNumeric(第5期_dgv.Rows(e.RowIndex).Cells("比例").Value) Then
             If 系統語言 = "繁體中文" Then
@@ -211,7 +211,7 @@ Partial Public Class 合約報價單審核
             第5期_dgv.Rows(e.RowIndex).Cells("金額").Value = "0"
         Else
             For i = 0 To 第5期_dgv.Rows.Count - 1
-                比例數 += 第5期_dgv.Rows(i).Cells("比例").Value
+                If IsNumeric(第5期_dgv.Rows(i).Cells("比例").Value) Then 比例數 += 第5期_dgv.Rows(i).Cells("比例").Value
             Next
             If 比例數 > 工程款5_nud.Value Then
 
@@ -225,7 +225,7 @@ Partial Public Class 合約報價單審核
                 第5期_dgv.Rows(e.RowIndex).Cells("金額").Value = "0"
             Else
                 For i = 0 To 第5期_dgv.Rows.Count - 1
-                    第5期_dgv.Rows(i).Cells("金額").Value = (第5期_dgv.Rows(i).Cells("比例").Value * 金額5_und.Value) / 工程款5_nud.Value
+                    第5期_dgv.Rows(i).Cells("金額").Value = If(工程款5_nud.Value = 0, "0", (第5期_dgv.Rows(i).Cells("比例").Value * 金額5_und.Value) / 工程款5_nud.Value)
                 Next
             End If
         End If
@@ -238,7 +238,7 @@ Partial Public Class 合約報價單審核
     Private Sub 第1期_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 第1期_dgv.CellClick
         If e.RowIndex = -1 Then
         Else
-            明細選項_bt.Text = 第1期_dgv.Item("細項", e.RowIndex).Value.ToString
+            明細選項_bt.Text = Convert.ToString(第1期_dgv.Item("細項", e.RowIndex).Value)
             明細選項_bt.Text = Format(Val(明細選項_bt.Text), "#,##0")
         End If
     End Sub
@@ -246,7 +246,7 @@ Partial Public Class 合約報價單審核
     Private Sub 第2期_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 第2期_dgv.CellClick
         If e.RowIndex = -1 Then
         Else
-            明細選項_bt.Text = 第2期_dgv.Item("細項", e.RowIndex).Value.ToString
+            明細選項_bt.Text = Convert.ToString(第2期_dgv.Item("細項", e.RowIndex).Value)
             明細選項_bt.Text = Format(Val(明細選項_bt.Text), "#,##0")
         End If
     End Sub
@@ -254,7 +254,7 @@ Partial Public Class 合約報價單審核
     Private Sub 第3期_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 第3期_dgv.CellClick
         If e.RowIndex = -1 Then
         Else
-            明細選項_bt.Text = 第3期_dgv.Item("細項", e.RowIndex).Value.ToString
+            明細選項_bt.Text = Convert.ToString(第3期_dgv.Item("細項", e.RowIndex).Value)
             明細選項_bt.Text = Format(Val(明細選項_bt.Text), "#,##0")
         End If
     End Sub
@@ -262,7 +262,7 @@ Partial Public Class 合約報價單審核
     Private Sub 第4期_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 第4期_dgv.CellClick
         If e.RowIndex = -1 Then
         Else
-            明細選項_bt.Text = 第4期_dgv.Item("細項", e.RowIndex).Value.ToString
+            明細選項_bt.Text = Convert.ToString(第4期_dgv.Item("細項", e.RowIndex).Value)
             明細選項_bt.Text = Format(Val(明細選項_bt.Text), "#,##0")
         End If
     End Sub
@@ -270,7 +270,7 @@ Partial Public Class 合約報價單審核
     Private Sub 第5期_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 第5期_dgv.CellClick
         If e.RowIndex = -1 Then
         Else
-            明細選項_bt.Text = 第5期_dgv.Item("細項", e.RowIndex).Value.ToString
+            明細選項_bt.Text = Convert.ToString(第5期_dgv.Item("細項", e.RowIndex).Value)
             明細選項_bt.Text = Format(Val(明細選項_bt.Text), "#,##0")
         End If
     End Sub
