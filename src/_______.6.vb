@@ -564,6 +564,7 @@ Partial Public Class 合約報價單審核
     Private Sub 存檔_bt_Click(sender As Object, e As EventArgs) Handles 存檔_bt.Click
         ' The completion message follows the save call.
         Call 存檔()
+        If 合約編號_tb.Text = "" Or 表號_tb.Text = "" Then Exit Sub
 
         If 全域變數.系統語言 = "繁體中文" Then
             MsgBox("存檔完成!!")
