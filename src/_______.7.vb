@@ -49,7 +49,7 @@ Public Class 供應商類別管理
         End If
     End Sub
     Private Sub 類別清單_dgv_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 類別清單_dgv.RowPostPaint
-        Dim myBrush As Pen = New Pen(Color.Blue, 2)
+        Using myBrush As Pen = New Pen(Color.Blue, 2)
         ' The last row has no next row to compare with.
         If e.RowIndex = 類別清單_dgv.Rows.Count - 1 Then
         Else
@@ -64,6 +64,7 @@ Public Class 供應商類別管理
             Else
             End If
         End If
+        End Using
     End Sub
 
     Private Sub 新增_bt_Click(sender As Object, e As EventArgs) Handles 新增_bt.Click
