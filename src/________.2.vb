@@ -17,7 +17,7 @@ Partial Public Class 合約文件簽回存檔
         圖片2_pb.Image = Nothing
         PA1 = 合約編號_tb.Text
         PA2 = "合約"
-        圖片庫 = 簽回檔圖庫_tb.Text
+        圖片庫 = If(簽回檔圖庫_tb.Text = "", 圖片資料庫指定, 簽回檔圖庫_tb.Text)
         SQL_連線字串_圖片資料庫()
         ' DGVX is shared by all six grids, so it must be set for this grid before this call.
         PA3 = 圖片清單2_dgv("Item", DGVX).Value.ToString
@@ -75,7 +75,7 @@ Partial Public Class 合約文件簽回存檔
         圖片3_pb.Image = Nothing
         PA1 = 合約編號_tb.Text
         PA2 = "請款"
-        圖片庫 = 簽回檔圖庫_tb.Text
+        圖片庫 = If(簽回檔圖庫_tb.Text = "", 圖片資料庫指定, 簽回檔圖庫_tb.Text)
         SQL_連線字串_圖片資料庫()
         PA3 = 圖片清單3_dgv("Item", DGVX).Value.ToString
         SQL_合約清單_簽回存檔_圖片讀取()
@@ -122,7 +122,7 @@ Partial Public Class 合約文件簽回存檔
         圖片4_pb.Image = Nothing
         PA1 = 合約編號_tb.Text
         PA2 = "驗收"
-        圖片庫 = 簽回檔圖庫_tb.Text
+        圖片庫 = If(簽回檔圖庫_tb.Text = "", 圖片資料庫指定, 簽回檔圖庫_tb.Text)
         SQL_連線字串_圖片資料庫()
         PA3 = 圖片清單4_dgv("Item", DGVX).Value.ToString
         SQL_合約清單_簽回存檔_圖片讀取()
@@ -169,7 +169,7 @@ Partial Public Class 合約文件簽回存檔
         圖片5_pb.Image = Nothing
         PA1 = 合約編號_tb.Text
         PA2 = "保固"
-        圖片庫 = 簽回檔圖庫_tb.Text
+        圖片庫 = If(簽回檔圖庫_tb.Text = "", 圖片資料庫指定, 簽回檔圖庫_tb.Text)
         SQL_連線字串_圖片資料庫()
         PA3 = 圖片清單5_dgv("Item", DGVX).Value.ToString
         SQL_合約清單_簽回存檔_圖片讀取()
@@ -216,7 +216,7 @@ Partial Public Class 合約文件簽回存檔
         圖片6_pb.Image = Nothing
         PA1 = 合約編號_tb.Text
         PA2 = "其他"
-        圖片庫 = 簽回檔圖庫_tb.Text
+        圖片庫 = If(簽回檔圖庫_tb.Text = "", 圖片資料庫指定, 簽回檔圖庫_tb.Text)
         SQL_連線字串_圖片資料庫()
         PA3 = 圖片清單6_dgv("Item", DGVX).Value.ToString
         SQL_合約清單_簽回存檔_圖片讀取()
@@ -264,6 +264,7 @@ Partial Public Class 合約文件簽回存檔
                 MsgBox("Server file penuh, silakan hubungi administrator sistem Anda!!")
             End If
             Me.Close()
+            Exit Sub
         End If
 
         甲方條件下拉清單讀取()
@@ -419,8 +420,8 @@ Partial Public Class 合約文件簽回存檔
             readBytes = response.GetResponseStream().Read(buffer, 0, buffer.Length)
             Dim Result As String = String.Empty
             While readBytes > 0
+                Result += Encoding.UTF8.GetString(buffer, 0, readBytes)
                 readBytes = response.GetResponseStream().Read(buffer, 0, buffer.Length)
-                Result += Encoding.UTF8.GetString(buffer)
             End While
             response.Close()
             If Result.LastIndexOf(檔案名稱_tb.Text & 副檔名_tb.Text) > 0 Then
@@ -476,9 +477,9 @@ Partial Public Class 合約文件簽回存檔
                     SQL_合約清單_簽回存檔_最後一筆編號查詢()
                     Dim SN As Integer
                     If dr.Read Then
-                        ' The next number comes from the last two characters of the latest 文件號.
+                        ' The next number comes from the digits after "IM" in the latest 文件號.
                         ' For example, "IM07" gives 7, so the new number is 8.
-                        SN = Double.Parse(Microsoft.VisualBasic.Right(dr("文件號").ToString, 2))
+                        SN = Double.Parse(Mid(dr("文件號").ToString, 3))
                     Else
                         SN = 0
                     End If
