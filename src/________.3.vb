@@ -220,7 +220,7 @@ Public Class 倉儲單據狀態看板
     End Sub
 
     Private Sub 清單_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 清單_dgv.RowPostPaint
-        Dim bp0 As New Pen(Color.Blue, 2)
+        Using bp0 As New Pen(Color.Blue, 2)
         ' The last row has no next row to compare with. Every other row gets a 2-pixel blue line
         ' along its bottom edge when its column 1 value differs from the next row's, so rows
         ' sharing that value read as one group.
@@ -238,6 +238,7 @@ Public Class 倉儲單據狀態看板
                 e.Graphics.DrawLine(bp0, G, Y, W, Y)
             End If
         End If
+        End Using
     End Sub
 
     Private Sub 清單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 清單_dgv.CellClick
