@@ -80,6 +80,7 @@ Partial Public Class 系統通用變數管理
 
         Dim ds As New DataSet
         伺服器狀態_dgv.DataSource = Nothing
+        If 伺服器狀態_dgv.Columns.Contains("容量") Then 伺服器狀態_dgv.Columns.Remove("容量")
         ds.Clear()
 
         伺服器狀態_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
