@@ -403,7 +403,7 @@ Partial Public Class 系統通用變數管理
     ''' </summary>
     Private Sub 介面_dgv_RowPostPaint(sender As System.Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 介面_dgv.RowPostPaint
         ''1.產生畫筆物件
-        Dim drawLinePen As New Pen(Color.Blue, 2)
+        Using drawLinePen As New Pen(Color.Blue, 2)
         ''2.取得表格總列數
         Dim intTotalRow As Integer = 介面_dgv.Rows.Count
         ''3.非最後一列才執行
@@ -421,10 +421,11 @@ Partial Public Class 系統通用變數管理
         Else
             ''不作事
         End If
+        End Using
     End Sub
     Private Sub 介面1_dgv_RowPostPaint(sender As System.Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 介面1_dgv.RowPostPaint
         ''1.產生畫筆物件
-        Dim drawLinePen As New Pen(Color.Blue, 2)
+        Using drawLinePen As New Pen(Color.Blue, 2)
         ''2.取得表格總列數
         Dim intTotalRow As Integer = 介面1_dgv.Rows.Count
         ''3.非最後一列才執行
@@ -442,6 +443,7 @@ Partial Public Class 系統通用變數管理
         Else
             ''不作事
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -504,7 +506,7 @@ Partial Public Class 系統通用變數管理
             Exit Sub
         Else
 
-            介面_tb.Text = 介面_dgv.Item(1, e.RowIndex).Value.ToString
+            介面_tb.Text = 介面1_dgv.Item(1, e.RowIndex).Value.ToString
             介面1_tb.Text = 介面1_dgv.Item(1, e.RowIndex).Value.ToString
             Set_控件1()
             圖片載入1()
@@ -571,7 +573,7 @@ Partial Public Class 系統通用變數管理
     ''' </summary>
     Private Sub 伺服器狀態_dgv_RowPostPaint(sender As System.Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 伺服器狀態_dgv.RowPostPaint
         ''1.產生畫筆物件
-        Dim drawLinePen As New Pen(Color.Blue, 2)
+        Using drawLinePen As New Pen(Color.Blue, 2)
         ''2.取得表格總列數
         Dim intTotalRow As Integer = 伺服器狀態_dgv.Rows.Count
         ''3.非最後一列才執行
@@ -589,5 +591,6 @@ Partial Public Class 系統通用變數管理
         Else
             ''不作事
         End If
+        End Using
     End Sub
 End Class
