@@ -198,7 +198,7 @@ Partial Public Class 合約文件簽回存檔
         ' Set_工程日報圖片1.
         PA1 = 合約編號_tb.Text
         PA2 = "報價"
-        圖片庫 = 簽回檔圖庫_tb.Text
+        圖片庫 = If(簽回檔圖庫_tb.Text = "", 圖片資料庫指定, 簽回檔圖庫_tb.Text)
 
         SQL_連線字串_圖片資料庫()
         ' DGVX must be a valid row index in 圖片清單1_dgv. Its Item value becomes PA3, the key for the
