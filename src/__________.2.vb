@@ -97,9 +97,9 @@ Partial Public Class 營運成本收支單一覽表
         End If
     End Sub
     Private Sub 財務彙總_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 財務彙總_dgv.RowPostPaint
-        Dim myPen1 As New Pen(Drawing.Color.Blue, 2)
-        Dim myPen2 As New Pen(Drawing.Color.Red, 2)
-        Dim myPen3 As New Pen(Drawing.Color.Green, 2)
+        Using myPen1 As New Pen(Drawing.Color.Blue, 2)
+        Using myPen2 As New Pen(Drawing.Color.Red, 2)
+        Using myPen3 As New Pen(Drawing.Color.Green, 2)
         If e.RowIndex = 財務彙總_dgv.Rows.Count - 1 Then Exit Sub
         If 財務彙總_dgv.Item(0, e.RowIndex).Value.ToString = 財務彙總_dgv.Item(0, e.RowIndex + 1).Value.ToString Then
             If 財務彙總_dgv.Item(8, e.RowIndex).Value.ToString = 財務彙總_dgv.Item(8, e.RowIndex + 1).Value.ToString Then
@@ -126,6 +126,9 @@ Partial Public Class 營運成本收支單一覽表
             Dim d3 = b3
             e.Graphics.DrawLine(myPen1, a3, b3, c3, d3)
         End If
+        End Using
+        End Using
+        End Using
 
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles 當日_bt.Click
