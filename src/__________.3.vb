@@ -240,18 +240,25 @@ Partial Public Class 營運成本收支單一覽表
         彙總計算()
     End Sub
 
+    Private 簽名圖串流 As MemoryStream
+
     Private Sub TextBox14_TextChanged(sender As Object, e As EventArgs) Handles 圖片編碼_tb.TextChanged
         SQL_財務系統管理.SQL_營運成本收支單一覽表_查詢簽名檔圖片()
         Do While dr.Read
 
             ' Image.FromStream needs strm1 to stay open for as long as the picture shows the
-            ' image, so it is not disposed here. With several rows the last one wins. With none,
+            ' image, so it is kept until the image is replaced. With several rows the last one wins. With none,
             ' the previous image stays.
             Dim MydataImage As Byte() = New Byte() {}
 
             MydataImage = CType(dr.Item("簽名檔圖片"), Byte())
             Dim strm1 As MemoryStream = New MemoryStream(MydataImage)
+            Dim 舊圖 As Image = 簽名圖_pb.Image
+            Dim 舊串流 As MemoryStream = 簽名圖串流
             簽名圖_pb.Image = Image.FromStream(strm1)
+            簽名圖串流 = strm1
+            If 舊圖 IsNot Nothing Then 舊圖.Dispose()
+            If 舊串流 IsNot Nothing Then 舊串流.Dispose()
 
         Loop
         conn.Close()
