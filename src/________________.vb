@@ -49,10 +49,11 @@ Partial Public Class 採購單編輯
             xlSheet.Cells(8, 7) = 需求日期_dtp.Value
             xlSheet.Cells(9, 5) = "TEMPAT PEMAKAIAN : "
             xlSheet.Cells(9, 7) = 使用地點_tb.Text
-            Dim toto As Integer = 0
+            Dim toto As Decimal = 0
             ' Detail lines start at sheet row 11, under the column headings on row 10. N1 ends on
-            ' the last row written; with an empty grid the loop never runs and N1 keeps its
-            ' earlier value, which starts at 0.
+            ' the last row written; with an empty grid the loop never runs and N1 stays on the
+            ' heading row 10.
+            N1 = 10
             For j = 0 To (明細_dgv.Rows.Count - 1)
                 xlSheet.Cells(j + 11, 1) = 明細_dgv.Rows(j).Cells(表頭(11) & "").Value
                 xlSheet.Cells(j + 11, 2) = 明細_dgv.Rows(j).Cells(表頭(12) & "").Value
@@ -64,8 +65,8 @@ Partial Public Class 採購單編輯
                 xlSheet.Cells(j + 11, 6) = 明細_dgv.Rows(j).Cells(表頭(15) & "").Value
                 xlSheet.Cells(j + 11, 7) = 明細_dgv.Rows(j).Cells(表頭(26) & "").Value
                 xlSheet.Cells(j + 11, 8) = 明細_dgv.Rows(j).Cells(表頭(27) & "").Value
-                ' toto is an Integer, so each line total is rounded to a whole number as it is
-                ' added, e.g. 10.4 + 10.4 gives 10 + 10 = 20.
+                ' toto is a Decimal, so fractional line totals are added without rounding, e.g.
+                ' 10.4 + 10.4 gives 20.8.
                 toto += 明細_dgv.Rows(j).Cells(表頭(27) & "").Value
                 N1 = j + 11
             Next
