@@ -357,8 +357,7 @@ Partial Public Class 營運成本收支決算表
 
     Private Sub 主表_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 主表_dgv.RowPostPaint
 
-        Dim blackpen As New Pen(Color.Blue, 2)
-        Dim redpen As New Pen(Color.Red, 2)
+        Using blackpen As New Pen(Color.Blue, 2), redpen As New Pen(Color.Red, 2)
 
         '最后一行没有必要进行判断（判断要与下一行进行对比）
         If e.RowIndex = 主表_dgv.Rows.Count - 1 Then
@@ -410,6 +409,7 @@ Partial Public Class 營運成本收支決算表
         End If
 
 
+        End Using
     End Sub
 
     ''' <summary>
@@ -418,8 +418,7 @@ Partial Public Class 營運成本收支決算表
     Private Sub 月1_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月1_dgv.RowPostPaint
 
 
-        Dim blackpen As New Pen(Color.Blue, 2)
-        Dim redpen As New Pen(Color.Red, 2)
+        Using blackpen As New Pen(Color.Blue, 2), redpen As New Pen(Color.Red, 2)
 
         '最后一行没有必要进行判断（判断要与下一行进行对比）
         If e.RowIndex = 月1_dgv.Rows.Count - 1 Then
@@ -467,6 +466,7 @@ Partial Public Class 營運成本收支決算表
         End If
 
 
+        End Using
     End Sub
 
     ''' <summary>
@@ -475,8 +475,7 @@ Partial Public Class 營運成本收支決算表
     Private Sub 月2_dgv_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles 月2_dgv.RowPostPaint
 
 
-        Dim blackpen As New Pen(Color.Blue, 2)
-        Dim redpen As New Pen(Color.Red, 2)
+        Using blackpen As New Pen(Color.Blue, 2), redpen As New Pen(Color.Red, 2)
 
         '最后一行没有必要进行判断（判断要与下一行进行对比）
         If e.RowIndex = 月2_dgv.Rows.Count - 1 Then
@@ -524,6 +523,7 @@ Partial Public Class 營運成本收支決算表
         End If
 
 
+        End Using
     End Sub
 
 End Class

@@ -644,12 +644,13 @@ Partial Public Class 工程項目BOM表
     End Sub
 
     Private Sub 報價明細表_dgv_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 報價明細表_dgv.RowPostPaint
-        Dim myBrush As New Pen(Color.DarkGray, 1.0!)
+        Using myBrush As New Pen(Color.DarkGray, 1.0!)
         Dim intRowHdrsWidth As Integer = If(報價明細表_dgv.RowHeadersVisible, 報價明細表_dgv.RowHeadersWidth, 0)
         Dim intRowBoundsTop As Integer = e.RowBounds.Top + e.RowBounds.Height - 1
         Dim intGridColumnsWidth As Integer = intRowHdrsWidth + 報價明細表_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 報價明細表_dgv.HorizontalScrollingOffset
         e.Graphics.DrawLine(myBrush, intRowHdrsWidth, intRowBoundsTop, intGridColumnsWidth, intRowBoundsTop)
         myBrush.Dispose()
+        End Using
     End Sub
 
     Private Sub 取消選取_bt_Click(sender As Object, e As EventArgs) Handles 取消選取_bt.Click
