@@ -164,6 +164,7 @@ Partial Public Class 採購單歷史檔案
             總金額_tb.Text = Val(總金額_tb.Text) + 明細_dgv.Rows(行數).Cells(表頭(27)).Value
         Next
         總金額_tb.Text = Format(Val(總金額_tb.Text), "#,##0")
+        總金額計算()
     End Sub
 
     Private Sub 明細_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 明細_dgv.CellClick
@@ -259,8 +260,12 @@ Partial Public Class 採購單歷史檔案
         Set_清單()
 
         '清空QRCODE
+        Dim 舊圖1 As Image = QRCode_pb.Image
+        Dim 舊圖2 As Image = QRCode2_pb.Image
         QRCode_pb.Image = Nothing
         QRCode2_pb.Image = Nothing
+        If 舊圖1 IsNot Nothing Then 舊圖1.Dispose()
+        If 舊圖2 IsNot Nothing Then 舊圖2.Dispose()
 
         'QRCODE設定-------------------------------------------------------------------------
         QRCode_pb.Image = New Bitmap(QRCode_pb.Width, QRCode_pb.Height)
@@ -280,6 +285,8 @@ Partial Public Class 採購單歷史檔案
         QRCODE.QRQuitZone = 0
         '要輸入的資料，設定條碼大小
         QRCODE.QRWriteBar(驗證碼1_tb.Text, 1, 1, 4, QRCode_pb_P2)
+        QRCode_pb_P1.Dispose()
+        QRCode_pb_P2.Dispose()
 
         ' Zoom scales the drawn code to the box while keeping its proportions.
         QRCode_pb.SizeMode = PictureBoxSizeMode.Zoom

@@ -413,6 +413,8 @@ Public Class 採購Tests
                              Assert.Equal(New System.Drawing.Size(9, 4), f.簽名檔2_pb.Image.Size)
                              Assert.True(有QR碼(f.QRCode_pb))
                              Assert.Equal("1,320", f.總金額_tb.Text)
+                             執行(Sub() 點格(f.明細_dgv, 1, 0, "OnCellContentClick"))
+                             Assert.Equal("1,320", f.總金額_tb.Text)
                              Assert.Equal(New System.Drawing.Size(4, 4), 格圖尺寸(f.明細_dgv.Rows(0).Cells("Image")))
                              Assert.Equal("Total : 1,200", 選取合計(主, f.明細_dgv, 9))
                              按(f.詳細資料2_ch)
