@@ -316,11 +316,11 @@ Partial Public Class 樣品採購單歷史檔案
     End Sub
     ''' <summary>
     ''' Shows the sum of the selected cells only when the first selected cell is in column 8. 已超出
-    ''' stays True once a selection starts in another column, and only a single-cell selection
-    ''' resets it.
+    ''' stays True once a selection starts in another column, until a single-cell selection or one
+    ''' made without Ctrl or Shift resets it.
     ''' </summary>
     Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 明細_dgv.MouseUp
-        If 明細_dgv.SelectedCells.Count = 1 Then
+        If 明細_dgv.SelectedCells.Count = 1 OrElse (ModifierKeys And (Keys.Control Or Keys.Shift)) = Keys.None Then
             已超出 = False
         End If
         If 明細_dgv.SelectedCells.Count > 0 Then

@@ -426,8 +426,9 @@ Partial Public Class 採購單編輯
 
     Private Sub 明細_dgv_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles 明細_dgv.MouseUp
         Dim TPA As Double
-        ' A single-cell click resets 已超出, which ends the zero-total state.
-        If 明細_dgv.SelectedCells.Count = 1 Then
+        ' A single-cell click, or a selection made without Ctrl or Shift, resets 已超出, which ends
+        ' the zero-total state.
+        If 明細_dgv.SelectedCells.Count = 1 OrElse (ModifierKeys And (Keys.Control Or Keys.Shift)) = Keys.None Then
             已超出 = False '當按下右鍵一次後,就都為false'
         End If
 

@@ -56,11 +56,11 @@ Partial Public Class 樣品採購單編輯
 
     ''' <summary>
     ''' Sums the selected amount cells into the status bar total, but only when the first selected
-    ''' cell is in column 8. A selection that starts elsewhere sets 已超出, and the total stays 0 until
-    ''' a single cell is selected again, which clears the flag.
+    ''' cell is in column 8. A selection that starts elsewhere sets 已超出, and a Ctrl or Shift selection
+    ''' keeps the total at 0; a single cell or a selection made without them clears the flag.
     ''' </summary>
     Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 明細_dgv.MouseUp
-        If 明細_dgv.SelectedCells.Count = 1 Then
+        If 明細_dgv.SelectedCells.Count = 1 OrElse (ModifierKeys And (Keys.Control Or Keys.Shift)) = Keys.None Then
             已超出 = False
         End If
         If 明細_dgv.SelectedCells.Count > 0 Then

@@ -419,9 +419,9 @@ Partial Public Class 合約報價單審核
     ''' </summary>
     Private Sub 報價總表_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 報價總表_dgv.MouseUp
 
-        ' A single-cell selection clears the flag. After a selection starts outside columns 4 to
-        ' 6, the total stays 0 until one cell is selected again.
-        If 報價總表_dgv.SelectedCells.Count = 1 Then 已超出 = False
+        ' A single-cell selection, or one made without Ctrl or Shift, clears the flag. After a
+        ' selection starts outside columns 4 to 6, a Ctrl or Shift selection shows 0.
+        If 報價總表_dgv.SelectedCells.Count = 1 OrElse (ModifierKeys And (Keys.Control Or Keys.Shift)) = Keys.None Then 已超出 = False
 
         If 報價總表_dgv.SelectedCells.Count > 0 Then
             If 報價總表_dgv.SelectedCells(0).ColumnIndex = 4 Or 報價總表_dgv.SelectedCells(0).ColumnIndex = 5 Or 報價總表_dgv.SelectedCells(0).ColumnIndex = 6 Then
