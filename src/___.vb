@@ -316,11 +316,9 @@ Public Class 計算機
     End Sub
 
     Private Sub 倒退_bt_Click(sender As System.Object, e As System.EventArgs) Handles 倒退_bt.Click
-        ' Dividing by 10 and truncating drops the last digit of a whole number, and a decimal
-        ' entry loses its fraction as well: 123 gives 12, 12.5 gives 1, and 7 gives 0 rather than
-        ' empty.
+        ' Drops the last typed character: 123 gives 12 and 12.5 gives "12.".
         If 數值2_tb.Text <> "" Then
-            數值2_tb.Text = Int(Val(數值2_tb.Text) / 10)
+            數值2_tb.Text = Strings.Left(數值2_tb.Text, Len(數值2_tb.Text) - 1)
         ElseIf 數值2_tb.Text = "" And 數值1_tb.Text <> "" Then
             Dim myText As String = 數值1_tb.Text
             Dim k As Integer = Len(myText)

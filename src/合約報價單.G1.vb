@@ -1077,7 +1077,7 @@ Partial Public Class 合約報價單
 
     Private Sub 倒退1_bt_Click(sender As Object, e As EventArgs) Handles 倒退1_bt.Click
         If 數值4_tb.Text <> "" Then
-            數值4_tb.Text = Int(Val(數值4_tb.Text) / 10)
+            數值4_tb.Text = Strings.Left(數值4_tb.Text, Len(數值4_tb.Text) - 1)
         ElseIf 數值3_tb.Text <> "" Then
             數值3_tb.Text = Strings.Left(數值3_tb.Text, Len(數值3_tb.Text) - 1)
         End If
