@@ -28,12 +28,14 @@ Partial Public Class 合約報價單審核
         最高扣款_bt.Text = "5% (百分之五)"
         逾期_英_bt.Text = "0.0005% (null point null null null five percent)"
 
+        Dim 原合約種類 As String = 合約種類_cb.Text
         Call Set_合約清單()
         合約種類下拉清單讀取()
         客戶名稱下拉清單讀取()
         我司負責人下拉清單讀取()
 
-        合約種類_cb.SelectedIndex = 0
+        Dim 原位置 As Integer = 合約種類_cb.FindStringExact(原合約種類)
+        合約種類_cb.SelectedIndex = If(原位置 >= 0, 原位置, 0)
 
         第1期_dgv.DataSource = Nothing
         ds7.Clear()
