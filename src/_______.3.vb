@@ -45,8 +45,7 @@ Partial Public Class 合約報價單審核
 
         For i As Integer = 0 To 報價總表_dgv.Rows.Count - 1
             ' Marked or blank rows keep the amount already in the grid. Other rows get QTY times
-            ' UNIT PRICE, each first passed through CLng, which rounds half to even. Example: QTY
-            ' 3 at 12,500 gives 37,500.
+            ' UNIT PRICE, neither factor rounded. Example: QTY 3 at 12,500 gives 37,500.
             If 報價總表_dgv.Rows(i).Cells("ITEM").Value.ToString = "*" Or 報價總表_dgv.Rows(i).Cells("ITEM").Value.ToString = "" Or 報價總表_dgv.Rows(i).Cells("ITEM").Value.ToString = "@" Or 報價總表_dgv.Rows(i).Cells("ITEM").Value.ToString = "^" Then
                 '如果是*都不須運算，數量為空處理
             Else
@@ -57,7 +56,7 @@ Partial Public Class 合約報價單審核
                 If IsDBNull(報價總表_dgv.Rows(i).Cells("UNIT PRICE (RP)").Value) Then
                     報價總表_dgv.Rows(i).Cells("UNIT PRICE (RP)").Value = 0
                 End If
-                報價總表_dgv.Rows(i).Cells("AMOUNT (RP)").Value = (CLng(報價總表_dgv.Rows(i).Cells("QTY").Value) * CLng(報價總表_dgv.Rows(i).Cells("UNIT PRICE (RP)").Value))
+                報價總表_dgv.Rows(i).Cells("AMOUNT (RP)").Value = (CDbl(報價總表_dgv.Rows(i).Cells("QTY").Value) * CDbl(報價總表_dgv.Rows(i).Cells("UNIT PRICE (RP)").Value))
             End If
             ' The fee base is a running sum, so a fee row only covers the amounts of the rows
             ' above it. Rows marked "^" stay out of the fee base but still count toward the
