@@ -733,6 +733,7 @@ Partial Public Class 倉儲領料申請
         End If
         If MsgBox(對話框(8), MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
             PA1 = 領料單號_tb.Text
+            Call SQL_跨介面共用.SQL_倉儲明細執行單號_刪除()
             Call SQL_跨介面共用.SQL_倉儲明細表_刪除()
             conn.Close()
             MsgBox(對話框(9))
