@@ -277,15 +277,15 @@ Partial Public Class 系統通用變數管理
             Dim sr As System.IO.StreamReader '建立StreamReader物件
             ' Only ch.txt is checked, so in.txt and en.txt must exist by then or opening them
             ' throws. Only the first line of each file is used.
-            sr = My.Computer.FileSystem.OpenTextFileReader(PS + "\ch.txt")
+            sr = My.Computer.FileSystem.OpenTextFileReader("ch.txt")
             PS1 = sr.ReadLine '讀入txt中資料
             內容_dgv(1, 0).Value = PS1
             sr.Close() '關閉StreamReader物件
-            sr = My.Computer.FileSystem.OpenTextFileReader(PS + "\in.txt")
+            sr = My.Computer.FileSystem.OpenTextFileReader("in.txt")
             PS1 = sr.ReadLine '讀入txt中資料
             內容_dgv(1, 1).Value = PS1
             sr.Close() '關閉StreamReader物件
-            sr = My.Computer.FileSystem.OpenTextFileReader(PS + "\en.txt")
+            sr = My.Computer.FileSystem.OpenTextFileReader("en.txt")
             PS1 = sr.ReadLine '讀入txt中資料
             內容_dgv(1, 2).Value = PS1
             sr.Close() '關閉StreamReader物件
