@@ -458,7 +458,7 @@ Partial Module SQL_業務系統管理
 
     Friend Sub SQL_合約清單_簽回存檔_最後一筆編號查詢()
         Call ConnOpen_工程圖庫SQL()
-        SQL1 = "SELECT TOP (1) 文件號 FROM 合約簽回文件 WHERE 合約編號 = @合約編號 AND 階段 = @階段 ORDER BY 文件號 DESC"
+        SQL1 = "SELECT TOP (1) 文件號 FROM 合約簽回文件 WHERE 合約編號 = @合約編號 AND 階段 = @階段 ORDER BY LEN(文件號) DESC, 文件號 DESC"
         SQL參數("@合約編號", PA1)
         SQL參數("@階段", PA2)
         Call CmdSet_For_dr()
