@@ -304,6 +304,7 @@ Public Class 工程Tests
                              Using 圖 = System.Drawing.Image.FromFile(檔)
                                  Assert.Equal(f.GanttChart1.Width, 圖.Width)
                              End Using
+                             IO.File.Delete(檔)
                              Dim 圖檔 = IO.Path.Combine(IO.Path.GetTempPath(), 碼 & ".png")
                              Dim 色 = Function(ByVal x As Integer) As Integer
                                          f.GanttChart1.SaveImage(圖檔)
