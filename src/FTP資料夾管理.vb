@@ -31,7 +31,7 @@ Public Class FTP資料夾管理
     Private Sub FTP資料夾管理_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         SQL_Module.MyModule1.虛擬桌面開啟()
     End Sub
-    Private Sub DataGridView1_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 資料夾清單_dgv.CellClick
+    Private Sub 資料夾清單_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 資料夾清單_dgv.CellClick
         ' Row -1 is the header row, which has no cell values.
         If e.RowIndex = -1 Then
             Exit Sub

@@ -46,7 +46,7 @@ Public Class 匯率管理
     ''' <summary>
     ''' Row -1 is the header row and has no values to copy.
     ''' </summary>
-    Private Sub DataGridView4_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 歷史匯率_dgv.CellClick
+    Private Sub 歷史匯率_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 歷史匯率_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
         買進匯率_tb.Text = 歷史匯率_dgv.Item(2, e.RowIndex).Value.ToString
         賣出匯率_tb.Text = 歷史匯率_dgv.Item(3, e.RowIndex).Value.ToString
@@ -155,7 +155,7 @@ Public Class 匯率管理
     ''' <summary>
     ''' Every box is cleared, so all rates must be typed again before saving.
     ''' </summary>
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles 修改_bt.Click
+    Private Sub 修改_bt_Click(sender As Object, e As EventArgs) Handles 修改_bt.Click
         中心匯率_tb.Enabled = True
         買進匯率_tb.Enabled = True
         賣出匯率_tb.Enabled = True
@@ -181,7 +181,7 @@ Public Class 匯率管理
     ''' <summary>
     ''' Only the boxes are disabled; the typed values stay on screen.
     ''' </summary>
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles 取消_bt.Click
+    Private Sub 取消_bt_Click(sender As Object, e As EventArgs) Handles 取消_bt.Click
         中心匯率_tb.Enabled = False
         買進匯率_tb.Enabled = False
         賣出匯率_tb.Enabled = False
@@ -195,7 +195,7 @@ Public Class 匯率管理
         印尼盾_tb.Enabled = False
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles 儲存修改_bt.Click
+    Private Sub 儲存修改_bt_Click(sender As Object, e As EventArgs) Handles 儲存修改_bt.Click
         ' Only the renminbi buy, sell and centre boxes and the rupiah centre box are required; the
         ' US dollar boxes may be left blank.
         If 中心匯率_tb.Text = "" Or 買進匯率_tb.Text = "" Or 賣出匯率_tb.Text = "" Or 印尼盾_tb.Text = "" Then
@@ -239,13 +239,13 @@ Public Class 匯率管理
     ''' Val reads only the leading number, so text that is not a number counts as 0. Nothing is
     ''' recalculated while either box is empty.
     ''' </summary>
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles 買進匯率_tb.TextChanged
+    Private Sub 買進匯率_tb_TextChanged(sender As Object, e As EventArgs) Handles 買進匯率_tb.TextChanged
         If 買進匯率_tb.Text <> "" And 賣出匯率_tb.Text <> "" Then
             中心匯率_tb.Text = (Val(買進匯率_tb.Text) + Val(賣出匯率_tb.Text)) / 2
         End If
     End Sub
 
-    Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles 賣出匯率_tb.TextChanged
+    Private Sub 賣出匯率_tb_TextChanged(sender As Object, e As EventArgs) Handles 賣出匯率_tb.TextChanged
         If 買進匯率_tb.Text <> "" And 賣出匯率_tb.Text <> "" Then
             中心匯率_tb.Text = (Val(買進匯率_tb.Text) + Val(賣出匯率_tb.Text)) / 2
         End If
@@ -254,7 +254,7 @@ Public Class 匯率管理
     ''' <summary>
     ''' Same mean as the renminbi boxes, applied to the dollar.
     ''' </summary>
-    Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) Handles 買進美金_tb.TextChanged
+    Private Sub 買進美金_tb_TextChanged(sender As Object, e As EventArgs) Handles 買進美金_tb.TextChanged
         If 買進美金_tb.Text <> "" And 賣出美金_tb.Text <> "" Then
             美金匯率_tb.Text = (Val(買進美金_tb.Text) + Val(賣出美金_tb.Text)) / 2
         End If

@@ -13,7 +13,7 @@ Public Class 合約內文修改視窗
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 確定_bt.Click
+    Private Sub 確定_bt_Click(sender As Object, e As EventArgs) Handles 確定_bt.Click
         If 轉為子項_cb.Checked = True Then
             NU3 = 40
             NU4 = 74

@@ -498,7 +498,7 @@ Partial Public Class 樣品採購單歷史檔案
     ''' <summary>
     ''' If no supplier matches, the contact fields keep their previous values.
     ''' </summary>
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 廠商_cb.SelectedIndexChanged
+    Private Sub 廠商_cb_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 廠商_cb.SelectedIndexChanged
         PA1 = 廠商_cb.Text '傳輸變數
         SQL_跨介面共用.SQL_行政物料採購單生成_供應商資料二()
         ' 執行SQL

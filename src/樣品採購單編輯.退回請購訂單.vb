@@ -92,7 +92,7 @@ Partial Public Class 樣品採購單編輯
         End If
     End Sub
 
-    Private Sub DataGridView1_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 明細_dgv.CellContentClick
+    Private Sub 明細_dgv_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 明細_dgv.CellContentClick
         Call 總金額計算()
     End Sub
 
@@ -100,7 +100,7 @@ Partial Public Class 樣品採購單編輯
     ''' Switches the screen to new-order mode "A"; the purchase order grid handler switches it to
     ''' edit mode "B" with the opposite buttons enabled.
     ''' </summary>
-    Private Sub DataGridView2_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 請購單_dgv.CellContentClick
+    Private Sub 請購單_dgv_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 請購單_dgv.CellContentClick
         生成採購單_bt.Enabled = True
         修改的採購單存檔_bt.Enabled = False
         選擇公司_cb.Enabled = True
@@ -124,7 +124,7 @@ Partial Public Class 樣品採購單編輯
         Call Set_明細清單()
     End Sub
 
-    Private Sub DataGridView3_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 採購單_dgv.CellContentClick
+    Private Sub 採購單_dgv_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 採購單_dgv.CellContentClick
         生成採購單_bt.Enabled = False
         修改的採購單存檔_bt.Enabled = True
         選擇公司_cb.Enabled = False
@@ -212,15 +212,15 @@ Partial Public Class 樣品採購單編輯
         conn.Close()
     End Sub
 
-    Private Sub TextBox9_TextChanged(sender As Object, e As EventArgs) Handles 折扣比_tb.TextChanged
+    Private Sub 折扣比_tb_TextChanged(sender As Object, e As EventArgs) Handles 折扣比_tb.TextChanged
         Call 總金額計算()
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles 稅金計算_ch.CheckedChanged
+    Private Sub 稅金計算_ch_CheckedChanged(sender As Object, e As EventArgs) Handles 稅金計算_ch.CheckedChanged
         Call 總金額計算()
     End Sub
 
-    Private Sub TextBox12_TextChanged(sender As Object, e As EventArgs) Handles 稅金比_tb.TextChanged
+    Private Sub 稅金比_tb_TextChanged(sender As Object, e As EventArgs) Handles 稅金比_tb.TextChanged
         Call 總金額計算()
     End Sub
 
@@ -394,7 +394,7 @@ Partial Public Class 樣品採購單編輯
     ''' Stops at the first unticked row. With no rows at all, 選擇 stays False, so 確定退回 runs and
     ''' reports 對話框(4) for the empty grid. 對話框(5) is shown only when every row is ticked.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 退回請購訂單_bt.Click
+    Private Sub 退回請購訂單_bt_Click(sender As Object, e As EventArgs) Handles 退回請購訂單_bt.Click
         ''檢查是否有確定生成採購單
         Dim 選擇 As Boolean
         Dim 最後列 As Integer = 明細_dgv.Rows.Count - 1

@@ -130,7 +130,7 @@ Public Class 樣品請購單歷史檔案
         timeNow = 0 : HX_VALMELOR_ERP_SYS.Timer1.Enabled = False : HX_VALMELOR_ERP_SYS.Timer1.Enabled = True
     End Sub
 
-    Private Sub DataGridView2_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles 已核准_dgv.CellClick
+    Private Sub 已核准_dgv_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles 已核准_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
         ' Columns 0, 1 and 2 of the list must be number, requester and date. The date text is
         ' converted when it is assigned to the picker and throws if it cannot be read as a date.

@@ -82,7 +82,7 @@ Partial Public Class 營運成本收支單一覽表
         財務彙總_dgv.Visible = False
         明細_rb.Checked = True
     End Sub
-    Private Sub DataGridView4_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 單據彙總_dgv.CellClick
+    Private Sub 單據彙總_dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles 單據彙總_dgv.CellClick
         If e.RowIndex = -1 Then
 
         Else
@@ -131,12 +131,12 @@ Partial Public Class 營運成本收支單一覽表
         End Using
 
     End Sub
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles 當日_bt.Click
+    Private Sub 當日_bt_Click(sender As Object, e As EventArgs) Handles 當日_bt.Click
         DTP = Format(Today(), "yyyy/MM/dd")
         開始日期_dtp.Value = CDate(DTP)
         結束日期_dtp.Value = CDate(DTP)
     End Sub
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 當月_bt.Click
+    Private Sub 當月_bt_Click(sender As Object, e As EventArgs) Handles 當月_bt.Click
         DTP = Microsoft.VisualBasic.Left(Format(Today(), "yyyy/MM/dd"), 8) + "01"
         開始日期_dtp.Value = CDate(DTP)
         結束日期_dtp.Value = Today()

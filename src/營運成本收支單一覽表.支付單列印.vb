@@ -178,14 +178,14 @@ Partial Public Class 營運成本收支單一覽表
     ''' Each start or end change reloads both lists and the totals, so one month button click
     ''' reloads twice.
     ''' </summary>
-    Private Sub DateTimePicker4_ValueChanged(sender As Object, e As EventArgs) Handles 開始日期_dtp.ValueChanged
+    Private Sub 開始日期_dtp_ValueChanged(sender As Object, e As EventArgs) Handles 開始日期_dtp.ValueChanged
         Set_清單1()
         Set_清單2()
         彙總計算()
 
     End Sub
 
-    Private Sub DateTimePicker3_ValueChanged(sender As Object, e As EventArgs) Handles 結束日期_dtp.ValueChanged
+    Private Sub 結束日期_dtp_ValueChanged(sender As Object, e As EventArgs) Handles 結束日期_dtp.ValueChanged
         Set_清單1()
         Set_清單2()
         彙總計算()
@@ -212,7 +212,7 @@ Partial Public Class 營運成本收支單一覽表
     ''' Only the NT dollar boxes are reset here. The other currency boxes keep the last summary
     ''' values.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles 明細_rb.Click
+    Private Sub 明細_rb_Click(sender As Object, e As EventArgs) Handles 明細_rb.Click
         明細_dgv.Visible = True
         財務彙總_dgv.Visible = False
         明細_rb.Checked = True
@@ -226,7 +226,7 @@ Partial Public Class 營運成本收支單一覽表
 
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles 彙總_rb.Click
+    Private Sub 彙總_rb_Click(sender As Object, e As EventArgs) Handles 彙總_rb.Click
         明細_dgv.Visible = False
         財務彙總_dgv.Visible = True
         明細_rb.Checked = False
@@ -242,7 +242,7 @@ Partial Public Class 營運成本收支單一覽表
 
     Private 簽名圖串流 As MemoryStream
 
-    Private Sub TextBox14_TextChanged(sender As Object, e As EventArgs) Handles 圖片編碼_tb.TextChanged
+    Private Sub 圖片編碼_tb_TextChanged(sender As Object, e As EventArgs) Handles 圖片編碼_tb.TextChanged
         SQL_財務系統管理.SQL_營運成本收支單一覽表_查詢簽名檔圖片()
         Do While dr.Read
 
@@ -265,7 +265,7 @@ Partial Public Class 營運成本收支單一覽表
         簽名圖_pb.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles 支付單列印成EXCEL_bt.Click
+    Private Sub 支付單列印成EXCEL_bt_Click(sender As Object, e As EventArgs) Handles 支付單列印成EXCEL_bt.Click
 
         xlApp = CreateObject("Excel.Application") '创建对象
         xlBook = xlApp.Workbooks.Add(Missing.Value) '创建工作簿

@@ -318,7 +318,7 @@ Partial Public Class 營運成本收支決算表
         格式設定()
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 年份_cb.SelectedIndexChanged
+    Private Sub 年份_cb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 年份_cb.SelectedIndexChanged
         ' This repeats the full reload and formatting from Load, so the formatting always works on
         ' fresh numbers.
         Set_清單()
@@ -337,7 +337,7 @@ Partial Public Class 營運成本收支決算表
         格式設定()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 重新整理_bt.Click
+    Private Sub 重新整理_bt_Click(sender As Object, e As EventArgs) Handles 重新整理_bt.Click
         ' This is the same full reload as above.
         Set_清單()
         Set_清單1()

@@ -97,7 +97,7 @@ Partial Public Class 營運成本收支決算表
     End Sub
 
     '同步捲動 各月份表隨主表捲動
-    Private Sub DataGridView2_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs) Handles 主表_dgv.Scroll
+    Private Sub 主表_dgv_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs) Handles 主表_dgv.Scroll
         月1_dgv.FirstDisplayedScrollingRowIndex = 主表_dgv.FirstDisplayedScrollingRowIndex
         月2_dgv.FirstDisplayedScrollingRowIndex = 主表_dgv.FirstDisplayedScrollingRowIndex
         月3_dgv.FirstDisplayedScrollingRowIndex = 主表_dgv.FirstDisplayedScrollingRowIndex
@@ -112,7 +112,7 @@ Partial Public Class 營運成本收支決算表
         月12_dgv.FirstDisplayedScrollingRowIndex = 主表_dgv.FirstDisplayedScrollingRowIndex
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles 全部資料合併計算_bt.Click
+    Private Sub 全部資料合併計算_bt_Click(sender As Object, e As EventArgs) Handles 全部資料合併計算_bt.Click
         ' The account item query runs between Set_DGV2開始 and Set_DGV2結束, and the twelve month
         ' lists and 格式設定 run only after it.
         Set_DGV2開始()

@@ -215,7 +215,7 @@ Partial Public Class 系統通用變數管理
         行政簽核_tb.Text = NUP_1.Value
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles 重新讀取_bt.Click
+    Private Sub 重新讀取_bt_Click(sender As Object, e As EventArgs) Handles 重新讀取_bt.Click
         分母 = MAX_nud.Value
         工程圖庫限制 = MAX_nud.Value
         ' Clicking 修改_bt here means a reload also writes the current screen values back through
