@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 Module SQL_公司章程管理
 
-    Private Function SqlText(ByVal s As String) As String
+    Private Function SQL字串(ByVal s As String) As String
         Return Replace(s, "'", "''")
     End Function
 
@@ -15,7 +15,7 @@ Module SQL_公司章程管理
     Friend Sub SQL_聯絡函圖片入系統()
         ConnOpen_工程圖庫SQL()
         SQL1 = "INSERT INTO 聯絡函圖片 (聯絡單號, 項次, 圖片) SELECT N'" & PA1 & "', N'" & PA2 & "', 
-                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & SqlText(IO.Path.GetFileName(PA3 & PA4)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & SQL字串(IO.Path.GetFileName(PA3 & PA4)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
     End Sub
 
@@ -87,16 +87,16 @@ Module SQL_公司章程管理
 
     Friend Sub SQL_部門聯絡函_修改聯絡事項()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 部門聯絡函 SET  聯絡部門 = N'" & SqlText(PA2) & "', 執行部門 = N'" & SqlText(PA3) & "', 聯絡人 = N'" & SqlText(PA4) & "', 主題 = N'" & SqlText(PA5) & "', 
-                                           聯絡事項 = N'" & SqlText(PA6) & "' 
-                WHERE (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
+        SQL1 = "UPDATE 部門聯絡函 SET  聯絡部門 = N'" & SQL字串(PA2) & "', 執行部門 = N'" & SQL字串(PA3) & "', 聯絡人 = N'" & SQL字串(PA4) & "', 主題 = N'" & SQL字串(PA5) & "', 
+                                           聯絡事項 = N'" & SQL字串(PA6) & "' 
+                WHERE (聯絡函單號 LIKE '" & SQL字串(PA1) & "')"
         CmdSet_For_dr()
 
     End Sub
 
     Friend Sub SQL_部門聯絡函_修改存檔()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 部門聯絡函 SET  聯絡部門 = N'" & SqlText(PA2) & "', 聯絡人 = N'" & SqlText(PA4) & "', 主題 = N'" & SqlText(PA5) & "', 聯絡事項 = N'" & SqlText(PA6) & "' WHERE (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
+        SQL1 = "UPDATE 部門聯絡函 SET  聯絡部門 = N'" & SQL字串(PA2) & "', 聯絡人 = N'" & SQL字串(PA4) & "', 主題 = N'" & SQL字串(PA5) & "', 聯絡事項 = N'" & SQL字串(PA6) & "' WHERE (聯絡函單號 LIKE '" & SQL字串(PA1) & "')"
         CmdSet_For_dr()
 
     End Sub
@@ -126,7 +126,7 @@ Module SQL_公司章程管理
 
     Friend Sub SQL_部門聯絡函一覽表_擬辦存檔()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE  部門聯絡函 SET  擬辦 = N'" & SqlText(PA2) & "', 執行部門 = N'" & SqlText(PA3) & "', 執行人 = N'" & SqlText(PA4) & "' WHERE  (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
+        SQL1 = "UPDATE  部門聯絡函 SET  擬辦 = N'" & SQL字串(PA2) & "', 執行部門 = N'" & SQL字串(PA3) & "', 執行人 = N'" & SQL字串(PA4) & "' WHERE  (聯絡函單號 LIKE '" & SQL字串(PA1) & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -139,28 +139,28 @@ Module SQL_公司章程管理
 
     Friend Sub SQL_部門聯絡函部門主管審核_外發審核()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 部門聯絡函 SET  審核人 = N'" & gUserName & "', 審核日期 = N'" & DTP & "', 建議 = N'" & SqlText(PA2) & "' WHERE (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
+        SQL1 = "UPDATE 部門聯絡函 SET  審核人 = N'" & gUserName & "', 審核日期 = N'" & DTP & "', 建議 = N'" & SQL字串(PA2) & "' WHERE (聯絡函單號 LIKE '" & SQL字串(PA1) & "')"
         CmdSet_For_dr()
 
     End Sub
 
     Friend Sub SQL_部門聯絡函部門主管審核_外發未准()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 部門聯絡函 SET  審核人 = N'作廢-" & gUserName & "', 審核日期 = N'" & DTP & "', 建議 = N'" & SqlText(PA2) & "' WHERE (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
+        SQL1 = "UPDATE 部門聯絡函 SET  審核人 = N'作廢-" & gUserName & "', 審核日期 = N'" & DTP & "', 建議 = N'" & SQL字串(PA2) & "' WHERE (聯絡函單號 LIKE '" & SQL字串(PA1) & "')"
         CmdSet_For_dr()
 
     End Sub
 
     Friend Sub SQL_部門聯絡函部門主管審核_接收確認()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE  部門聯絡函 SET  接收核准 = N'" & gUserName & "', 接收日期 = N'" & DTP & "', 擬辦 = N'" & SqlText(PA2) & "', 執行部門 = N'" & SqlText(PA3) & "', 執行人 = N'" & SqlText(PA4) & "'
-                WHERE  (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
+        SQL1 = "UPDATE  部門聯絡函 SET  接收核准 = N'" & gUserName & "', 接收日期 = N'" & DTP & "', 擬辦 = N'" & SQL字串(PA2) & "', 執行部門 = N'" & SQL字串(PA3) & "', 執行人 = N'" & SQL字串(PA4) & "'
+                WHERE  (聯絡函單號 LIKE '" & SQL字串(PA1) & "')"
         CmdSet_For_dr()
     End Sub
 
     Friend Sub SQL_部門聯絡函部門主管審核_無法執行()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 部門聯絡函 SET  接收核准 = N'作廢-" & gUserName & "', 接收日期 = N'" & DTP & "', 擬辦 = N'" & SqlText(PA2) & "' WHERE (聯絡函單號 LIKE '" & SqlText(PA1) & "')"
+        SQL1 = "UPDATE 部門聯絡函 SET  接收核准 = N'作廢-" & gUserName & "', 接收日期 = N'" & DTP & "', 擬辦 = N'" & SQL字串(PA2) & "' WHERE (聯絡函單號 LIKE '" & SQL字串(PA1) & "')"
         CmdSet_For_dr()
     End Sub
 
@@ -208,17 +208,17 @@ Module SQL_公司章程管理
     Friend Sub SQL_會議記錄新增()
         ConnOpen_管理SQL()
         SQL1 = "INSERT INTO  會議記錄控制表 (會議編號, 時間, 地點, 會議項目, 細項說明, 執行時間, 執行情況, 預計完成, 備註, 已完成, 長期執行, 圖片庫) 
-                VALUES (N'" & SqlText(PA1) & "', N'" & SqlText(PA2) & "', N'" & SqlText(PA3) & "', N'" & SqlText(PA4) & "', N'" & SqlText(PA5) & "', N'" & SqlText(PA6) & "', N'" & SqlText(PA7) & "', N'" & SqlText(PA8) & "', 
-                        N'" & SqlText(PA9) & "', N'" & BL1 & "', N'" & BL2 & "', N'" & SqlText(PA10) & "')"
+                VALUES (N'" & SQL字串(PA1) & "', N'" & SQL字串(PA2) & "', N'" & SQL字串(PA3) & "', N'" & SQL字串(PA4) & "', N'" & SQL字串(PA5) & "', N'" & SQL字串(PA6) & "', N'" & SQL字串(PA7) & "', N'" & SQL字串(PA8) & "', 
+                        N'" & SQL字串(PA9) & "', N'" & BL1 & "', N'" & BL2 & "', N'" & SQL字串(PA10) & "')"
         CmdSet_For_dr()
 
     End Sub
 
     Friend Sub SQL_會議記錄修改()
         ConnOpen_管理SQL()
-        SQL1 = "UPDATE 會議記錄控制表 SET 時間 = N'" & SqlText(PA2) & "', 地點 = N'" & SqlText(PA3) & "', 會議項目 = N'" & SqlText(PA4) & "', 細項說明 = N'" & SqlText(PA5) & "', 執行時間 = N'" & SqlText(PA6) & "', 
-                                          執行情況 = N'" & SqlText(PA7) & "', 預計完成 = N'" & SqlText(PA8) & "', 備註 = N'" & SqlText(PA9) & "', 已完成 = N'" & BL1 & "', 長期執行 = N'" & BL2 & "'
-                WHERE (會議編號 LIKE '" & SqlText(PA1) & "')"
+        SQL1 = "UPDATE 會議記錄控制表 SET 時間 = N'" & SQL字串(PA2) & "', 地點 = N'" & SQL字串(PA3) & "', 會議項目 = N'" & SQL字串(PA4) & "', 細項說明 = N'" & SQL字串(PA5) & "', 執行時間 = N'" & SQL字串(PA6) & "', 
+                                          執行情況 = N'" & SQL字串(PA7) & "', 預計完成 = N'" & SQL字串(PA8) & "', 備註 = N'" & SQL字串(PA9) & "', 已完成 = N'" & BL1 & "', 長期執行 = N'" & BL2 & "'
+                WHERE (會議編號 LIKE '" & SQL字串(PA1) & "')"
         CmdSet_For_dr()
 
     End Sub
@@ -302,7 +302,7 @@ Module SQL_公司章程管理
     Friend Sub SQL_會議圖片入系統()
         ConnOpen_工程圖庫SQL()
         SQL1 = "INSERT INTO 會議記錄圖片 (會議編號, 項次, 圖片) SELECT N'" & PA1 & "', N'" & PA2 & "', 
-                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & SqlText(IO.Path.GetFileName(會議記錄.檔案名稱_tb.Text & 會議記錄.副檔名_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
+                BULKCOLUMN FROM OPENROWSET ( BULK '" & FTP物理位置 & AA(2) & "\" & SQL字串(IO.Path.GetFileName(會議記錄.檔案名稱_tb.Text & 會議記錄.副檔名_tb.Text)) & "', SINGLE_BLOB) AS EMPLOYEEPICTURE"
         CmdSet_For_dr()
     End Sub
 
