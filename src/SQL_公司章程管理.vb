@@ -2,10 +2,6 @@ Imports System.Data.SqlClient
 
 Module SQL_公司章程管理
 
-    Private Function SQL字串(ByVal s As String) As String
-        Return Replace(s, "'", "''")
-    End Function
-
     Friend Sub SQL_聯絡函圖片最後一筆編號查詢()
         ConnOpen_工程圖庫SQL()
         SQL1 = "SELECT 項次 FROM 聯絡函圖片 WHERE 聯絡單號 LIKE '" & PA1 & "'  ORDER BY 項次 DESC"

@@ -1,11 +1,5 @@
 Module SQL_工程系統管理
     ''' <summary>
-    ''' 將單引號加倍，供組入 SQL 字串常值
-    ''' </summary>
-    Private Function SQL字串(ByVal 值 As String) As String
-        Return 值.Replace("'", "''")
-    End Function
-    ''' <summary>
     ''' 組入 LIKE 比對時，將萬用字元視為一般字元
     ''' </summary>
     Private Function SQL比對(ByVal 值 As String) As String

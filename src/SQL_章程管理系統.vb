@@ -4,7 +4,7 @@ Module SQL_章程管理系統
     'PA19:授權人/PA20:驗證碼／
 
     '----------------------SQL功能工具----------------------
-    Private Function SQL字串(ByVal 值 As String) As String
+    Friend Function SQL字串(ByVal 值 As String) As String
         ' Doubles single quotes so a value stays inside its quoted SQL literal, e.g. O'Neil
         ' becomes O''Neil.
         Return Replace(值, "'", "''")
