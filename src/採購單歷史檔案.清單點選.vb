@@ -113,8 +113,7 @@ Partial Public Class 採購單歷史檔案
     Private Sub 明細_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 明細_dgv.MouseUp
 
         ' A single-cell selection, or one made without Ctrl or Shift, clears 已超出 so a fresh
-        ' selection can be summed again. An empty
-        ' selection sets it, and the status bar then shows 0.
+        ' selection can be summed again. An empty selection sets it, and the status bar then shows 0.
         If 明細_dgv.SelectedCells.Count = 1 OrElse (ModifierKeys And (Keys.Control Or Keys.Shift)) = Keys.None Then
             已超出 = False
         End If

@@ -247,8 +247,8 @@ Partial Public Class 營運成本收支單一覽表
         Do While dr.Read
 
             ' Image.FromStream needs strm1 to stay open for as long as the picture shows the
-            ' image, so it is kept until the image is replaced. With several rows the last one wins. With none,
-            ' the previous image stays.
+            ' image, so it is kept until the image is replaced. With several rows the last one wins.
+            ' With none, the previous image stays.
             Dim MydataImage As Byte() = New Byte() {}
 
             MydataImage = CType(dr.Item("簽名檔圖片"), Byte())
