@@ -735,6 +735,7 @@ Partial Public Class 合約報價單
             MsgBox(If(系統語言 = "繁體中文", "請先選擇要刪除的資料是哪一筆!!", "Silakan pilih data mana yang akan dihapus terlebih dahulu!!"))
             Exit Sub
         End If
+        合約明細存檔()
         PA = 合約編號_tb.Text
         PA1 = CStr(TabControl2.SelectedIndex + 1)
         PA2 = 明細選項_bt.Text

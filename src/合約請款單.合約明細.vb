@@ -29,10 +29,14 @@ Partial Public Class 合約請款單
     End Sub
     '套用NUD3
     Private Sub NUD1_ValueChanged(sender As Object, e As EventArgs) Handles NUD1.ValueChanged
-        ' Pre-tax entry mode. This path always adds 10% tax, whatever the label shows.
+        ' Pre-tax entry mode. The label picks the rate, as in NUD3_ValueChanged.
         If CH1.Checked Then
-            ' 1,000,000 pre-tax gives 100,000 tax and 1,100,000 in NUD3.
-            NUD2.Value = (NUD1.Value / 100) * 10
+            ' 1,000,000 pre-tax gives 100,000 tax and 1,100,000 in NUD3 at 10%.
+            If 稅額顯示_lb.Text = "PPN 10%稅額 = Rp. " Then
+                NUD2.Value = (NUD1.Value / 100) * 10
+            Else
+                NUD2.Value = (NUD1.Value / 100) * 11
+            End If
             NUD3.Value = NUD1.Value + NUD2.Value
 
             金額1_und.Value = (NUD3.Value / 100) * 工程款1_nud.Value
@@ -116,11 +120,12 @@ Partial Public Class 合約請款單
     End Sub
 
     ''' <summary>
-    ''' NUD1 must be nonzero before this runs, because decimal division by zero throws. A claim
-    ''' above the contract amount shows as 100%.
+    ''' With no pre-tax amount in NUD1 the share is left as it is. A claim above the contract
+    ''' amount shows as 100%.
     ''' </summary>
     Private Sub 請款金額_nud_ValueChanged(sender As Object, e As EventArgs) Handles 請款金額_nud.ValueChanged
-        If (請款金額_nud.Value / NUD1.Value) * 100 > 100 Then
+        If NUD1.Value = 0 Then
+        ElseIf (請款金額_nud.Value / NUD1.Value) * 100 > 100 Then
             比例_nud.Value = 100
         Else
             比例_nud.Value = (請款金額_nud.Value / NUD1.Value) * 100
@@ -203,14 +208,14 @@ Partial Public Class 合約請款單
             訊息 = "Pembagian pembayaran durasi kontrak tidak boleh lebih dari 10 !!"
         End If
 
-        ' Tabs 0 to 4 map to stages "1" to "5". The new item number is the row count plus one.
+        ' Tabs 0 to 4 map to stages "1" to "5". The new item number follows the stage's highest.
         ' Each stage holds at most 10 rows.
         If TabControl2.SelectedIndex = 0 Then
             If 第1期_dgv.Rows.Count = 10 Then
                 MsgBox(訊息)
             Else
                 PA1 = "1"
-                PA2 = 第1期_dgv.Rows.Count + 1
+                PA2 = Val(ds7.Tables(0).Compute("MAX(細項)", "").ToString) + 1
                 SQL_合約明細新增()
             End If
         ElseIf TabControl2.SelectedIndex = 1 Then
@@ -218,7 +223,7 @@ Partial Public Class 合約請款單
                 MsgBox(訊息)
             Else
                 PA1 = "2"
-                PA2 = 第2期_dgv.Rows.Count + 1
+                PA2 = Val(ds8.Tables(0).Compute("MAX(細項)", "").ToString) + 1
                 SQL_合約明細新增()
             End If
         ElseIf TabControl2.SelectedIndex = 2 Then
@@ -226,7 +231,7 @@ Partial Public Class 合約請款單
                 MsgBox(訊息)
             Else
                 PA1 = "3"
-                PA2 = 第3期_dgv.Rows.Count + 1
+                PA2 = Val(ds9.Tables(0).Compute("MAX(細項)", "").ToString) + 1
                 SQL_合約明細新增()
             End If
         ElseIf TabControl2.SelectedIndex = 3 Then
@@ -234,7 +239,7 @@ Partial Public Class 合約請款單
                 MsgBox(訊息)
             Else
                 PA1 = "4"
-                PA2 = 第4期_dgv.Rows.Count + 1
+                PA2 = Val(ds10.Tables(0).Compute("MAX(細項)", "").ToString) + 1
                 SQL_合約明細新增()
             End If
         ElseIf TabControl2.SelectedIndex = 4 Then
@@ -242,7 +247,7 @@ Partial Public Class 合約請款單
                 MsgBox(訊息)
             Else
                 PA1 = "5"
-                PA2 = 第5期_dgv.Rows.Count + 1
+                PA2 = Val(ds11.Tables(0).Compute("MAX(細項)", "").ToString) + 1
                 SQL_合約明細新增()
             End If
         End If
@@ -284,6 +289,8 @@ Partial Public Class 合約請款單
         End If
 
         PA = 合約編號_tb.Text
+        ' Unsaved grid edits are written first, as in 新增資料_bt_Click.
+        合約明細存檔()
 
         If TabControl2.SelectedIndex = 0 Then
             PA1 = "1"

@@ -264,6 +264,10 @@ Public Class 合約後續Tests
                              處理訊息()
                              Dim f = 請款
                              Assert.Contains("請先選擇合約", 取訊息(Sub() f.開新的請款單_bt.PerformClick()))
+                             ' with no contract amount a claim amount has no share, and nothing throws
+                             f.請款金額_nud.Value = 1000
+                             Assert.Equal(0D, f.比例_nud.Value)
+                             f.請款金額_nud.Value = 0
                              f.關鍵字搜尋_tb.Text = 甲
                              f.查詢_bt.PerformClick()
                              Assert.Equal(1, f.合約_dgv.Rows.Count)
@@ -339,15 +343,22 @@ Public Class 合約後續Tests
                              f.第1期_dgv.Rows(0).Cells("金額").Value = 100000
                              取訊息(Sub() f.存檔_tb.PerformClick())
                              Assert.Equal("訂金", 查表($"SELECT 內容 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1' AND 細項 = 1").Rows(0)(0).ToString)
+                             ' an edit not yet saved is kept when an item is deleted
+                             f.第1期_dgv.Rows(2).Cells("內容").Value = "材料"
                              點列(f.第1期_dgv, 1)
                              Assert.Equal("2", f.明細選項_bt.Text)
                              Assert.Contains("刪除完成", 取訊息(Sub() f.刪除資料_bt.PerformClick()))
+                             Assert.Equal("材料", 查表($"SELECT 內容 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1' AND 細項 = 3").Rows(0)(0).ToString)
                              Assert.Equal(9, 查表($"SELECT 細項 FROM 合約明細表 WHERE 合約編號 = N'{編號}' AND 期數 = N'1'").Rows.Count)
                              Assert.Equal(9, f.第1期_dgv.Rows.Count)
                              ' the stages must add up to 100 %
                              f.工程款5_nud.Value = 0
                              Assert.Contains("不等於 100%", 取訊息(Sub() f.新增資料_bt.PerformClick()))
                              Assert.Equal(9, f.第1期_dgv.Rows.Count)
+                             ' after item 2 is gone the new item follows the highest, 10
+                             f.工程款5_nud.Value = 5
+                             Assert.Contains("新增完成", 取訊息(Sub() f.新增資料_bt.PerformClick()))
+                             Assert.Equal("11", f.第1期_dgv.Rows(9).Cells("細項").Value.ToString)
                          Finally
                              關閉請款()
                          End Try
@@ -490,6 +501,9 @@ Public Class 合約後續Tests
                              按(f.利潤表_ch)
                              Assert.True(f.利潤表_ch.Checked)
                              Assert.True(f.報價明細表_dgv.Columns(8).Visible)
+                             ' the contract loaded again with the profit table on shows its column 33
+                             點列(f.合約_dgv, 列(f.合約_dgv, "合約編號", 編號))
+                             Assert.True(f.報價明細表_dgv.Columns(33).Visible)
                              ' labour (9-12) and material (13-16) columns follow their boxes while the profit table is on
                              Assert.False(f.報價明細表_dgv.Columns(9).Visible)
                              按(f.工資_ch)
