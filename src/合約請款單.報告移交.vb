@@ -134,11 +134,11 @@ Partial Public Class 合約請款單
         ElseIf Mid(Format(Today, "yyyy/MM/dd"), 6, 2) = "02" Then
             B03_tb.Text = "Feb"
         ElseIf Mid(Format(Today, "yyyy/MM/dd"), 6, 2) = "03" Then
-            B03_tb.Text = "Ber"
+            B03_tb.Text = "Mar"
         ElseIf Mid(Format(Today, "yyyy/MM/dd"), 6, 2) = "04" Then
             B03_tb.Text = "Apr"
         ElseIf Mid(Format(Today, "yyyy/MM/dd"), 6, 2) = "05" Then
-            B03_tb.Text = "Mun"
+            B03_tb.Text = "Mei"
         ElseIf Mid(Format(Today, "yyyy/MM/dd"), 6, 2) = "06" Then
             B03_tb.Text = "Jun"
         ElseIf Mid(Format(Today, "yyyy/MM/dd"), 6, 2) = "07" Then
