@@ -169,17 +169,17 @@ Partial Public Class 合約報價單審核
             報價明細表_dgv.Columns(i).DefaultCellStyle.BackColor = Color.MistyRose
         Next
 
-        ' The profit columns are switched only after the formats are set. The helper does nothing
-        ' when there are no rows.
+        For i As Integer = 18 To 58
+            報價明細表_dgv.Columns(i).Visible = False
+        Next
+
+        ' The profit columns are switched only after the formats are set, and after 18 to 58 are
+        ' hidden, so that 33 can show. The helper does nothing when there are no rows.
         If 利潤表_ch.Checked = True Then
             Set_報價明細表_dgv_利潤表開啟()
         Else
             Set_報價明細表_dgv_利潤表關閉()
         End If
-
-        For i As Integer = 18 To 58
-            報價明細表_dgv.Columns(i).Visible = False
-        Next
 
         報價明細表_dgv.Columns(0).Visible = False
         報價明細表_dgv.PerformLayout()
