@@ -408,13 +408,11 @@ Partial Public Class 採購單歷史檔案
     ''' grand total. It finds cells by the header names in 表頭, so 語言轉換讀取 must run first.
     ''' </summary>
     Private Sub 總金額計算()
-        Dim SUM As Integer = 0
+        Dim SUM As Decimal = 0
         總金額_tb.Text = "0"
         For i As Integer = 0 To 明細_dgv.Rows.Count - 1 '數量
             明細_dgv.Rows(i).Cells(表頭(27)).Value = 明細_dgv.Rows(i).Cells(表頭(26)).Value * 明細_dgv.Rows(i).Cells(表頭(15)).Value
 
-            ' SUM is an Integer, so each addition is rounded to a whole number, and a sum above
-            ' 2,147,483,647 throws OverflowException.
             SUM = Val(SUM) + 明細_dgv.Rows(i).Cells(表頭(27)).Value
         Next
         折扣金額_tb.Text = Val(折扣比_tb.Text) * SUM / 100

@@ -32,9 +32,7 @@ Partial Public Class 採購單編輯
         Next i
     End Sub '採購單編輯'
     Private Sub 總金額計算()
-        ' The running total is a Long, so each addition is rounded to a whole number; a line of
-        ' 12.5 × 3 = 37.5 is not added exactly.
-        Dim 總金額 As Long = 0
+        Dim 總金額 As Decimal = 0
         總金額_tb.Text = "0"
         Dim i, j As Integer
         For i = 0 To 明細_dgv.Rows.Count - 1

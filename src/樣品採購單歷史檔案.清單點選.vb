@@ -99,12 +99,12 @@ Partial Public Class 樣品採購單歷史檔案
 
     ''' <summary>
     ''' Each line amount is unit price × quantity. Discount comes off before tax: a total of 10000,
-    ''' discount 5 and tax 5 give 500 off, (10000-500)*5/100 = 475 tax, and 9975 overall. total is
-    ''' an Integer, so each running sum is rounded to a whole number. Formatting with "#,##0" must
-    ''' stay last, because Val on the comma-formatted text would stop at the first comma.
+    ''' discount 5 and tax 5 give 500 off, (10000-500)*5/100 = 475 tax, and 9975 overall.
+    ''' Formatting with "#,##0" must stay last, because Val on the comma-formatted text would stop
+    ''' at the first comma.
     ''' </summary>
     Private Sub 總金額計算()
-        Dim total As Integer = 0
+        Dim total As Decimal = 0
         總金額_tb.Text = "0"
 
         ' The 表頭 entries are column names in the current language, so 語言轉換讀取 must have run before

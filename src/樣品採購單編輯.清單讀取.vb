@@ -67,7 +67,7 @@ Partial Public Class 樣品採購單編輯
             明細_dgv.Columns(12).Visible = False
         End If
 
-        Dim k1 As Integer = 0
+        Dim k1 As Decimal = 0
         總金額_tb.Text = "0"
         ' The mode comes from the two buttons. When only 生成採購單_bt is enabled, every unit price is
         ' reset to 0.0 and the 表頭(28) flag is set to False. When only 修改的採購單存檔_bt is enabled, the
@@ -79,8 +79,6 @@ Partial Public Class 樣品採購單編輯
 
                 明細_dgv.Rows(k).Cells(表頭(26) & "").Value = "0.0"
                 明細_dgv.Rows(k).Cells(表頭(27) & "").Value = 明細_dgv.Rows(k).Cells(表頭(26) & "").Value * 明細_dgv.Rows(k).Cells(表頭(15) & "").Value
-                ' k1 is an Integer, so each running sum is rounded to a whole number when it is
-                ' assigned. For example, 10 + 2.5 gives 12, because VB rounds halves to even.
                 k1 = Val(k1) + 明細_dgv.Rows(k).Cells(表頭(27) & "").Value
                 明細_dgv.Rows(k).Cells(表頭(28) & "").Value = False
             Next
@@ -205,7 +203,7 @@ Partial Public Class 樣品採購單編輯
     ''' Val("1,000") is 1. Formatting must stay the last step.
     ''' </summary>
     Private Sub 總金額計算()
-        Dim k1 As Integer = 0
+        Dim k1 As Decimal = 0
         總金額_tb.Text = "0"
 
         For k As Integer = 0 To 明細_dgv.Rows.Count - 1

@@ -255,7 +255,7 @@ Public Class 採購Tests
                          查("INSERT INTO 樣品請購單控制表 (請購單號, 申請人, 申請日期, 核准人, 核准日期, 轉採) VALUES (N'SR-P9-B1', N'系統管理員', N'2026/12/01-08:00:00', N'系統管理員', N'2026/12/02-08:00:00', 1)")
                          查("INSERT INTO 樣品請購單明細表 (請購單號, 項次, 品名, 規格, 備註, 數量, 單位, 用途, 已採購) VALUES (N'SR-P9-B1', N'01', N'樣品B', N'A5', N'', 3, N'PCS', N'', 1)")
                          查("INSERT INTO 樣品採購單控制表 (請購單號, 行政物料請購單號, 驗證碼, 核准, 供應商編號, 需求日期, 使用地點, 核對日期, DISC, 稅, PPN, 核對員, 詢價員, 尋價日期, 圖片編碼, 一級核准, 一級核准核准日期, 核准日期, 採購員, 採購日期, 一級核准簽名檔編號) VALUES (N'SR-P9-B1', N'HXI-P9-B01', N'', N'', N'P9S', N'2026/12/20', N'工地', N'', 0, 1, 10, N'', N'', N'', N'', N'', N'', N'', N'系統管理員', N'2026/12/03-08:00:00', N'')")
-                         查("INSERT INTO 樣品採購單明細表 (行政物料請購單號, 項次, 品名, 規格, 備註, 單價, 數量, 單位, 申請人, 樣品請購單號) VALUES (N'HXI-P9-B01', N'01', N'樣品B', N'A5', N'', 30, 3, N'PCS', N'系統管理員', N'SR-P9-B1')")
+                         查("INSERT INTO 樣品採購單明細表 (行政物料請購單號, 項次, 品名, 規格, 備註, 單價, 數量, 單位, 申請人, 樣品請購單號) VALUES (N'HXI-P9-B01', N'01', N'樣品B', N'A5', N'', 31.5, 3, N'PCS', N'系統管理員', N'SR-P9-B1')")
                          Dim 主 = 以管理員登入()
                          執行(Sub() 主.樣品採購單生成_tsm.PerformClick())
                          Dim f = Global.HX_VALMELOR_ERP_SYS.My.MyProject.Forms.樣品採購單編輯
@@ -263,6 +263,8 @@ Public Class 採購Tests
                              Assert.DoesNotContain("SR-P9-B1", 列出(f.請購單_dgv))
                              執行(Sub() 點內容(f.採購單_dgv, 0, "HXI-P9-B01"))
                              Assert.Equal(1, f.明細_dgv.Rows.Count)
+                             ' 3 × 31.5 = 94.5 plus 10 % tax, not rounded before the tax
+                             Assert.Equal("104", f.總金額_tb.Text)
                              f.明細_dgv.Rows(0).Cells(表頭(26)).Value = 45
                              執行(Sub() f.修改的採購單存檔_bt.PerformClick())
                              Assert.Contains("45", 查("SELECT 單價 FROM 樣品採購單明細表 WHERE 行政物料請購單號 = N'HXI-P9-B01'"))
@@ -436,6 +438,10 @@ Public Class 採購Tests
                              Assert.DoesNotContain("HXI-C-P9-Q03", 列出(f.已核准_dgv))
                              執行(Sub() f.重新整理_tsm.PerformClick())
                              Assert.Contains("HXI-C-P9-Q03", 列出(f.已核准_dgv))
+                             ' 4 × 250.125 + 2 × 100.25 = 1,201, plus 10 % tax
+                             查("UPDATE 採購單明細表 SET 單價 = 250.125 WHERE 採購單號 = N'VALMELOR-C-P9-Q01' AND 項次 = N'01'; UPDATE 採購單明細表 SET 單價 = 100.25 WHERE 採購單號 = N'VALMELOR-C-P9-Q01' AND 項次 = N'02'")
+                             執行(Sub() 點內容(f.已核准_dgv, 0, "VALMELOR-C-P9-Q01"))
+                             Assert.Equal("1,321", f.總金額_tb.Text)
                          Finally
                              f.Close()
                          End Try
@@ -491,6 +497,10 @@ Public Class 採購Tests
                              Assert.DoesNotContain("HXI-P9-Q03", 列出(f.已核准_dgv))
                              執行(Sub() f.重新整理_tsm.PerformClick())
                              Assert.Contains("HXI-P9-Q03", 列出(f.已核准_dgv))
+                             ' 2 × 30.25 + 5 × 20.5 = 163, plus 10 % tax
+                             查("UPDATE 樣品採購單明細表 SET 單價 = 30.25 WHERE 行政物料請購單號 = N'HXI-P9-Q02' AND 項次 = N'01'; UPDATE 樣品採購單明細表 SET 單價 = 20.5 WHERE 行政物料請購單號 = N'HXI-P9-Q02' AND 項次 = N'02'")
+                             執行(Sub() 點內容(f.已核准_dgv, 0, "HXI-P9-Q02"))
+                             Assert.Equal("179", f.總金額_tb.Text)
                          Finally
                              f.Close()
                          End Try
@@ -536,6 +546,11 @@ Public Class 採購Tests
                              執行(Sub() f.稅金計算_ch.Checked = False)
                              Assert.Equal("810", f.總金額_tb.Text)
                              Assert.Equal("Total : 900", 選取合計(主, f.明細_dgv, 9))
+                             ' 2 × 250.25 + 4 × 100.125 = 901, each line added as it is
+                             行().Cells(表頭(26)).Value = 250.25
+                             f.明細_dgv.Rows(1 - 行().Index).Cells(表頭(26)).Value = 100.125
+                             執行(Sub() f.折扣比_tb.Text = "0")
+                             Assert.Equal("901", f.總金額_tb.Text)
                              按(f.大間距_ch)
                              Assert.Equal(75, f.明細_dgv.Rows(0).Height)
                              按(f.中間距_ch)
@@ -701,6 +716,13 @@ Public Class 採購Tests
                              Assert.Equal("158", f.總金額_tb.Text)
                              執行(Sub() f.稅金計算_ch.Checked = False)
                              Assert.Equal("144", f.總金額_tb.Text)
+                             ' 2 × 30.25 + 5 × 20.5 = 163, each line added as it is
+                             f.明細_dgv.Rows(0).Cells(表頭(26)).Value = 30.25
+                             f.明細_dgv.Rows(1).Cells(表頭(26)).Value = 20.5
+                             執行(Sub() f.折扣比_tb.Text = "0")
+                             Assert.Equal("163", f.總金額_tb.Text)
+                             f.明細_dgv.Rows(0).Cells(表頭(26)).Value = 30
+                             f.明細_dgv.Rows(1).Cells(表頭(26)).Value = 20
                              執行(Sub() f.全部取消_bt.PerformClick())
                              執行(Sub() f.生成採購單_bt.PerformClick())
                              Assert.DoesNotContain("SR-P9-V1", 查("SELECT 請購單號 FROM 樣品採購單控制表 WHERE 請購單號 = N'SR-P9-V1'"))
